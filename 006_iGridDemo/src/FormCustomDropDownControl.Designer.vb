@@ -1,0 +1,46 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FormCustomDropDownControl
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.fGrid = New EvteRio.Windows.iGridLib.iGrid
+        CType(Me.fGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'fGrid
+        '
+        Me.fGrid.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.fGrid.Location = New System.Drawing.Point(0, 0)
+        Me.fGrid.Name = "fGrid"
+        Me.fGrid.Size = New System.Drawing.Size(352, 273)
+        Me.fGrid.TabIndex = 0
+        '
+        'FormCustomDropDownControl
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.ClientSize = New System.Drawing.Size(352, 273)
+        Me.Controls.Add(Me.fGrid)
+        Me.Name = "FormCustomDropDownControl"
+        Me.Text = "Custom Drop-Down Control"
+        CType(Me.fGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Private WithEvents fGrid As EvteRio.Windows.iGridLib.iGrid
+End Class
