@@ -1,0 +1,15 @@
+using System.Collections.Generic;
+using Xunit;
+
+[Collection("Installers")]
+public class Installer007Tests
+{
+    [Fact]
+    public void BadArgumentsShowTheirMessagesAndExitWith1()
+    {
+        var shown = new List<string>();
+        Assert.Equal(1, InstallerRun.Main("iGridToolBoxInstaller007", shown));
+        Assert.Equal(1, InstallerRun.Main("iGridToolBoxInstaller007", shown, "i", "vstab:T", "dll:/nonexistent/a.dll"));
+        Assert.Equal(new[] { "Action Not Specified", "InvalideArgument:\ndll:/nonexistent/a.dll", "Path Not Specified" }, shown);
+    }
+}
