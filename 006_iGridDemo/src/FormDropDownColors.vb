@@ -1,6 +1,6 @@
 Imports EvteRio.Windows.iGridLib
 
-Partial Public Class FormDropDownList
+Partial Public Class FormDropDownColors
 	Inherits Form
 
 	#Region " Data "
@@ -18,6 +18,10 @@ Partial Public Class FormDropDownList
 		Sweden
 	End Enum
 
+	' Colours of the Countries items in the enum's order: text, then background.
+	Private Shared ReadOnly fItemForeColors() As Color = {Color.Red, Color.Navy, Color.Blue, Color.Black, Color.Green, Color.DarkGreen, Color.DarkRed, Color.Blue, Color.DarkRed, Color.Blue}
+	Private Shared ReadOnly fItemBackColors() As Color = {Color.White, Color.White, Color.White, Color.Gold, Color.White, Color.White, Color.LightGreen, Color.White, Color.Gold, Color.Yellow}
+
 	#End Region	' Data
 
 	#Region " Constructors "
@@ -31,7 +35,7 @@ Partial Public Class FormDropDownList
 
 	#Region " Initialization "
 
-	Private Sub FormDropDownList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+	Private Sub FormDropDownColors_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 		Dim dropDownList As New iGDropDownList()
 		dropDownList.ImageList = fImageList
 		dropDownList.AutoWidth = True
@@ -40,6 +44,20 @@ Partial Public Class FormDropDownList
 			' The second argument makes each country's image index its enum ordinal, so the enum
 			' order must match the image order in fImageList.
 			dropDownList.Items.Add(c, CInt(c))
+			With dropDownList.Items(CInt(c))
+				.ForeColor = fItemForeColors(CInt(c))
+				.BackColor = fItemBackColors(CInt(c))
+				' Only EU members can be chosen; the other countries are listed but disabled.
+				.Enabled = c <> Countries.Canada AndAlso c <> Countries.Mexico AndAlso c <> Countries.Russia
+			End With
+
+			' The flag image is drawn in the item's colours.
+			Dim flag As New Bitmap(24, 16)
+			Using g As Graphics = Graphics.FromImage(flag)
+				g.Clear(fItemBackColors(CInt(c)))
+				g.FillRectangle(New SolidBrush(fItemForeColors(CInt(c))), 8, 0, 8, 16)
+			End Using
+			fImageList.Images.Add(flag)
 		Next c
 
 		With fGrid.Cols.Add()

@@ -1,6 +1,6 @@
 Imports EvteRio.Windows.iGridLib
 
-Partial Public Class FormDropDownList
+Partial Public Class FormDropDownColors
 	Inherits Form
 
 	Private WithEvents fImageList As ImageList
@@ -26,7 +26,6 @@ Partial Public Class FormDropDownList
 	<System.Diagnostics.DebuggerStepThrough()>
 	Private Sub InitializeComponent()
 		Me.components = New System.ComponentModel.Container()
-		Dim resources As New System.Resources.ResourceManager(GetType(FormDropDownList))
 		Me.fGrid = New EvteRio.Windows.iGridLib.iGrid()
 		Me.fImageList = New System.Windows.Forms.ImageList(Me.components)
 		Me.SuspendLayout()
@@ -45,16 +44,15 @@ Partial Public Class FormDropDownList
 		' 
 		Me.fImageList.ColorDepth = System.Windows.Forms.ColorDepth.Depth32Bit
 		Me.fImageList.ImageSize = New System.Drawing.Size(24, 16)
-		Me.fImageList.ImageStream = DirectCast(resources.GetObject("fImageList.ImageStream"), System.Windows.Forms.ImageListStreamer)
 		Me.fImageList.TransparentColor = System.Drawing.Color.Transparent
 		' 
-		' FormDropDownList
+		' FormDropDownColors
 		' 
 		Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
 		Me.ClientSize = New System.Drawing.Size(352, 221)
 		Me.Controls.Add(Me.fGrid)
-		Me.Name = "FormDropDownList"
-		Me.Text = "Drop-Down List Sample"
+		Me.Name = "FormDropDownColors"
+		Me.Text = "Colorizing Drop-Down Lists"
 		Me.ResumeLayout(False)
 
 	End Sub
