@@ -10,15 +10,15 @@ namespace EvteRio.Windows.iGridLib
     public class iGDropDownListItem
     {
         internal string Text;
-        internal bool Visible = true;
 
-        public iGDropDownListItem() { ImageIndex = -1; }
-        public iGDropDownListItem(object value, string text, int imageIndex, bool visible) { Value = value; Text = text; ImageIndex = imageIndex; Visible = visible; }
+        public iGDropDownListItem() { ImageIndex = -1; Enabled = true; }
+        public iGDropDownListItem(object value, string text, int imageIndex, bool enabled) { Value = value; Text = text; ImageIndex = imageIndex; Enabled = enabled; }
 
         public object Value { get; set; }
         public int ImageIndex { get; set; }
         public Color BackColor { get; set; }
         public Color ForeColor { get; set; }
+        public bool Enabled { get; set; }
         public override string ToString() => Text ?? Value?.ToString() ?? "";
     }
 
@@ -29,10 +29,10 @@ namespace EvteRio.Windows.iGridLib
         public iGDropDownListItem Add(object value, string text, int imageIndex)
         {
             var item = new iGDropDownListItem(value, text, imageIndex, true);
-            Add(item);
+            base.Add(item);
             return item;
         }
-        public void AddRange(iGDropDownListItem[] items) { foreach (var i in items) Add(i); }
+        public void AddRange(iGDropDownListItem[] items) { foreach (var i in items) base.Add(i); }
     }
 
     public class iGDropDownListSearchAsType
@@ -69,9 +69,9 @@ namespace EvteRio.Windows.iGridLib
         private Font CurFont => Font ?? fFont ?? Control.DefaultFont;
         private int ImageWidth => ImageList == null ? 0 : ImageList.ImageSize.Width + 2;
         private int ItemHeight => Math.Max(CurFont.Height, ImageList == null ? 0 : ImageList.ImageSize.Height) + 2;
-        private int RowCount => fList != null ? fList.Items.Count : Items.Count(i => i.Visible);
+        private int RowCount => fList != null ? fList.Items.Count : Items.Count;
 
-        int IiGDropDownControl.Width => AutoWidth ? Math.Max(MinWidth, Items.Where(i => i.Visible).Select(i => TextRenderer.MeasureText(i.ToString(), CurFont).Width).DefaultIfEmpty(0).Max()
+        int IiGDropDownControl.Width => AutoWidth ? Math.Max(MinWidth, Items.Select(i => TextRenderer.MeasureText(i.ToString(), CurFont).Width).DefaultIfEmpty(0).Max()
             + ImageWidth + 8 + (RowCount > MaxVisibleRowCount ? SystemInformation.VerticalScrollBarWidth : 0)) : -1;
         int IiGDropDownControl.Height => Math.Max(1, Math.Min(RowCount, MaxVisibleRowCount)) * ItemHeight + 2;
         int IiGDropDownControl.MaxWidth => -1;
@@ -94,7 +94,7 @@ namespace EvteRio.Windows.iGridLib
                 fList = new ListBox { DrawMode = DrawMode.OwnerDrawFixed, BorderStyle = BorderStyle.FixedSingle, IntegralHeight = false };
                 fList.DrawItem += DrawItem;
                 fList.SelectedIndexChanged += (s, e) => fSelectedItem = fList.SelectedItem;
-                fList.MouseUp += (s, e) => { if (fList.IndexFromPoint(e.Location) >= 0) fGrid.CommitEditCurCell(); };
+                fList.MouseUp += (s, e) => { if (fList.IndexFromPoint(e.Location) >= 0) Commit(); };
                 fList.KeyDown += ListKeyDown;
                 fList.KeyPress += ListKeyPress;
             }
@@ -102,7 +102,7 @@ namespace EvteRio.Windows.iGridLib
             fList.ItemHeight = ItemHeight;
             fList.BackColor = BackColor.IsEmpty ? SystemColors.Window : BackColor;
             var selected = fSelectedItem;
-            Fill(Items.Where(i => i.Visible));
+            Fill(Items);
             fSelectedItem = selected;
             fList.SelectedItem = selected;
             return fList;
@@ -119,9 +119,9 @@ namespace EvteRio.Windows.iGridLib
         // the grid calls it with AutoCompleteMode while the user types into a cell.
         internal bool Search(string typed, iGSearchAsTypeMode mode)
         {
-            var matches = Items.Where(i => i.Visible && SearchAsType.IsMatch(i.ToString(), typed)).ToList();
-            Fill(mode == iGSearchAsTypeMode.Filter ? matches : Items.Where(i => i.Visible));
-            fList.SelectedItem = matches.FirstOrDefault();
+            var matches = Items.Where(i => SearchAsType.IsMatch(i.ToString(), typed)).ToList();
+            Fill(mode == iGSearchAsTypeMode.Filter ? matches : Items.ToList());
+            fList.SelectedItem = matches.FirstOrDefault(i => i.Enabled);
             return matches.Count > 0;
         }
 
@@ -133,9 +133,11 @@ namespace EvteRio.Windows.iGridLib
             fList.EndUpdate();
         }
 
+        private void Commit() { if ((fList.SelectedItem as iGDropDownListItem)?.Enabled == true) fGrid.CommitEditCurCell(); }
+
         private void ListKeyDown(object sender, KeyEventArgs e)
         {
-            if (e.KeyCode == Keys.Enter) fGrid.CommitEditCurCell();
+            if (e.KeyCode == Keys.Enter) Commit();
             else if (e.KeyCode == Keys.Escape) fGrid.CancelEditCurCell();
         }
 
@@ -154,7 +156,7 @@ namespace EvteRio.Windows.iGridLib
             var item = (iGDropDownListItem)fList.Items[e.Index];
             bool selected = (e.State & DrawItemState.Selected) != 0;
             Color back = selected ? Or(SelItemBackColor, SystemColors.Highlight) : Or(item.BackColor, Or(BackColor, SystemColors.Window));
-            Color fore = selected ? Or(SelItemForeColor, SystemColors.HighlightText) : Or(item.ForeColor, Or(ForeColor, SystemColors.WindowText));
+            Color fore = !item.Enabled ? SystemColors.GrayText : selected ? Or(SelItemForeColor, SystemColors.HighlightText) : Or(item.ForeColor, Or(ForeColor, SystemColors.WindowText));
             using (var brush = new SolidBrush(back)) e.Graphics.FillRectangle(brush, e.Bounds);
             int x = e.Bounds.X + 2;
             if (ImageList != null && item.ImageIndex >= 0 && item.ImageIndex < ImageList.Images.Count)
