@@ -1,0 +1,396 @@
+// Stand-in for the grid control library (see README): the grid control, its state and layout.
+using System;
+using System.Collections.Generic;
+using System.Collections.ObjectModel;
+using System.ComponentModel;
+using System.Drawing;
+using System.Linq;
+using System.Windows.Forms;
+
+namespace EvteRio.Windows.iGridLib
+{
+    public partial class iGrid : Control, ISupportInitialize
+    {
+        int fUpdateCount;
+        iGCell fCurCell;
+        iGRow fCurRow;
+        List<iGRow> fShownRows;
+        Dictionary<iGRow, int> fRowY;
+
+        public iGrid()
+        {
+            SetStyle(ControlStyles.AllPaintingInWmPaint | ControlStyles.OptimizedDoubleBuffer | ControlStyles.ResizeRedraw |
+                ControlStyles.UserPaint | ControlStyles.Selectable, true);
+            BackColor = SystemColors.Window;
+            int h = Font.Height + 4;
+            DefaultCol = new iGColPattern { CellStyle = new iGCellStyle(), ColHdrStyle = new iGColHdrStyle() };
+            DefaultRow = new iGRowPattern { Height = h };
+            DefaultAutoGroupRow = new iGRowPattern { Height = h, Type = iGRowType.AutoGroupRow, TreeButton = iGTreeButtonState.Visible };
+            Header = new iGHeader(this, h + 2);
+            Cols = new iGColCollection(this);
+            Rows = new iGRowCollection(this);
+            Cells = new iGCellCollection(this);
+            RowTextCol = new iGCol(this, new iGColPattern { CellStyle = new iGCellStyle() });
+            RowHeader = new iGRowHeader(this);
+            GridLines = new iGGridLines();
+            VScrollBar = new iGScrollBar(this, true);
+            HScrollBar = new iGScrollBar(this, false);
+            FrozenArea = new iGFrozenArea(this);
+            ScrollBarSettings = new iGScrollBarSettings();
+            GroupBox = new iGGroupBox(this);
+            TreeLines = new iGTreeLines();
+            LayoutObject = new iGLayout(this);
+            SortObject = new iGSortObject(this);
+            GroupObject = new iGGroupObject(this);
+            SearchAsType = new iGSearchAsType(this);
+        }
+
+        // Helper objects
+        public iGColCollection Cols { get; }
+        public iGRowCollection Rows { get; }
+        public iGCellCollection Cells { get; }
+        public iGHeader Header { get; }
+        public iGRowHeader RowHeader { get; }
+        public iGGridLines GridLines { get; }
+        public iGScrollBar VScrollBar { get; }
+        public iGScrollBar HScrollBar { get; }
+        public iGFrozenArea FrozenArea { get; }
+        public iGScrollBarSettings ScrollBarSettings { get; }
+        public iGGroupBox GroupBox { get; }
+        public iGTreeLines TreeLines { get; }
+        public iGLayout LayoutObject { get; }
+        public iGSortObject SortObject { get; }
+        public iGGroupObject GroupObject { get; }
+        public iGSearchAsType SearchAsType { get; }
+        public iGCol RowTextCol { get; }
+        public iGColPattern DefaultCol { get; }
+        public iGRowPattern DefaultRow { get; }
+        public iGRowPattern DefaultAutoGroupRow { get; }
+
+        // Plain settings
+        public iGControlPaintAppearance Appearance { get; set; }
+        public bool AutoResizeCols { get; set; }
+        iGBorderStyle fBorderStyle;
+        public iGBorderStyle BorderStyle { get => fBorderStyle; set { fBorderStyle = value; Changed(); } }
+        int fBorderWidth = 1;
+        public int BorderWidth { get => fBorderWidth; set { fBorderWidth = value; Changed(); } }
+        public Color CellCtrlBackColor { get; set; }
+        public Color CellCtrlForeColor { get; set; }
+        public bool ColorizeRowLevelIndent { get; set; } = true;
+        public Color CurCellBackColor { get; set; }
+        public Color CurCellForeColor { get; set; }
+        public IiGControlPaint CustomControlPaint { get; set; }
+        public bool DrawAsFocused { get; set; }
+        public Image EllipsisButtonGlyph { get; set; }
+        public bool FocusRect { get; set; } = true;
+        public Color FocusRectColor1 { get; set; } = Color.Black;
+        public Color FocusRectColor2 { get; set; } = Color.White;
+        public iGCellStyle[] GroupRowLevelStyles { get; set; }
+        public iGHighlightSelCellItems HighlightSelCellItems { get; set; }
+        public ImageList ImageList { get; set; }
+        public bool ImmediateRowResizing { get; set; }
+        public iGPressedMouseMoveMode PressedMouseMoveMode { get; set; }
+        public bool ReadOnly { get; set; }
+        public bool RowMode { get; set; }
+        public bool RowModeHasCurCell { get; set; }
+        public iGRowResizeMode RowResizeMode { get; set; }
+        public iGRowSelectionInCellModeTypes RowSelectionInCellMode { get; set; }
+        public int RowTextEndColFar { get; set; }
+        public int RowTextStartColNear { get; set; }
+        bool fRowTextVisible;
+        public bool RowTextVisible { get => fRowTextVisible; set { fRowTextVisible = value; Changed(); } }
+        public bool ScrollGroupRows { get; set; }
+        public Color SelCellsBackColor { get; set; } = SystemColors.Highlight;
+        public Color SelCellsBackColorNoFocus { get; set; } = SystemColors.Control;
+        public Color SelCellsForeColor { get; set; } = SystemColors.HighlightText;
+        public Color SelCellsForeColorNoFocus { get; set; } = SystemColors.ControlText;
+        public Color SelRowsBackColor { get; set; } = SystemColors.Highlight;
+        public Color SelRowsBackColorNoFocus { get; set; } = SystemColors.Control;
+        public Color SelRowsForeColor { get; set; } = SystemColors.HighlightText;
+        public Color SelRowsForeColorNoFocus { get; set; } = SystemColors.ControlText;
+        public iGSelectionMode SelectionMode { get; set; } = iGSelectionMode.One;
+        public bool ShowControlsInAllCells { get; set; }
+        public bool SilentValidation { get; set; }
+        public bool SingleClickEdit { get; set; }
+        public bool SortByLevels { get; set; }
+        public bool StaySorted { get; set; }
+        public iGCol TreeCol { get; set; }
+        public bool UseXPStyles { get; set; } = true;
+
+        public bool Redraw
+        {
+            get => fUpdateCount == 0;
+            set { if (value) EndUpdate(); else BeginUpdate(); }
+        }
+
+        public void BeginUpdate() => fUpdateCount++;
+        public void EndUpdate() { if (fUpdateCount > 0) fUpdateCount--; Changed(); }
+        void ISupportInitialize.BeginInit() => BeginUpdate();
+        void ISupportInitialize.EndInit() => EndUpdate();
+
+        // Any change of what is shown: drops the layout cache and repaints unless updates are suspended.
+        internal void Changed()
+        {
+            fShownRows = null;
+            if (fUpdateCount == 0 && IsHandleCreated) Invalidate();
+        }
+
+        public void About() =>
+            MessageBox.Show(this, "EvteRio.Windows.iGridLib: a plain stand-in grid control.", "About", MessageBoxButtons.OK, MessageBoxIcon.Information);
+
+        // Current cell, current row and selection
+
+        public iGCell CurCell => fCurCell;
+        public iGRow CurRow => fCurRow;
+
+        public void SetCurCell(int rowIndex, int colIndex) =>
+            SetCurrent(Rows[rowIndex], colIndex < 0 ? null : Rows[rowIndex].fCells[colIndex]);
+
+        public void SetCurCell(string rowKey, string colKey)
+        {
+            var row = Rows.Find(rowKey) ?? throw new ArgumentException("No row has the key \"" + rowKey + "\".");
+            SetCurrent(row, row.fCells[Cols[colKey].fIndex]);
+        }
+
+        public void SetCurRow(int rowIndex)
+        {
+            var row = Rows[rowIndex];
+            var col = RowModeHasCurCell ? fCurCell?.fCol ?? DisplayedCols().FirstOrDefault() : null;
+            SetCurrent(row, col == null ? null : row.fCells[col.fIndex]);
+        }
+
+        internal void SetCurCell(iGCell cell) => SetCurrent(cell?.fRow, cell);
+
+        int fSelSuppress;
+        bool fSelDirty;
+
+        internal void SetCurrent(iGRow row, iGCell cell)
+        {
+            var oldCell = fCurCell;
+            var oldRow = fCurRow;
+            fCurCell = cell;
+            fCurRow = row;
+            fSelSuppress++;
+            foreach (var r in Rows.fList)
+            {
+                r.Selected = false;
+                foreach (var c in r.fCells) c.Selected = false;
+            }
+            if (row != null && SelectionMode != iGSelectionMode.None)
+            {
+                if (RowMode) row.Selected = true;
+                else if (cell != null) cell.Selected = true;
+            }
+            fSelSuppress--;
+            if (oldCell != cell) OnCurCellChanged(EventArgs.Empty);
+            if (oldRow != row) OnCurRowChanged(EventArgs.Empty);
+            if (fSelDirty) { fSelDirty = false; OnSelectionChanged(EventArgs.Empty); }
+            Changed();
+        }
+
+        internal void SelectionChangedBy()
+        {
+            if (fSelSuppress > 0) fSelDirty = true;
+            else OnSelectionChanged(EventArgs.Empty);
+            Changed();
+        }
+
+        public ReadOnlyCollection<iGRow> SelectedRows => Rows.fList.Where(r => r.Selected).ToList().AsReadOnly();
+        public ReadOnlyCollection<iGCell> SelectedCells => Rows.fList.SelectMany(r => r.fCells).Where(c => c.Selected).ToList().AsReadOnly();
+
+        internal void SetExpanded(iGRow row, bool value)
+        {
+            if (row.Expanded == value) return;
+            OnBeforeRowStateChanged(new iGBeforeRowStateChangedEventArgs());
+            row.SetExpandedCore(value);
+            Changed();
+            OnAfterRowStateChanged(new iGAfterRowStateChangedEventArgs(row.Index, value));
+        }
+
+        // In-cell editing (the editors come with the input handling).
+        public bool RequestEditCurCell(char keyChar) => false;
+        public bool CommitEditCurCell() => true;
+        public void CancelEditCurCell() { }
+
+        // Layout: rows shown (visible, parents expanded) and columns shown (visible, in display order)
+
+        internal List<iGRow> DisplayedRows()
+        {
+            if (fShownRows != null) return fShownRows;
+            fShownRows = new List<iGRow>();
+            fRowY = new Dictionary<iGRow, int>();
+            int collapsedLevel = int.MaxValue, y = 0;
+            foreach (var r in Rows.fList)
+            {
+                if (r.Level > collapsedLevel) continue;
+                collapsedLevel = int.MaxValue;
+                if (!r.Visible || !r.Expanded) collapsedLevel = r.Level;
+                if (!r.Visible) continue;
+                fShownRows.Add(r);
+                fRowY[r] = y;
+                y += r.Height;
+            }
+            return fShownRows;
+        }
+
+        internal List<iGCol> DisplayedCols() => Cols.fOrder.Where(c => c.Visible).ToList();
+
+        internal int BorderSize => BorderStyle == iGBorderStyle.Fixed3D ? 2 : BorderWidth;
+        internal int GroupBoxHeight => GroupBox.Visible ? Font.Height + 12 : 0;
+        internal int HeaderTop => BorderSize + GroupBoxHeight;
+        int ContentHeight => DisplayedRows().Sum(r => r.Height);
+        int ContentWidth => DisplayedCols().Sum(c => c.Width);
+        internal bool VScrollShown => VScrollBar.Visibility == iGScrollBarVisibility.Always || ContentHeight > AreaSize(false).Height;
+        internal bool HScrollShown => HScrollBar.Visibility == iGScrollBarVisibility.Always || ContentWidth > AreaSize(false).Width;
+
+        Size AreaSize(bool lessScrollBars)
+        {
+            int w = ClientSize.Width - 2 * BorderSize - (RowHeader.Visible ? RowHeader.fWidth : 0);
+            int h = ClientSize.Height - HeaderTop - BorderSize - (Header.Visible ? Header.Height : 0);
+            if (lessScrollBars)
+            {
+                if (VScrollShown) w -= SystemInformation.VerticalScrollBarWidth;
+                if (HScrollShown) h -= SystemInformation.HorizontalScrollBarHeight;
+            }
+            return new Size(Math.Max(0, w), Math.Max(0, h));
+        }
+
+        public Rectangle CellsAreaBounds => new Rectangle(
+            new Point(BorderSize + (RowHeader.Visible ? RowHeader.fWidth : 0), HeaderTop + (Header.Visible ? Header.Height : 0)),
+            AreaSize(true));
+
+        internal int ScrollMax(bool vertical)
+        {
+            var a = AreaSize(true);
+            return Math.Max(0, vertical ? ContentHeight - a.Height : ContentWidth - a.Width);
+        }
+
+        // Client x of a column's left edge; columns in the frozen area don't scroll.
+        internal int ColLeft(iGCol col)
+        {
+            int x = CellsAreaBounds.Left;
+            foreach (var c in Cols.fOrder)
+            {
+                if (c == col) break;
+                if (c.Visible) x += c.Width;
+            }
+            return col.Order < FrozenArea.ColCount ? x : x - HScrollBar.fValue;
+        }
+
+        // Client y of a row's top edge (int.MinValue when the row isn't shown); frozen rows don't scroll.
+        internal int RowTop(iGRow row)
+        {
+            DisplayedRows();
+            if (!fRowY.TryGetValue(row, out int y)) return int.MinValue;
+            y += CellsAreaBounds.Top;
+            return row.Index < FrozenArea.RowCount ? y : y - VScrollBar.fValue;
+        }
+
+        internal Rectangle GetCellBounds(iGCell cell)
+        {
+            var row = cell.fRow;
+            int y = RowTop(row);
+            if (y == int.MinValue) return Rectangle.Empty;
+            var area = CellsAreaBounds;
+            bool textOnly = row.Type != iGRowType.Normal;
+            if (cell.IsRowText)
+            {
+                int top = textOnly ? 0 : row.NormalCellHeight;
+                return new Rectangle(area.Left - HScrollBar.fValue, y + top, Math.Max(ContentWidth, area.Width), row.Height - top);
+            }
+            if (textOnly || !cell.fCol.Visible) return Rectangle.Empty;
+            return new Rectangle(ColLeft(cell.fCol), y, cell.fCol.Width, RowTextVisible ? row.NormalCellHeight : row.Height);
+        }
+
+        internal Rectangle GetHeaderBounds(iGColHdr hdr)
+        {
+            var col = hdr.fCol;
+            if (!Header.Visible || !col.Visible || col.fIndex < 0) return Rectangle.Empty;
+            var heights = Header.Rows.fHeights;
+            int r = hdr.RowIndex, bottom = HeaderTop + heights.Sum();
+            for (int i = 0; i < r; i++) bottom -= heights[i];
+            int h = 0, w = 0;
+            for (int i = r; i < r + hdr.SpanRows && i < heights.Count; i++) h += heights[i];
+            int order = col.Order;
+            for (int i = order; i < order + hdr.SpanCols && i < Cols.Count; i++) w += Cols.fOrder[i].Visible ? Cols.fOrder[i].Width : 0;
+            return new Rectangle(ColLeft(col), bottom - h, w, h);
+        }
+
+        internal void EnsureVisible(iGRow row, iGCol col)
+        {
+            var area = AreaSize(true);
+            int y = RowTop(row);
+            if (y != int.MinValue && row.Index >= FrozenArea.RowCount)
+            {
+                int cy = fRowY[row];
+                if (cy < VScrollBar.fValue) VScrollBar.Value = cy;
+                else if (cy + row.Height > VScrollBar.fValue + area.Height) VScrollBar.Value = cy + row.Height - area.Height;
+            }
+            if (col != null && col.Visible && col.Order >= FrozenArea.ColCount)
+            {
+                int cx = ColLeft(col) + HScrollBar.fValue - CellsAreaBounds.Left;
+                if (cx < HScrollBar.fValue) HScrollBar.Value = cx;
+                else if (cx + col.Width > HScrollBar.fValue + area.Width) HScrollBar.Value = cx + col.Width - area.Width;
+            }
+        }
+
+        // Measuring for auto width and height
+
+        internal Font CellFont(iGCell cell) => cell.Eff("Font", Font);
+        internal ImageList CellImageList(iGCell cell) => cell.Eff("ImageList", ImageList);
+
+        internal bool WordWrap(iGCell cell) =>
+            (cell.Eff("Flags", iGCellFlags.NotSet) & iGCellFlags.WordWrap) != 0 ||
+            (cell.Eff("TextFormatFlags", (iGStringFormatFlags)0) & iGStringFormatFlags.WordWrap) != 0;
+
+        int ImageWidth(ImageList list, int index) => list != null && index >= 0 && index < list.Images.Count ? list.ImageSize.Width + 2 : 0;
+
+        internal int CellContentWidth(iGCell cell) =>
+            TextRenderer.MeasureText(cell.Text, CellFont(cell)).Width + ImageWidth(CellImageList(cell), cell.ImageIndex) + 6;
+
+        internal int CellContentHeight(iGCell cell, int width)
+        {
+            var list = CellImageList(cell);
+            int img = list != null && cell.ImageIndex >= 0 ? list.ImageSize.Height : 0;
+            var text = cell.Text.Length == 0 ? " " : cell.Text;
+            var size = WordWrap(cell)
+                ? TextRenderer.MeasureText(text, CellFont(cell), new Size(Math.Max(1, width - 6), 0), TextFormatFlags.WordBreak)
+                : TextRenderer.MeasureText(text, CellFont(cell));
+            return Math.Max(size.Height, img) + 4;
+        }
+
+        internal int PreferredHeight(iGRow row)
+        {
+            int h = 0;
+            if (row.Type == iGRowType.Normal)
+                foreach (var c in DisplayedCols()) h = Math.Max(h, CellContentHeight(row.fCells[c.fIndex], c.Width));
+            if (row.Type == iGRowType.Normal && RowTextVisible) row.NormalCellHeight = h;
+            if (row.Type != iGRowType.Normal || RowTextVisible) h += CellContentHeight(row.fRowTextCell, CellsAreaBounds.Width);
+            return h;
+        }
+
+        internal Font HeaderFont(iGColHdr hdr) => hdr.Eff("Font", Font);
+
+        internal int HeaderTextWidth(iGCol col)
+        {
+            var h = col.fHdrCells[0];
+            return TextRenderer.MeasureText(Convert.ToString(h.Value), HeaderFont(h)).Width + ImageWidth(h.Eff("ImageList", Header.ImageList), h.ImageIndex) + 10;
+        }
+
+        internal int HeaderPreferredHeight() =>
+            Cols.fList.Select(c => TextRenderer.MeasureText(Convert.ToString(c.fHdrCells[0].Value) + " ", HeaderFont(c.fHdrCells[0])).Height)
+                .DefaultIfEmpty(Font.Height).Max() + 6;
+
+        // The row height that fits the cell fonts (and, with images, the image lists' images).
+        public int GetPreferredRowHeight(bool cellFonts, bool images)
+        {
+            int h = Font.Height;
+            var styles = Cols.fList.Select(c => c.CellStyle).Append(DefaultCol.CellStyle).Where(s => s != null).ToList();
+            if (cellFonts) foreach (var s in styles) if (s.Font != null) h = Math.Max(h, s.Font.Height);
+            if (images)
+                foreach (var list in styles.Select(s => s.ImageList).Append(ImageList))
+                    if (list != null) h = Math.Max(h, list.ImageSize.Height);
+            return h + 4;
+        }
+    }
+}
