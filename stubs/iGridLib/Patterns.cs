@@ -4,7 +4,7 @@ namespace EvteRio.Windows.iGridLib
     public class iGColPattern
     {
         public string Key { get; set; }
-        public object Text { get; set; }
+        public string Text { get; set; }
         public int Width { get; set; } = 60;
         public int MinWidth { get; set; }
         public int MaxWidth { get; set; }

@@ -32,7 +32,7 @@ namespace EvteRio.Windows.iGridLib
         public int Index => fIndex;
         public int Order { get => fGrid.Cols.fOrder.IndexOf(this); set => fGrid.Cols.Move(this, value); }
         public string Key { get; set; }
-        public object Text { get => fHdrCells[0].Value; set => fHdrCells[0].Value = value; }
+        public string Text { get => Convert.ToString(fHdrCells[0].Value); set => fHdrCells[0].Value = value; }
         public int ImageIndex { get => fHdrCells[0].ImageIndex; set => fHdrCells[0].ImageIndex = value; }
         public int MinWidth { get; set; }
         public int MaxWidth { get; set; }
