@@ -17,11 +17,11 @@ Public Class FormDropDownCalendar
     Private Sub FormCalendarDropDown_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         fGrid.Cols.Add("Company", "Company")
         With fGrid.Cols.Add("Last contact", "Last Contact")
-            .CellStyle.Type = EvteRio.Windows.iGridLib.iGCellType.DropDownList
+            .CellStyle.Type = EvteRio.Windows.iGridLib.iGCellType.Combo
             ' One calendar instance serves every cell in the column.
             .CellStyle.DropDownControl = New DropDownCalendar
             .CellStyle.FormatString = "{0:d}"
-            .CellStyle.TypeFlags = EvteRio.Windows.iGridLib.iGCellTypeFlags.ComboItemByValue
+            .CellStyle.TypeFlags = EvteRio.Windows.iGridLib.iGCellTypeFlags.ComboPreferValue
             'Note: without setting TypeFlags here,
             'we can put in the item value, the string value or integer index into SelValue/Item property
         End With
@@ -69,7 +69,7 @@ Public Class FormDropDownCalendar
             Return item
         End Function
 
-        Public Function GetDropDownControl(ByVal grid As EvteRio.Windows.iGridLib.iGrid, ByVal font As System.Drawing.Font) As System.Windows.Forms.Control Implements EvteRio.Windows.iGridLib.IiGDropDownControl.GetDropDownControl
+        Public Function GetDropDownControl(ByVal grid As EvteRio.Windows.iGridLib.iGrid, ByVal font As System.Drawing.Font, ByVal interfaceType As Type) As System.Windows.Forms.Control Implements EvteRio.Windows.iGridLib.IiGDropDownControl.GetDropDownControl
             ' The DateSelected and KeyDown handlers use fGrid, so they rely on this call having
             ' stored the grid first.
             fGrid = grid
@@ -79,6 +79,14 @@ Public Class FormDropDownCalendar
 
             Return Calendar
         End Function
+
+        Public Sub OnShow() Implements EvteRio.Windows.iGridLib.IiGDropDownControl.OnShow
+        End Sub
+
+        Public Sub OnHide() Implements EvteRio.Windows.iGridLib.IiGDropDownControl.OnHide
+        End Sub
+
+        Public ReadOnly Property AutoSubstitution As Boolean = True Implements EvteRio.Windows.iGridLib.IiGDropDownControl.AutoSubstitution
 
         Public Property SelectedItem() As Object Implements EvteRio.Windows.iGridLib.IiGDropDownControl.SelectedItem
             Get

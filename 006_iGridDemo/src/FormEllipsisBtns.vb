@@ -23,15 +23,15 @@ Public Class FormEllipsisBtns
             fGrid.SingleClickEdit = True
             ' This is set before the columns are added so every column below gets an ellipsis
             ' button.
-            fGrid.DefaultCol.CellStyle.TypeFlags = EvteRio.Windows.iGridLib.iGCellTypeFlags.EllipsisBtn
+            fGrid.DefaultCol.CellStyle.TypeFlags = EvteRio.Windows.iGridLib.iGCellTypeFlags.HasEllipsisButton
             fGrid.Cols.Add("Text")
-            fGrid.Cols.Add("Check").CellStyle.Type = EvteRio.Windows.iGridLib.iGCellType.Bool
+            fGrid.Cols.Add("Check").CellStyle.Type = EvteRio.Windows.iGridLib.iGCellType.Check
             Dim dd As New EvteRio.Windows.iGridLib.iGDropDownList
             dd.Items.Add(0)
             dd.Items.Add(1)
             dd.Items.Add(2)
             With fGrid.Cols.Add("Combo")
-                .CellStyle.Type = EvteRio.Windows.iGridLib.iGCellType.DropDownList
+                .CellStyle.Type = EvteRio.Windows.iGridLib.iGCellType.Combo
                 .CellStyle.DropDownControl = dd
             End With
 
@@ -56,7 +56,7 @@ Public Class FormEllipsisBtns
         End Try
     End Sub
 
-    Private Sub fGrid_EllipsisBtnClick(ByVal sender As Object, ByVal e As EvteRio.Windows.iGridLib.iGEllipsisBtnClickEventArgs) Handles fGrid.EllipsisBtnClick
+    Private Sub fGrid_EllipsisBtnClick(ByVal sender As Object, ByVal e As EvteRio.Windows.iGridLib.iGEllipsisButtonClickEventArgs) Handles fGrid.EllipsisButtonClick
         'show some message
         fGrid.DrawAsFocused = True
         MessageBox.Show("An ellipsis button is clicked.")
@@ -66,13 +66,13 @@ Public Class FormEllipsisBtns
 
     Private Sub fCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles fCheckBox.CheckedChanged
         If fCheckBox.Checked Then
-            fGrid.EllipsisBtnGlyph = fPictureBox.Image
+            fGrid.EllipsisButtonGlyph = fPictureBox.Image
         Else
-            fGrid.EllipsisBtnGlyph = Nothing
+            fGrid.EllipsisButtonGlyph = Nothing
         End If
     End Sub
 
-    Private Sub fGrid_DrawEllipsisBtnBackground(ByVal sender As Object, ByVal e As EvteRio.Windows.iGridLib.iGDrawEllipsisBtnEventArgs) Handles fGrid.DrawEllipsisBtnBackground
+    Private Sub fGrid_DrawEllipsisBtnBackground(ByVal sender As Object, ByVal e As EvteRio.Windows.iGridLib.iGDrawEllipsisButtonEventArgs) Handles fGrid.DrawEllipsisButtonBackground
         ' This is the second-to-last column, so adding a column after it moves the custom
         ' background to another column.
         If e.ColIndex = fGrid.Cols.Count - 2 Then
@@ -81,7 +81,7 @@ Public Class FormEllipsisBtns
             Dim colorBright As Color
 
             Select Case e.State
-                Case EvteRio.Windows.iGridLib.iGControlState.Pushed
+                Case EvteRio.Windows.iGridLib.iGControlState.Pressed
                     colorDark = SystemColors.ControlDark
                     colorBright = SystemColors.ControlLightLight
                 ' Hot swaps the colors used for Pushed, reversing the gradient direction.
@@ -105,7 +105,7 @@ Public Class FormEllipsisBtns
         End If
     End Sub
 
-    Private Sub fGrid_DrawEllipsisBtnForeground(ByVal sender As Object, ByVal e As EvteRio.Windows.iGridLib.iGDrawEllipsisBtnEventArgs) Handles fGrid.DrawEllipsisBtnForeground
+    Private Sub fGrid_DrawEllipsisBtnForeground(ByVal sender As Object, ByVal e As EvteRio.Windows.iGridLib.iGDrawEllipsisButtonEventArgs) Handles fGrid.DrawEllipsisButtonForeground
         ' Only the last column gets the custom foreground.
         If e.ColIndex = fGrid.Cols.Count - 1 Then
             Dim r As Rectangle = e.Bounds

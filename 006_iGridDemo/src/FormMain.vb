@@ -242,7 +242,7 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub fGrid_VScrollBarCustomButtonClick(ByVal sender As System.Object, ByVal e As EvteRio.Windows.iGridLib.iGScrollBarCustomButtonClickEventArgs) Handles fGrid.VScrollBarCustomButtonClick
-        PlaySound(Sound.CollapseExpand)
+        PlaySound(Sound.ExpandCollapse)
     End Sub
 
     Private Sub fGrid_CellClick(ByVal sender As System.Object, ByVal e As EvteRio.Windows.iGridLib.iGCellClickEventArgs) Handles fGrid.CellClick
@@ -264,7 +264,7 @@ Partial Public Class FormMain
             fGrid.Rows(i).EnsureVisible()
             fGrid.Rows(e.RowIndex).EnsureVisible()
         End If
-        PlaySound(Sound.CollapseExpand)
+        PlaySound(Sound.ExpandCollapse)
     End Sub
 
     Private Sub fGrid_VScrollBarCustomButtonMouseEnter(ByVal sender As System.Object, ByVal e As EvteRio.Windows.iGridLib.iGScrollBarCustomButtonMouseEnterLeaveEventArgs) Handles fGrid.VScrollBarCustomButtonMouseEnter

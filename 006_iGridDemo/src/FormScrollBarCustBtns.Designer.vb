@@ -202,7 +202,7 @@ Partial Public Class FormScrollBarCustBtns
         Me.fGrid.DefaultRow.Height = 50
         Me.fGrid.Dock = System.Windows.Forms.DockStyle.Fill
         Me.fGrid.Header.Height = 21
-        Me.fGrid.HScrollBar.CustomButtons.AddRange(New EvteRio.Windows.iGridLib.iGScrollBarCustBtn() {New EvteRio.Windows.iGridLib.iGScrollBarCustBtn(EvteRio.Windows.iGridLib.iGScrollBarCustBtnAlign.Near, EvteRio.Windows.iGridLib.iGActions.GoFirstCol, -1, "Go First Column", True, Nothing), New EvteRio.Windows.iGridLib.iGScrollBarCustBtn(EvteRio.Windows.iGridLib.iGScrollBarCustBtnAlign.Far, EvteRio.Windows.iGridLib.iGActions.GoLastCol, -1, "Go Last Column", True, Nothing)})
+        Me.fGrid.HScrollBar.CustomButtons.AddRange(New EvteRio.Windows.iGridLib.iGScrollBarCustomButton() {New EvteRio.Windows.iGridLib.iGScrollBarCustomButton(EvteRio.Windows.iGridLib.iGScrollBarCustomButtonAlign.Near, EvteRio.Windows.iGridLib.iGActions.FirstColumn, -1, "Go First Column", True, Nothing), New EvteRio.Windows.iGridLib.iGScrollBarCustomButton(EvteRio.Windows.iGridLib.iGScrollBarCustomButtonAlign.Far, EvteRio.Windows.iGridLib.iGActions.LastColumn, -1, "Go Last Column", True, Nothing)})
         Me.fGrid.Location = New System.Drawing.Point(0, 0)
         Me.fGrid.Name = "fGrid"
         Me.fGrid.ReadOnly = True
@@ -252,7 +252,7 @@ Partial Public Class FormScrollBarCustBtns
         Me.fGrid.ScrollBarSettings.ImageList = Me.fImageList
         Me.fGrid.Size = New System.Drawing.Size(274, 254)
         Me.fGrid.TabIndex = 0
-        Me.fGrid.VScrollBar.CustomButtons.AddRange(New EvteRio.Windows.iGridLib.iGScrollBarCustBtn() {New EvteRio.Windows.iGridLib.iGScrollBarCustBtn(EvteRio.Windows.iGridLib.iGScrollBarCustBtnAlign.Near, EvteRio.Windows.iGridLib.iGActions.GoFirstRow, -1, "Go First Row", True, Nothing), New EvteRio.Windows.iGridLib.iGScrollBarCustBtn(EvteRio.Windows.iGridLib.iGScrollBarCustBtnAlign.Far, EvteRio.Windows.iGridLib.iGActions.GoLastRow, -1, "Go Last Row", True, Nothing), New EvteRio.Windows.iGridLib.iGScrollBarCustBtn(EvteRio.Windows.iGridLib.iGScrollBarCustBtnAlign.Far, EvteRio.Windows.iGridLib.iGActions.None, 0, "About", True, Nothing)})
+        Me.fGrid.VScrollBar.CustomButtons.AddRange(New EvteRio.Windows.iGridLib.iGScrollBarCustomButton() {New EvteRio.Windows.iGridLib.iGScrollBarCustomButton(EvteRio.Windows.iGridLib.iGScrollBarCustomButtonAlign.Near, EvteRio.Windows.iGridLib.iGActions.FirstRow, -1, "Go First Row", True, Nothing), New EvteRio.Windows.iGridLib.iGScrollBarCustomButton(EvteRio.Windows.iGridLib.iGScrollBarCustomButtonAlign.Far, EvteRio.Windows.iGridLib.iGActions.LastRow, -1, "Go Last Row", True, Nothing), New EvteRio.Windows.iGridLib.iGScrollBarCustomButton(EvteRio.Windows.iGridLib.iGScrollBarCustomButtonAlign.Far, EvteRio.Windows.iGridLib.iGActions.About, 0, "About", True, Nothing)})
         Me.fGrid.VScrollBar.Visibility = EvteRio.Windows.iGridLib.iGScrollBarVisibility.Always
         '
         'FormScrollBarCustBtns
