@@ -48,7 +48,7 @@ Partial Class FormOutlookView
         '
         'fCellStyleReceived
         '
-        Me.fCellStyleReceived.FormatString = "{0:ddd g}"
+        Me.fCellStyleReceived.FormatString = "{0:ddd} {0:g}"
         '
         'fCellStyleSize
         '

@@ -122,8 +122,8 @@ Public Class FormOutlookView
     ''' </summary>
     Private Sub fGrid_AfterAutoGroupRowCreated(ByVal sender As Object, ByVal e As iGAfterAutoGroupRowCreatedEventArgs) Handles fGrid.AfterAutoGroupRowCreated
         Dim category As String = fGrid.Cells(e.GroupedRowIndex, e.GroupedColIndex).Value.ToString()
-        fGrid.RowTextCol.Cells(e.AutoGroupRowIndex).Value = fGrid.Cols(e.GroupedColIndex).Text & ": " & _
-            System.Text.RegularExpressions.Regex.Replace(category, "\B([A-Z])", " $1")
+        fGrid.RowTextCol.Cells(e.AutoGroupRowIndex).Value = String.Format("{0}: {1}", fGrid.Cols(e.GroupedColIndex).Text, _
+            System.Text.RegularExpressions.Regex.Replace(category, "\B([A-Z])", " $1"))
     End Sub
 
     Private Sub fGrid_CellDynamicFormatting(ByVal sender As Object, ByVal e As iGCellDynamicFormattingEventArgs) Handles fGrid.CellDynamicFormatting
