@@ -208,9 +208,6 @@ namespace EvteRio.Windows.iGridLib
         }
 
         // In-cell editing (the editors come with the input handling).
-        public bool RequestEditCurCell(char keyChar) => false;
-        public bool CommitEditCurCell() => true;
-        public void CancelEditCurCell() { }
 
         // Layout: rows shown (visible, parents expanded) and columns shown (visible, in display order)
 
