@@ -209,7 +209,8 @@ namespace EvteRio.Windows.iGridLib
 
         // In-cell editing (the editors come with the input handling).
 
-        // Layout: rows shown (visible, parents expanded) and columns shown (visible, in display order)
+        // Layout: rows shown (visible, parents expanded) and columns shown (visible, in display order).
+        // Positions are logical (left to right); Phys mirrors them for RightToLeft.
 
         internal List<iGRow> DisplayedRows()
         {
@@ -232,40 +233,41 @@ namespace EvteRio.Windows.iGridLib
 
         internal List<iGCol> DisplayedCols() => Cols.fOrder.Where(c => c.Visible).ToList();
 
-        internal int BorderSize => BorderStyle == iGBorderStyle.Fixed3D ? 2 : BorderWidth;
-        internal int GroupBoxHeight => GroupBox.Visible ? Font.Height + 12 : 0;
-        internal int HeaderTop => BorderSize + GroupBoxHeight;
-        int ContentHeight => DisplayedRows().Sum(r => r.Height);
-        int ContentWidth => DisplayedCols().Sum(c => c.Width);
-        internal bool VScrollShown => VScrollBar.Visibility == iGScrollBarVisibility.Always || ContentHeight > AreaSize(false).Height;
-        internal bool HScrollShown => HScrollBar.Visibility == iGScrollBarVisibility.Always || ContentWidth > AreaSize(false).Width;
+        internal bool RTL => RightToLeft == RightToLeft.Yes;
+        internal Rectangle Phys(Rectangle r) => RTL ? new Rectangle(ClientSize.Width - r.Right, r.Y, r.Width, r.Height) : r;
+        internal Point Phys(Point p) => RTL ? new Point(ClientSize.Width - 1 - p.X, p.Y) : p;
 
-        Size AreaSize(bool lessScrollBars)
+        internal int BorderSize => BorderStyle == iGBorderStyle.Fixed3D ? 2 : BorderWidth;
+        internal int GroupBoxHeight => GroupBox.Visible ? Font.Height + 14 : 0;
+        internal int HeaderTop => BorderSize + GroupBoxHeight;
+        internal int RowHdrWidth => RowHeader.Visible ? RowHeader.fWidth : 0;
+        int ContentHeight => DisplayedRows().Sum(r => r.Height);
+        internal int ContentWidth => DisplayedCols().Sum(c => c.Width);
+        internal bool VScrollShown => VScrollBar.Visibility == iGScrollBarVisibility.Always || ContentHeight > AreaSize(false, HScrollBar.Visibility == iGScrollBarVisibility.Always || ContentWidth > AreaSize(false, false).Width).Height;
+        internal bool HScrollShown => HScrollBar.Visibility == iGScrollBarVisibility.Always || ContentWidth > AreaSize(VScrollShown, false).Width;
+
+        Size AreaSize(bool lessV, bool lessH)
         {
-            int w = ClientSize.Width - 2 * BorderSize - (RowHeader.Visible ? RowHeader.fWidth : 0);
-            int h = ClientSize.Height - HeaderTop - BorderSize - (Header.Visible ? Header.Height : 0);
-            if (lessScrollBars)
-            {
-                if (VScrollShown) w -= SystemInformation.VerticalScrollBarWidth;
-                if (HScrollShown) h -= SystemInformation.HorizontalScrollBarHeight;
-            }
+            int w = ClientSize.Width - 2 * BorderSize - RowHdrWidth - (lessV ? SystemInformation.VerticalScrollBarWidth : 0);
+            int h = ClientSize.Height - HeaderTop - BorderSize - (Header.Visible ? Header.Height : 0) - (lessH ? SystemInformation.HorizontalScrollBarHeight : 0);
             return new Size(Math.Max(0, w), Math.Max(0, h));
         }
 
-        public Rectangle CellsAreaBounds => new Rectangle(
-            new Point(BorderSize + (RowHeader.Visible ? RowHeader.fWidth : 0), HeaderTop + (Header.Visible ? Header.Height : 0)),
-            AreaSize(true));
+        internal Rectangle CellsArea =>
+            new Rectangle(new Point(BorderSize + RowHdrWidth, HeaderTop + (Header.Visible ? Header.Height : 0)), AreaSize(VScrollShown, HScrollShown));
+
+        public Rectangle CellsAreaBounds => Phys(CellsArea);
 
         internal int ScrollMax(bool vertical)
         {
-            var a = AreaSize(true);
+            var a = CellsArea;
             return Math.Max(0, vertical ? ContentHeight - a.Height : ContentWidth - a.Width);
         }
 
         // Client x of a column's left edge; columns in the frozen area don't scroll.
         internal int ColLeft(iGCol col)
         {
-            int x = CellsAreaBounds.Left;
+            int x = CellsArea.Left;
             foreach (var c in Cols.fOrder)
             {
                 if (c == col) break;
@@ -279,27 +281,38 @@ namespace EvteRio.Windows.iGridLib
         {
             DisplayedRows();
             if (!fRowY.TryGetValue(row, out int y)) return int.MinValue;
-            y += CellsAreaBounds.Top;
+            y += CellsArea.Top;
             return row.Index < FrozenArea.RowCount ? y : y - VScrollBar.fValue;
         }
 
-        internal Rectangle GetCellBounds(iGCell cell)
+        internal Rectangle GetCellBounds(iGCell cell) => Phys(CellRect(cell));
+
+        internal Rectangle CellRect(iGCell cell)
         {
             var row = cell.fRow;
             int y = RowTop(row);
             if (y == int.MinValue) return Rectangle.Empty;
-            var area = CellsAreaBounds;
+            var area = CellsArea;
             bool textOnly = row.Type != iGRowType.Normal;
             if (cell.IsRowText)
             {
                 int top = textOnly ? 0 : row.NormalCellHeight;
-                return new Rectangle(area.Left - HScrollBar.fValue, y + top, Math.Max(ContentWidth, area.Width), row.Height - top);
+                if (textOnly) return ScrollGroupRows
+                    ? new Rectangle(area.Left - HScrollBar.fValue, y, Math.Max(ContentWidth, area.Width), row.Height)
+                    : new Rectangle(area.Left, y, area.Width, row.Height);
+                var cols = DisplayedCols();
+                if (!RowTextVisible || RowTextStartColNear >= cols.Count) return Rectangle.Empty;
+                var last = cols[Math.Max(RowTextStartColNear, cols.Count - 1 - RowTextEndColFar)];
+                int x = ColLeft(cols[RowTextStartColNear]);
+                return new Rectangle(x, y + top, ColLeft(last) + last.Width - x, row.Height - top);
             }
             if (textOnly || !cell.fCol.Visible) return Rectangle.Empty;
             return new Rectangle(ColLeft(cell.fCol), y, cell.fCol.Width, RowTextVisible ? row.NormalCellHeight : row.Height);
         }
 
-        internal Rectangle GetHeaderBounds(iGColHdr hdr)
+        internal Rectangle GetHeaderBounds(iGColHdr hdr) => Phys(HeaderRect(hdr));
+
+        internal Rectangle HeaderRect(iGColHdr hdr)
         {
             var col = hdr.fCol;
             if (!Header.Visible || !col.Visible || col.fIndex < 0) return Rectangle.Empty;
@@ -315,21 +328,24 @@ namespace EvteRio.Windows.iGridLib
 
         internal void EnsureVisible(iGRow row, iGCol col)
         {
-            var area = AreaSize(true);
+            var area = CellsArea;
             int y = RowTop(row);
             if (y != int.MinValue && row.Index >= FrozenArea.RowCount)
             {
-                int cy = fRowY[row];
+                int cy = fRowY[row] - FrozenHeight();
                 if (cy < VScrollBar.fValue) VScrollBar.Value = cy;
-                else if (cy + row.Height > VScrollBar.fValue + area.Height) VScrollBar.Value = cy + row.Height - area.Height;
+                else if (cy + row.Height > VScrollBar.fValue + area.Height - FrozenHeight()) VScrollBar.Value = cy + row.Height - area.Height + FrozenHeight();
             }
             if (col != null && col.Visible && col.Order >= FrozenArea.ColCount)
             {
-                int cx = ColLeft(col) + HScrollBar.fValue - CellsAreaBounds.Left;
+                int frozen = DisplayedCols().Where(c => c.Order < FrozenArea.ColCount).Sum(c => c.Width);
+                int cx = ColLeft(col) + HScrollBar.fValue - area.Left - frozen;
                 if (cx < HScrollBar.fValue) HScrollBar.Value = cx;
-                else if (cx + col.Width > HScrollBar.fValue + area.Width) HScrollBar.Value = cx + col.Width - area.Width;
+                else if (cx + col.Width > HScrollBar.fValue + area.Width - frozen) HScrollBar.Value = cx + col.Width - area.Width + frozen;
             }
         }
+
+        internal int FrozenHeight() => DisplayedRows().Where(r => r.Index < FrozenArea.RowCount).Sum(r => r.Height);
 
         // Measuring for auto width and height
 
@@ -362,7 +378,7 @@ namespace EvteRio.Windows.iGridLib
             if (row.Type == iGRowType.Normal)
                 foreach (var c in DisplayedCols()) h = Math.Max(h, CellContentHeight(row.fCells[c.fIndex], c.Width));
             if (row.Type == iGRowType.Normal && RowTextVisible) row.NormalCellHeight = h;
-            if (row.Type != iGRowType.Normal || RowTextVisible) h += CellContentHeight(row.fRowTextCell, CellsAreaBounds.Width);
+            if (row.Type != iGRowType.Normal || RowTextVisible) h += CellContentHeight(row.fRowTextCell, CellsArea.Width);
             return h;
         }
 
