@@ -64,7 +64,11 @@ namespace EvteRio.Windows.iGridLib.Printing {
             return (area.IsEmpty ? new RectangleF(Point.Empty, Paper()) : area).Contains(MarginBounds());
         }
 
-        public void Print() => Document.Print();
+        public void Print() {
+            // Mono's preview control leaves its preview controller on the document.
+            if (Document.PrintController.IsPreview) Document.PrintController = new StandardPrintController();
+            Document.Print();
+        }
 
         public void PrintPreview() {
             using (var dialog = new PrintPreviewDialog { Document = Document })
