@@ -30,7 +30,7 @@ namespace EvteRio.Windows.iGridLib
     public enum iGPressedMouseMoveMode { None = 1 }
     public enum iGRowHdrGlyph { Pencil, AngleUp, NewRow }
     public enum iGRowResizeMode { None, RowHeader, RowHeaderAndAllCols }
-    public enum iGRowSelectionInCellModeTypes { }
+    public enum iGRowSelectionInCellModeTypes { None, SingleRow, MultipleRows }
     public enum iGRowType { Normal = 0, AutoGroupRow = 1, ManualGroupRow = 2, Group = 2 }
     public enum iGScrollBarCustomButtonAlign { Near = 0, Top = 0, Far = 1, Bottom = 1, BottomRight = 1 }
     public enum iGScrollBarPart { }

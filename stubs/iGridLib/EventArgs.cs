@@ -19,7 +19,7 @@ namespace EvteRio.Windows.iGridLib
     public delegate void iGCancelEditEventHandler(object sender, iGCancelEditEventArgs e);
     public class iGCellClickEventArgs : EventArgs { internal iGCellClickEventArgs(int rowIndex, int colIndex) { RowIndex = rowIndex; ColIndex = colIndex; } public int RowIndex { get; internal set; } public int ColIndex { get; internal set; } }
     public delegate void iGCellClickEventHandler(object sender, iGCellClickEventArgs e);
-    public class iGCellDoubleClickEventArgs : EventArgs { internal iGCellDoubleClickEventArgs() { } }
+    public class iGCellDoubleClickEventArgs : EventArgs { internal iGCellDoubleClickEventArgs(int rowIndex, int colIndex) { RowIndex = rowIndex; ColIndex = colIndex; } public int RowIndex { get; internal set; } public int ColIndex { get; internal set; } }
     public delegate void iGCellDoubleClickEventHandler(object sender, iGCellDoubleClickEventArgs e);
     public class iGCellDynamicFormattingEventArgs : EventArgs { internal iGCellDynamicFormattingEventArgs(int rowIndex, int colIndex, Color backColor, Font font) { RowIndex = rowIndex; ColIndex = colIndex; BackColor = backColor; Font = font; } public int RowIndex { get; internal set; } public int ColIndex { get; internal set; } public Color BackColor { get; set; } public Font Font { get; set; } }
     public delegate void iGCellDynamicFormattingEventHandler(object sender, iGCellDynamicFormattingEventArgs e);
@@ -27,23 +27,23 @@ namespace EvteRio.Windows.iGridLib
     public delegate void iGCellMouseDownEventHandler(object sender, iGCellMouseDownEventArgs e);
     public class iGCellMouseEnterLeaveEventArgs : EventArgs { internal iGCellMouseEnterLeaveEventArgs(int rowIndex, int colIndex, Rectangle bounds) { RowIndex = rowIndex; ColIndex = colIndex; Bounds = bounds; } public int RowIndex { get; internal set; } public int ColIndex { get; internal set; } public Rectangle Bounds { get; internal set; } }
     public delegate void iGCellMouseEnterLeaveEventHandler(object sender, iGCellMouseEnterLeaveEventArgs e);
-    public class iGCellMouseMoveEventArgs : EventArgs { internal iGCellMouseMoveEventArgs() { } }
+    public class iGCellMouseMoveEventArgs : EventArgs { internal iGCellMouseMoveEventArgs(int rowIndex, int colIndex, Point mousePos) { RowIndex = rowIndex; ColIndex = colIndex; MousePos = mousePos; } public int RowIndex { get; internal set; } public int ColIndex { get; internal set; } public Point MousePos { get; internal set; } }
     public delegate void iGCellMouseMoveEventHandler(object sender, iGCellMouseMoveEventArgs e);
     public class iGCellMouseUpEventArgs : EventArgs { internal iGCellMouseUpEventArgs(int rowIndex, int colIndex, Point mousePos, MouseButtons button, Rectangle bounds) { RowIndex = rowIndex; ColIndex = colIndex; MousePos = mousePos; Button = button; Bounds = bounds; } public int RowIndex { get; internal set; } public int ColIndex { get; internal set; } public Point MousePos { get; internal set; } public MouseButtons Button { get; internal set; } public Rectangle Bounds { get; internal set; } }
     public delegate void iGCellMouseUpEventHandler(object sender, iGCellMouseUpEventArgs e);
     public class iGColDividerDoubleClickEventArgs : EventArgs { internal iGColDividerDoubleClickEventArgs() { } }
     public delegate void iGColDividerDoubleClickEventHandler(object sender, iGColDividerDoubleClickEventArgs e);
-    public class iGColHdrClickEventArgs : EventArgs { internal iGColHdrClickEventArgs() { } }
+    public class iGColHdrClickEventArgs : EventArgs { internal iGColHdrClickEventArgs(int colIndex) { ColIndex = colIndex; } public int ColIndex { get; internal set; } }
     public delegate void iGColHdrClickEventHandler(object sender, iGColHdrClickEventArgs e);
-    public class iGColHdrDoubleClickEventArgs : EventArgs { internal iGColHdrDoubleClickEventArgs() { } }
+    public class iGColHdrDoubleClickEventArgs : EventArgs { internal iGColHdrDoubleClickEventArgs(int colIndex) { ColIndex = colIndex; } public int ColIndex { get; internal set; } }
     public delegate void iGColHdrDoubleClickEventHandler(object sender, iGColHdrDoubleClickEventArgs e);
     public class iGColHdrEndDragEventArgs : EventArgs { internal iGColHdrEndDragEventArgs() { } }
     public delegate void iGColHdrEndDragEventHandler(object sender, iGColHdrEndDragEventArgs e);
     public class iGColHdrMouseDownEventArgs : EventArgs { internal iGColHdrMouseDownEventArgs(int colIndex) { ColIndex = colIndex; DoDefault = true; } public int ColIndex { get; internal set; } public bool DoDefault { get; set; } }
     public delegate void iGColHdrMouseDownEventHandler(object sender, iGColHdrMouseDownEventArgs e);
-    public class iGColHdrMouseEnterLeaveEventArgs : EventArgs { internal iGColHdrMouseEnterLeaveEventArgs() { } }
+    public class iGColHdrMouseEnterLeaveEventArgs : EventArgs { internal iGColHdrMouseEnterLeaveEventArgs(int colIndex) { ColIndex = colIndex; } public int ColIndex { get; internal set; } }
     public delegate void iGColHdrMouseEnterLeaveEventHandler(object sender, iGColHdrMouseEnterLeaveEventArgs e);
-    public class iGColHdrMouseMoveEventArgs : EventArgs { internal iGColHdrMouseMoveEventArgs() { } }
+    public class iGColHdrMouseMoveEventArgs : EventArgs { internal iGColHdrMouseMoveEventArgs(int colIndex) { ColIndex = colIndex; } public int ColIndex { get; internal set; } }
     public delegate void iGColHdrMouseMoveEventHandler(object sender, iGColHdrMouseMoveEventArgs e);
     public class iGColHdrMouseUpEventArgs : EventArgs { internal iGColHdrMouseUpEventArgs(Point mousePos, MouseButtons button) { MousePos = mousePos; Button = button; } public Point MousePos { get; internal set; } public MouseButtons Button { get; internal set; } }
     public delegate void iGColHdrMouseUpEventHandler(object sender, iGColHdrMouseUpEventArgs e);
@@ -83,17 +83,17 @@ namespace EvteRio.Windows.iGridLib
     public delegate void iGRequestSearchAsTypeMatchRuleEventHandler(object sender, iGRequestSearchAsTypeMatchRuleEventArgs e);
     public class iGRowDividerDoubleClickEventArgs : EventArgs { internal iGRowDividerDoubleClickEventArgs() { } }
     public delegate void iGRowDividerDoubleClickEventHandler(object sender, iGRowDividerDoubleClickEventArgs e);
-    public class iGRowHdrClickEventArgs : EventArgs { internal iGRowHdrClickEventArgs() { } }
+    public class iGRowHdrClickEventArgs : EventArgs { internal iGRowHdrClickEventArgs(int rowIndex) { RowIndex = rowIndex; } public int RowIndex { get; internal set; } }
     public delegate void iGRowHdrClickEventHandler(object sender, iGRowHdrClickEventArgs e);
-    public class iGRowHdrDoubleClickEventArgs : EventArgs { internal iGRowHdrDoubleClickEventArgs() { } }
+    public class iGRowHdrDoubleClickEventArgs : EventArgs { internal iGRowHdrDoubleClickEventArgs(int rowIndex) { RowIndex = rowIndex; } public int RowIndex { get; internal set; } }
     public delegate void iGRowHdrDoubleClickEventHandler(object sender, iGRowHdrDoubleClickEventArgs e);
     public class iGRowHdrDynamicColorEventArgs : EventArgs { internal iGRowHdrDynamicColorEventArgs(int rowIndex, Color color) { RowIndex = rowIndex; Color = color; } public int RowIndex { get; internal set; } public Color Color { get; set; } }
     public delegate void iGRowHdrDynamicColorEventHandler(object sender, iGRowHdrDynamicColorEventArgs e);
     public class iGRowHdrMouseDownEventArgs : EventArgs { internal iGRowHdrMouseDownEventArgs(int rowIndex) { RowIndex = rowIndex; DoDefault = true; } public int RowIndex { get; internal set; } public bool DoDefault { get; set; } }
     public delegate void iGRowHdrMouseDownEventHandler(object sender, iGRowHdrMouseDownEventArgs e);
-    public class iGRowHdrMouseEnterLeaveEventArgs : EventArgs { internal iGRowHdrMouseEnterLeaveEventArgs() { } }
+    public class iGRowHdrMouseEnterLeaveEventArgs : EventArgs { internal iGRowHdrMouseEnterLeaveEventArgs(int rowIndex) { RowIndex = rowIndex; } public int RowIndex { get; internal set; } }
     public delegate void iGRowHdrMouseEnterLeaveEventHandler(object sender, iGRowHdrMouseEnterLeaveEventArgs e);
-    public class iGRowHdrMouseMoveEventArgs : EventArgs { internal iGRowHdrMouseMoveEventArgs() { } }
+    public class iGRowHdrMouseMoveEventArgs : EventArgs { internal iGRowHdrMouseMoveEventArgs(int rowIndex) { RowIndex = rowIndex; } public int RowIndex { get; internal set; } }
     public delegate void iGRowHdrMouseMoveEventHandler(object sender, iGRowHdrMouseMoveEventArgs e);
     public class iGRowHdrMouseUpEventArgs : EventArgs { internal iGRowHdrMouseUpEventArgs(int rowIndex) { RowIndex = rowIndex; DoDefault = true; } public int RowIndex { get; internal set; } public bool DoDefault { get; set; } }
     public delegate void iGRowHdrMouseUpEventHandler(object sender, iGRowHdrMouseUpEventArgs e);
@@ -103,11 +103,11 @@ namespace EvteRio.Windows.iGridLib
     public delegate void iGScrollBarCustomButtonClickEventHandler(object sender, iGScrollBarCustomButtonClickEventArgs e);
     public class iGScrollBarCustomButtonDrawEventArgs : EventArgs { internal iGScrollBarCustomButtonDrawEventArgs() { } }
     public delegate void iGScrollBarCustomButtonDrawEventHandler(object sender, iGScrollBarCustomButtonDrawEventArgs e);
-    public class iGScrollBarCustomButtonMouseDownUpEventArgs : EventArgs { internal iGScrollBarCustomButtonMouseDownUpEventArgs() { } }
+    public class iGScrollBarCustomButtonMouseDownUpEventArgs : EventArgs { internal iGScrollBarCustomButtonMouseDownUpEventArgs(int index) { Index = index; } public int Index { get; internal set; } }
     public delegate void iGScrollBarCustomButtonMouseDownUpEventHandler(object sender, iGScrollBarCustomButtonMouseDownUpEventArgs e);
     public class iGScrollBarCustomButtonMouseEnterLeaveEventArgs : EventArgs { internal iGScrollBarCustomButtonMouseEnterLeaveEventArgs(int index) { Index = index; } public int Index { get; internal set; } }
     public delegate void iGScrollBarCustomButtonMouseEnterLeaveEventHandler(object sender, iGScrollBarCustomButtonMouseEnterLeaveEventArgs e);
-    public class iGScrollBarCustomButtonMouseMoveEventArgs : EventArgs { internal iGScrollBarCustomButtonMouseMoveEventArgs() { } }
+    public class iGScrollBarCustomButtonMouseMoveEventArgs : EventArgs { internal iGScrollBarCustomButtonMouseMoveEventArgs(int index) { Index = index; } public int Index { get; internal set; } }
     public delegate void iGScrollBarCustomButtonMouseMoveEventHandler(object sender, iGScrollBarCustomButtonMouseMoveEventArgs e);
     public class iGScrollEventArgs : EventArgs { internal iGScrollEventArgs() { } }
     public delegate void iGScrollEventHandler(object sender, iGScrollEventArgs e);

@@ -86,7 +86,7 @@ namespace EvteRio.Windows.iGridLib
 
         public iGScrollBarCustomButtonCollection CustomButtons { get; }
         public iGScrollBarVisibility Visibility { get; set; }
-        public bool Locked { get; set; }
+        public bool Locked => fGrid.ScrollMax(fVertical) == 0;
 
         // The scrolled distance in pixels.
         public int Value

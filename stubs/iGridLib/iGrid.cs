@@ -93,8 +93,8 @@ namespace EvteRio.Windows.iGridLib
         public bool ReadOnly { get; set; }
         public bool RowMode { get; set; }
         public bool RowModeHasCurCell { get; set; }
-        public iGRowResizeMode RowResizeMode { get; set; }
-        public iGRowSelectionInCellModeTypes RowSelectionInCellMode { get; set; }
+        public iGRowResizeMode RowResizeMode { get; set; } = iGRowResizeMode.RowHeader;
+        public iGRowSelectionInCellModeTypes RowSelectionInCellMode { get; set; } = iGRowSelectionInCellModeTypes.MultipleRows;
         public int RowTextEndColFar { get; set; }
         public int RowTextStartColNear { get; set; }
         bool fRowTextVisible;
@@ -164,22 +164,24 @@ namespace EvteRio.Windows.iGridLib
         int fSelSuppress;
         bool fSelDirty;
 
-        internal void SetCurrent(iGRow row, iGCell cell)
+        // Without a select action (the user's way, iGrid.Input.cs) the current cell or row alone is selected and shown.
+        internal void SetCurrent(iGRow row, iGCell cell, Action select = null)
         {
             var oldCell = fCurCell;
             var oldRow = fCurRow;
             fCurCell = cell;
             fCurRow = row;
             fSelSuppress++;
-            foreach (var r in Rows.fList)
+            if (select != null) select();
+            else
             {
-                r.Selected = false;
-                foreach (var c in r.fCells) c.Selected = false;
-            }
-            if (row != null && SelectionMode != iGSelectionMode.None)
-            {
-                if (RowMode) row.Selected = true;
-                else if (cell != null) cell.Selected = true;
+                ClearSelection();
+                if (row != null && SelectionMode != iGSelectionMode.None)
+                {
+                    if (RowMode) row.Selected = true;
+                    else if (cell != null) cell.Selected = true;
+                }
+                if (row != null) EnsureVisible(row, cell == null || cell.IsRowText ? null : cell.fCol);
             }
             fSelSuppress--;
             if (oldCell != cell) OnCurCellChanged(EventArgs.Empty);
