@@ -28,7 +28,7 @@ Public Class FontManager
 
       Public Function Format(ByVal fmt As String, ByVal arg As Object, ByVal formatProvider As IFormatProvider) As String Implements ICustomFormatter.Format
          ' In an en-US culture, Arial at 9 points shows as "Arial, 9pt".
-         Return CType(TypeDescriptor.GetConverter(GetType(Font)).ConvertTo(arg, GetType(String)), String)
+         Return TypeDescriptor.GetConverter(GetType(Font)).ConvertToString(arg)
       End Function
    End Class
 
