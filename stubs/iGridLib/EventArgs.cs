@@ -101,7 +101,7 @@ namespace EvteRio.Windows.iGridLib
     public delegate void iGRowHeightEventHandler(object sender, iGRowHeightEventArgs e);
     public class iGScrollBarCustomButtonClickEventArgs : EventArgs { internal iGScrollBarCustomButtonClickEventArgs(int index) { Index = index; } public int Index { get; internal set; } }
     public delegate void iGScrollBarCustomButtonClickEventHandler(object sender, iGScrollBarCustomButtonClickEventArgs e);
-    public class iGScrollBarCustomButtonDrawEventArgs : EventArgs { internal iGScrollBarCustomButtonDrawEventArgs() { } }
+    public class iGScrollBarCustomButtonDrawEventArgs : EventArgs { internal iGScrollBarCustomButtonDrawEventArgs(int index) { Index = index; } public int Index { get; internal set; } }
     public delegate void iGScrollBarCustomButtonDrawEventHandler(object sender, iGScrollBarCustomButtonDrawEventArgs e);
     public class iGScrollBarCustomButtonMouseDownUpEventArgs : EventArgs { internal iGScrollBarCustomButtonMouseDownUpEventArgs(int index) { Index = index; } public int Index { get; internal set; } }
     public delegate void iGScrollBarCustomButtonMouseDownUpEventHandler(object sender, iGScrollBarCustomButtonMouseDownUpEventArgs e);

@@ -59,17 +59,23 @@ namespace EvteRio.Windows.iGridLib
         public bool UseXPStyles { get; set; } = true;
     }
 
+    // Grid lines and their pens: a change repaints the grids (a property grid edits them directly).
     public class iGGridLines
     {
-        public iGGridLinesMode Mode { get; set; } = iGGridLinesMode.Both;
-        public iGGridLinesMode ExtendMode { get; set; }
-        public iGPenStyle Horizontal { get; set; } = new iGPenStyle(SystemColors.Control, 1, DashStyle.Solid);
-        public iGPenStyle HorizontalLastRow { get; set; } = new iGPenStyle(SystemColors.Control, 1, DashStyle.Solid);
-        public iGPenStyle HorizontalExtended { get; set; } = new iGPenStyle(SystemColors.Control, 1, DashStyle.Solid);
-        public iGPenStyle Vertical { get; set; } = new iGPenStyle(SystemColors.Control, 1, DashStyle.Solid);
-        public iGPenStyle VerticalLastCol { get; set; } = new iGPenStyle(SystemColors.Control, 1, DashStyle.Solid);
-        public iGPenStyle VerticalExtended { get; set; } = new iGPenStyle(SystemColors.Control, 1, DashStyle.Solid);
-        public iGPenStyle GroupRows { get; set; } = new iGPenStyle(SystemColors.ControlDark, 1, DashStyle.Solid);
+        iGGridLinesMode fMode = iGGridLinesMode.Both, fExtendMode;
+        iGPenStyle fH = Pen(), fHLast = Pen(), fHExt = Pen(), fV = Pen(), fVLast = Pen(), fVExt = Pen(), fGroup = new iGPenStyle(SystemColors.ControlDark, 1, DashStyle.Solid);
+        static iGPenStyle Pen() => new iGPenStyle(SystemColors.Control, 1, DashStyle.Solid);
+        static T Set<T>(out T f, T v) { f = v; iGrid.StyleChanged(); return v; }
+
+        public iGGridLinesMode Mode { get => fMode; set => Set(out fMode, value); }
+        public iGGridLinesMode ExtendMode { get => fExtendMode; set => Set(out fExtendMode, value); }
+        public iGPenStyle Horizontal { get => fH; set => Set(out fH, value); }
+        public iGPenStyle HorizontalLastRow { get => fHLast; set => Set(out fHLast, value); }
+        public iGPenStyle HorizontalExtended { get => fHExt; set => Set(out fHExt, value); }
+        public iGPenStyle Vertical { get => fV; set => Set(out fV, value); }
+        public iGPenStyle VerticalLastCol { get => fVLast; set => Set(out fVLast, value); }
+        public iGPenStyle VerticalExtended { get => fVExt; set => Set(out fVExt, value); }
+        public iGPenStyle GroupRows { get => fGroup; set => Set(out fGroup, value); }
     }
 
     public class iGScrollBar
@@ -85,7 +91,10 @@ namespace EvteRio.Windows.iGridLib
         }
 
         public iGScrollBarCustomButtonCollection CustomButtons { get; }
-        public iGScrollBarVisibility Visibility { get; set; }
+        iGScrollBarVisibility fVisibility;
+        public iGScrollBarVisibility Visibility { get => fVisibility; set { fVisibility = value; fGrid.Changed(); } }
+
+        // Shown with nothing to scroll.
         public bool Locked => fGrid.ScrollMax(fVertical) == 0;
 
         // The scrolled distance in pixels.

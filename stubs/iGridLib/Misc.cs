@@ -8,10 +8,13 @@ namespace EvteRio.Windows.iGridLib
     [TypeConverter(typeof(ExpandableObjectConverter))]
     public class iGPenStyle
     {
-        public iGPenStyle(Color color, int width, DashStyle dashStyle) { Color = color; Width = width; DashStyle = dashStyle; }
-        public Color Color { get; set; }
-        public int Width { get; set; }
-        public DashStyle DashStyle { get; set; }
+        Color fColor;
+        int fWidth;
+        DashStyle fDashStyle;
+        public iGPenStyle(Color color, int width, DashStyle dashStyle) { fColor = color; fWidth = width; fDashStyle = dashStyle; }
+        public Color Color { get => fColor; set { fColor = value; iGrid.StyleChanged(); } }
+        public int Width { get => fWidth; set { fWidth = value; iGrid.StyleChanged(); } }
+        public DashStyle DashStyle { get => fDashStyle; set { fDashStyle = value; iGrid.StyleChanged(); } }
     }
 
     public struct iGIndent

@@ -12,7 +12,7 @@ namespace EvteRio.Windows.iGridLib
         internal readonly iGrid fGrid;
         internal int fIndex = -1;
         internal readonly List<iGColHdr> fHdrCells = new List<iGColHdr>();
-        int fWidth;
+        internal int fWidth;
 
         internal iGCol(iGrid grid, iGColPattern p)
         {
@@ -64,7 +64,7 @@ namespace EvteRio.Windows.iGridLib
         {
             int w = shrink ? fGrid.HeaderTextWidth(this) : Width;
             for (int i = start; i < start + count && i < fGrid.Rows.Count; i++)
-                w = Math.Max(w, fGrid.CellContentWidth(fGrid.Rows[i].fCells[fIndex]));
+                if (fGrid.Rows[i].Type == iGRowType.Normal) w = Math.Max(w, fGrid.CellContentWidth(fGrid.Rows[i].fCells[fIndex]));
             Width = w;
         }
     }
@@ -92,8 +92,10 @@ namespace EvteRio.Windows.iGridLib
         public int Height { get => fHeight; set { fHeight = Math.Max(0, value); fGrid.Changed(); } }
         public int NormalCellHeight { get => fNormalCellHeight > 0 ? Math.Min(fNormalCellHeight, fHeight) : fHeight; set => fNormalCellHeight = value; }
         public int Level { get => fLevel; set { fLevel = value; fGrid.Changed(); } }
-        public iGRowType Type { get; set; }
-        public iGTreeButtonState TreeButton { get; set; }
+        iGRowType fType;
+        public iGRowType Type { get => fType; set { fType = value; fGrid.Changed(); } }
+        iGTreeButtonState fTreeButton;
+        public iGTreeButtonState TreeButton { get => fTreeButton; set { fTreeButton = value; fGrid.Changed(); } }
         public bool Sortable { get; set; }
         public object Tag { get; set; }
         public bool Visible { get => fVisible; set { fVisible = value; fGrid.Changed(); } }

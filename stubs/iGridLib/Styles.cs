@@ -36,7 +36,7 @@ namespace EvteRio.Windows.iGridLib
     {
         internal Dictionary<string, object> fProps;
         internal T Get<T>(T def = default, [CallerMemberName] string n = null) => Bag.Get(fProps, n, def);
-        internal void Set(object v, [CallerMemberName] string n = null) => Bag.Set(ref fProps, n, v);
+        internal void Set(object v, [CallerMemberName] string n = null) { Bag.Set(ref fProps, n, v); iGrid.StyleChanged(); }
 
         public Color BackColor { get => Get(Color.Empty); set => Set(value); }
         public Color ForeColor { get => Get(Color.Empty); set => Set(value); }

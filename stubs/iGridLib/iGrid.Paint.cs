@@ -25,57 +25,394 @@ namespace EvteRio.Windows.iGridLib
 
     public partial class iGrid
     {
+        static readonly iGIndent DefaultIndent = new iGIndent(2, 1, 2, 1);
+
+        IiGControlPaint Painter(iGControlPaintFunctions f) =>
+            CustomControlPaint != null && (CustomControlPaint.SupportedFunctions & f) != 0 ? CustomControlPaint : null;
+
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
+            FitCols();
+            VScrollBar.fValue = Math.Min(VScrollBar.fValue, ScrollMax(true));
+            HScrollBar.fValue = Math.Min(HScrollBar.fValue, ScrollMax(false));
             var g = e.Graphics;
             var area = CellsArea;
-            if (Header.Visible)
-                foreach (var col in DisplayedCols())
-                    foreach (var hdr in col.fHdrCells)
-                    {
-                        var r = hdr.Bounds;
-                        if (r.Width <= 0 || r.Height <= 0) continue;
-                        using (var back = new SolidBrush(hdr.Eff("BackColor", Header.BackColor.IsEmpty ? SystemColors.Control : Header.BackColor)))
-                            g.FillRectangle(back, r);
-                        ControlPaint.DrawBorder(g, r, SystemColors.ControlDark, ButtonBorderStyle.Solid);
-                        TextRenderer.DrawText(g, System.Convert.ToString(hdr.Value), HeaderFont(hdr), r,
-                            hdr.Eff("ForeColor", SystemColors.ControlText), TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
-                    }
-            g.SetClip(area);
-            using (var line = new Pen(GridLines.Horizontal.Color))
-                foreach (var row in DisplayedRows())
+            var cols = DisplayedCols();
+            int frozenW = cols.Where(c => c.Order < FrozenArea.ColCount).Sum(c => c.Width), frozenH = FrozenHeight();
+            var scrolledCols = Rectangle.FromLTRB(area.Left + frozenW, 0, area.Right, ClientSize.Height);
+            var frozenCols = Rectangle.FromLTRB(area.Left, 0, area.Left + frozenW, ClientSize.Height);
+            var shown = new List<iGRow>();
+            foreach (var row in RowsAt())
+            {
+                int y = RowTop(row);
+                bool frozen = row.Index < FrozenArea.RowCount;
+                var band = frozen ? Rectangle.FromLTRB(0, area.Top, ClientSize.Width, area.Top + frozenH)
+                    : Rectangle.FromLTRB(0, area.Top + frozenH, ClientSize.Width, area.Bottom);
+                if (y >= band.Bottom) { if (frozen) continue; break; }
+                if (y + row.Height <= band.Top) continue;
+                shown.Add(row);
+                foreach (var part in new[] { scrolledCols, frozenCols })
                 {
-                    int y = RowTop(row);
-                    if (y > area.Bottom) break;
-                    if (y + row.Height < area.Top) continue;
-                    foreach (var col in DisplayedCols()) PaintCell(g, row.fCells[col.fIndex], line);
-                    if (row.Type != iGRowType.Normal || RowTextVisible) PaintCell(g, row.fRowTextCell, line);
+                    var clip = Rectangle.Intersect(Rectangle.Intersect(band, part), area);
+                    if (row.Type == iGRowType.Normal)
+                        foreach (var col in cols)
+                            if ((col.Order < FrozenArea.ColCount) == (part == frozenCols)) PaintCell(g, row.fCells[col.fIndex], clip, col == cols[cols.Count - 1]);
+                    if (row.Type != iGRowType.Normal && part == scrolledCols) PaintCell(g, row.fRowTextCell, Rectangle.Intersect(band, area), true);
+                    else if (row.Type == iGRowType.Normal && RowTextVisible && part == scrolledCols) PaintCell(g, row.fRowTextCell, clip, true);
                 }
+                if (RowHeader.Visible) PaintRowHdr(g, row, Rectangle.FromLTRB(BorderSize, band.Top, area.Left, band.Bottom));
+            }
+            g.SetClip(Phys(area));
+            PaintExtendedLines(g, shown, cols, area);
+            PaintFrozenEdges(g, area, frozenW, frozenH);
+            g.ResetClip();
+            if (Header.Visible) PaintHeader(g, area, scrolledCols, frozenCols);
+            if (GroupBox.Visible) PaintGroupBox(g);
+            PaintScrollBar(g, true);
+            PaintScrollBar(g, false);
+            if (VScrollShown && HScrollShown)
+                g.FillRectangle(SystemBrushes.Control, Phys(new Rectangle(ScrollLayout(true).Bar.X, ScrollLayout(false).Bar.Y, SystemInformation.VerticalScrollBarWidth, SystemInformation.HorizontalScrollBarHeight)));
+            var all = new Rectangle(Point.Empty, ClientSize);
+            if (BorderStyle == iGBorderStyle.Fixed3D) ControlPaint.DrawBorder3D(g, all, Border3DStyle.Sunken);
+            else if (BorderWidth > 0) using (var pen = new Pen(SystemColors.ControlDark, BorderWidth) { Alignment = System.Drawing.Drawing2D.PenAlignment.Inset })
+                    g.DrawRectangle(pen, 0, 0, ClientSize.Width - 1, ClientSize.Height - 1);
         }
 
-        void PaintCell(Graphics g, iGCell cell, Pen line)
+        // Columns with AutoResizeCols share the cells area's width (columns that can't be sized keep theirs).
+        internal void FitCols()
         {
-            var r = cell.Bounds;
-            if (r.Width <= 0 || r.Height <= 0) return;
-            bool sel = cell.Selected || RowMode && cell.fRow.Selected;
-            var back = sel ? SelCellsBackColor : cell.Eff("BackColor", Color.Empty);
-            if (!back.IsEmpty) using (var b = new SolidBrush(back)) g.FillRectangle(b, r);
-            var text = r;
-            var list = CellImageList(cell);
-            if (list != null && cell.ImageIndex >= 0 && cell.ImageIndex < list.Images.Count)
+            if (!AutoResizeCols) return;
+            var all = DisplayedCols();
+            var cols = all.Where(c => c.AllowSizing).ToList();
+            int avail = AreaSize(VScrollShown, false).Width - all.Where(c => !c.AllowSizing).Sum(c => c.Width), total = cols.Sum(c => c.Width);
+            if (cols.Count == 0 || avail <= 0 || total == avail) return;
+            for (int i = 0, used = 0; i < cols.Count; i++)
             {
-                g.DrawImage(list.Images[cell.ImageIndex], r.X + 2, r.Y + (r.Height - list.ImageSize.Height) / 2);
-                text.X += list.ImageSize.Width + 2;
-                text.Width -= list.ImageSize.Width + 2;
+                int w = i == cols.Count - 1 ? avail - used : (int)((long)cols[i].Width * avail / Math.Max(1, total));
+                cols[i].fWidth = Math.Max(cols[i].MinWidth, cols[i].MaxWidth > 0 ? Math.Min(w, cols[i].MaxWidth) : w);
+                used += cols[i].fWidth;
             }
-            var flags = TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis | (WordWrap(cell) ? TextFormatFlags.WordBreak : 0);
-            TextRenderer.DrawText(g, cell.Text, CellFont(cell), text, sel ? SelCellsForeColor : cell.Eff("ForeColor", ForeColor), flags);
+            fShownRows = null;
+        }
+
+        internal iGControlState CellState(iGCell cell)
+        {
+            bool sel = RowMode && !cell.IsRowText ? cell.fRow.Selected : cell.Selected;
+            bool hot = fHotKey == cell;
+            return sel ? (hot ? iGControlState.HotSelected : iGControlState.Selected) : hot ? iGControlState.Hot : iGControlState.Normal;
+        }
+
+        void PaintCell(Graphics g, iGCell cell, Rectangle clip, bool lastCol)
+        {
+            var r = CellRect(cell);
+            var vis = Rectangle.Intersect(r, clip);
+            if (vis.Width <= 0 || vis.Height <= 0 || !g.IsVisible(Phys(vis))) return;
+            g.SetClip(Phys(vis));
+            var row = cell.fRow;
+            var state = CellState(cell);
+            bool sel = state == iGControlState.Selected || state == iGControlState.HotSelected, focused = Focused || DrawAsFocused;
+            var dyn = new iGCellDynamicFormattingEventArgs(row.Index, cell.IsRowText ? -1 : cell.fCol.fIndex, cell.Eff("BackColor", Color.Empty), CellFont(cell));
+            OnCellDynamicFormatting(dyn);
+            var back = dyn.BackColor;
+            var fore = cell.Eff("ForeColor", ForeColor);
+            if (sel)
+            {
+                var sb = RowMode ? (focused ? SelRowsBackColor : SelRowsBackColorNoFocus) : Color.Empty;
+                var sf = RowMode ? (focused ? SelRowsForeColor : SelRowsForeColorNoFocus) : Color.Empty;
+                back = sb.IsEmpty ? (focused ? SelCellsBackColor : SelCellsBackColorNoFocus) : sb;
+                fore = sf.IsEmpty ? (focused ? SelCellsForeColor : SelCellsForeColorNoFocus) : sf;
+            }
+            if (cell == fCurCell && !sel)
+            {
+                if (!CurCellBackColor.IsEmpty) back = CurCellBackColor;
+                if (!CurCellForeColor.IsEmpty) fore = CurCellForeColor;
+            }
+            var flags = cell.Eff("CustomDrawFlags", iGCustomDrawFlags.None);
+            int indent = HasIndent(cell) ? LevelIndent(row) : 0;
+            var c = new Rectangle(r.X + indent, r.Y, r.Width - indent, r.Height);
+            if ((flags & iGCustomDrawFlags.Background) != 0)
+                OnCustomDrawCellBackground(new iGCustomDrawCellEventArgs(row.Index, cell.ColIndex, g, Phys(r), state));
+            else if (!back.IsEmpty)
+                using (var b = new SolidBrush(back)) g.FillRectangle(b, Phys(ColorizeRowLevelIndent ? r : c));
+            if (indent > 0 && row.TreeButton == iGTreeButtonState.Visible) PaintTreeButton(g, row);
+            c = Phys(PaintCellControls(g, cell, Phys(c)));
+            var ind = cell.Eff("ContentIndent", DefaultIndent);
+            c = Rectangle.FromLTRB(c.Left + ind.Left, c.Top + ind.Top, c.Right - ind.Right, c.Bottom - ind.Bottom);
+            if ((flags & iGCustomDrawFlags.Foreground) != 0)
+                OnCustomDrawCellForeground(new iGCustomDrawCellEventArgs(row.Index, cell.ColIndex, g, Phys(c), state));
+            else
+            {
+                var list = CellImageList(cell);
+                var text = cell.Eff("Type", iGCellType.Text) == iGCellType.Check ? "" : cell.Text;
+                DrawContent(g, c, list, cell.ImageIndex, cell.Eff("ImageAlign", iGContentAlignment.MiddleLeft), text, dyn.Font ?? CellFont(cell),
+                    Enabled ? fore : SystemColors.GrayText, cell.Eff("TextAlign", iGContentAlignment.MiddleLeft), WordWrap(cell));
+            }
+            if (FocusRect && focused && (RowMode && !RowModeHasCurCell ? fCurRow == row && !cell.IsRowText : cell == fCurCell))
+                ControlPaint.DrawFocusRectangle(g, Phys(Rectangle.Inflate(r, -1, -1)), FocusRectColor1, FocusRectColor2);
             if (GridLines.Mode != iGGridLinesMode.None)
             {
-                g.DrawLine(line, r.Left, r.Bottom - 1, r.Right - 1, r.Bottom - 1);
-                g.DrawLine(line, r.Right - 1, r.Top, r.Right - 1, r.Bottom - 1);
+                bool lastRow = DisplayedRows().LastOrDefault() == row;
+                if (row.Type != iGRowType.Normal)
+                {
+                    HLine(g, GridLines.GroupRows, r.Left, r.Right, r.Top + GridLines.GroupRows.Width);
+                    HLine(g, GridLines.GroupRows, r.Left, r.Right, r.Bottom);
+                }
+                else if (cell.IsRowText || !RowTextVisible) HLine(g, lastRow ? GridLines.HorizontalLastRow : GridLines.Horizontal, r.Left, r.Right, r.Bottom);
+                if (!cell.IsRowText) VLine(g, lastCol ? GridLines.VerticalLastCol : GridLines.Vertical, r.Right, r.Top, r.Bottom);
             }
+            g.ResetClip();
+        }
+
+        // Lines lie inside the cell: a horizontal one ends at y, a vertical one at x.
+        void HLine(Graphics g, iGPenStyle s, int x1, int x2, int y)
+        {
+            if (s == null || s.Width <= 0) return;
+            using (var pen = new Pen(s.Color, s.Width) { DashStyle = s.DashStyle })
+            {
+                float fy = y - s.Width / 2f;
+                var a = Phys(new Rectangle(x1, 0, x2 - x1, 1));
+                g.DrawLine(pen, a.Left, fy, a.Right, fy);
+            }
+        }
+
+        void VLine(Graphics g, iGPenStyle s, int x, int y1, int y2)
+        {
+            if (s == null || s.Width <= 0) return;
+            using (var pen = new Pen(s.Color, s.Width) { DashStyle = s.DashStyle })
+            {
+                float fx = RTL ? ClientSize.Width - x + s.Width / 2f : x - s.Width / 2f;
+                g.DrawLine(pen, fx, y1, fx, y2);
+            }
+        }
+
+        // ExtendMode: the vertical lines go on below the last row, the horizontal ones right of the last column and on below.
+        void PaintExtendedLines(Graphics g, List<iGRow> shown, List<iGCol> cols, Rectangle area)
+        {
+            if (GridLines.Mode == iGGridLinesMode.None || GridLines.ExtendMode == iGGridLinesMode.None) return;
+            var last = DisplayedRows().LastOrDefault();
+            int bottom = last == null ? area.Top : RowTop(last) + last.Height;
+            int right = cols.Count == 0 ? area.Left : ColLeft(cols[cols.Count - 1]) + cols[cols.Count - 1].Width;
+            foreach (var row in shown) HLine(g, GridLines.HorizontalExtended, right, area.Right, RowTop(row) + row.Height);
+            for (int y = bottom + DefaultRow.Height; y <= area.Bottom + DefaultRow.Height && DefaultRow.Height > 0; y += DefaultRow.Height)
+                HLine(g, GridLines.HorizontalExtended, area.Left, area.Right, y);
+            foreach (var c in cols) VLine(g, GridLines.VerticalExtended, ColLeft(c) + c.Width, bottom, area.Bottom);
+        }
+
+        void PaintFrozenEdges(Graphics g, Rectangle area, int frozenW, int frozenH)
+        {
+            if (FrozenArea.ColCount > 0) VLine(g, FrozenArea.ColsEdge, area.Left + frozenW, area.Top, area.Bottom);
+            if (FrozenArea.RowCount > 0) HLine(g, FrozenArea.RowsEdge, area.Left, area.Right, area.Top + frozenH);
+        }
+
+        void PaintTreeButton(Graphics g, iGRow row)
+        {
+            var b = Phys(TreeButtonRect(row));
+            if (b.IsEmpty) return;
+            g.FillRectangle(SystemBrushes.Window, b);
+            using (var pen = new Pen(TreeLines.Color))
+            {
+                g.DrawRectangle(pen, b.X, b.Y, b.Width - 1, b.Height - 1);
+                int cx = b.X + b.Width / 2, cy = b.Y + b.Height / 2;
+                g.DrawLine(pen, b.X + 2, cy, b.Right - 3, cy);
+                if (!row.Expanded) g.DrawLine(pen, cx, b.Y + 2, cx, b.Bottom - 3);
+            }
+        }
+
+        // An image placed by its alignment, then the text in the room left beside it.
+        void DrawContent(Graphics g, Rectangle c, ImageList list, int imageIndex, iGContentAlignment imageAlign, string text, Font font, Color fore, iGContentAlignment textAlign, bool wrap)
+        {
+            if (list != null && imageIndex >= 0 && imageIndex < list.Images.Count)
+            {
+                var s = list.ImageSize;
+                var ir = Align(c, s, imageAlign);
+                g.DrawImage(list.Images[imageIndex], Phys(ir));
+                int h = HAlign(imageAlign);
+                if (h == 0) c = Rectangle.FromLTRB(ir.Right + 2, c.Top, c.Right, c.Bottom);
+                else if (h == 2) c = Rectangle.FromLTRB(c.Left, c.Top, ir.Left - 2, c.Bottom);
+            }
+            if (string.IsNullOrEmpty(text) || c.Width <= 0) return;
+            int ha = HAlign(textAlign), va = (int)textAlign >= 256 ? 2 : (int)textAlign >= 16 ? 1 : 0;
+            if (RTL) ha = 2 - ha;
+            var f = TextFormatFlags.NoPrefix | TextFormatFlags.NoPadding | (wrap ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine | TextFormatFlags.EndEllipsis)
+                | new[] { TextFormatFlags.Left, TextFormatFlags.HorizontalCenter, TextFormatFlags.Right }[ha]
+                | new[] { TextFormatFlags.Top, TextFormatFlags.VerticalCenter, TextFormatFlags.Bottom }[va];
+            TextRenderer.DrawText(g, text, font, Phys(c), fore, f);
+        }
+
+        static int HAlign(iGContentAlignment a) => ((int)a & 0x444) != 0 ? 2 : ((int)a & 0x222) != 0 ? 1 : 0;
+
+        static Rectangle Align(Rectangle c, Size s, iGContentAlignment a)
+        {
+            int h = HAlign(a), v = (int)a >= 256 ? 2 : (int)a >= 16 ? 1 : 0;
+            return new Rectangle(c.X + (c.Width - s.Width) * h / 2, c.Y + (c.Height - s.Height) * v / 2, s.Width, s.Height);
+        }
+
+        void PaintRowHdr(Graphics g, iGRow row, Rectangle band)
+        {
+            var r = new Rectangle(BorderSize, RowTop(row), RowHdrWidth, row.Height);
+            var vis = Rectangle.Intersect(r, band);
+            if (vis.Height <= 0) return;
+            g.SetClip(Phys(vis));
+            var p = Phys(r);
+            bool sel = row.Selected;
+            var bg = new iGCustomDrawRowHdrBackgroundEventArgs(row.Index, g, p, sel);
+            OnCustomDrawRowHdrBackground(bg);
+            if (bg.DoDefault)
+            {
+                var painter = Painter(iGControlPaintFunctions.DrawRowHeader);
+                if (painter != null) painter.DrawRowHdr(g, p.X, p.Y, p.Width, p.Height, sel ? iGControlState.Selected : iGControlState.Normal, RTL);
+                else
+                {
+                    var dyn = new iGRowHdrDynamicColorEventArgs(row.Index, RowHeader.BackColor.IsEmpty ? SystemColors.Control : RowHeader.BackColor);
+                    OnRowHdrDynamicBackColor(dyn);
+                    using (var b = new SolidBrush(sel ? ControlPaint.Dark(dyn.Color, 0.1f) : dyn.Color)) g.FillRectangle(b, p);
+                    if (RowHeader.Appearance != iGControlPaintAppearance.Flat) ControlPaint.DrawBorder3D(g, p, Border3DStyle.RaisedInner, Border3DSide.Top | Border3DSide.Left);
+                    HLine(g, RowHeader.HGridLinesStyle, r.Left, r.Right, r.Bottom);
+                    VLine(g, RowHeader.VGridLinesStyle, r.Right, r.Top, r.Bottom);
+                }
+            }
+            var fg = new iGCustomDrawRowHdrForegroundEventArgs(row.Index, g, Phys(Rectangle.Inflate(r, -2, -2)));
+            OnCustomDrawRowHdrForeground(fg);
+            if (fg.DoDefault && row == fCurRow)
+            {
+                var a = fg.GlyphAreaBounds;
+                int cx = a.X + a.Width / 2, cy = a.Y + a.Height / 2, d = RTL ? -1 : 1;
+                g.FillPolygon(SystemBrushes.ControlText, new[] { new Point(cx - 2 * d, cy - 4), new Point(cx + 2 * d, cy), new Point(cx - 2 * d, cy + 4) });
+            }
+            g.ResetClip();
+        }
+
+        void PaintHeader(Graphics g, Rectangle area, Rectangle scrolledCols, Rectangle frozenCols)
+        {
+            var strip = Rectangle.FromLTRB(BorderSize, HeaderTop, area.Right, area.Top);
+            using (var b = new SolidBrush(Header.BackColor.IsEmpty ? SystemColors.Control : Header.BackColor)) g.FillRectangle(b, Phys(strip));
+            if (RowHeader.Visible)
+            {
+                var corner = Phys(Rectangle.FromLTRB(BorderSize, HeaderTop, area.Left, area.Top));
+                var painter = Painter(iGControlPaintFunctions.DrawHeader);
+                if (painter != null) painter.DrawHeader(g, corner.X, corner.Y, corner.Width, corner.Height, iGHeaderPart.Normal, iGControlState.Normal, RTL);
+                else ControlPaint.DrawBorder3D(g, corner, Border3DStyle.RaisedInner);
+            }
+            foreach (var h in ShownHeaderCells())
+            {
+                var part = h.fCol.Order < FrozenArea.ColCount ? frozenCols : scrolledCols;
+                var r = HeaderRect(h);
+                var vis = Rectangle.Intersect(r, Rectangle.FromLTRB(part.Left, HeaderTop, part.Right, area.Top));
+                if (vis.Width <= 0 || vis.Height <= 0) continue;
+                g.SetClip(Phys(vis));
+                PaintHeaderCell(g, h, r);
+                g.ResetClip();
+            }
+        }
+
+        void PaintHeaderCell(Graphics g, iGColHdr h, Rectangle r)
+        {
+            var p = Phys(r);
+            var state = fHotKey == h ? iGControlState.Hot : iGControlState.Normal;
+            var flags = h.Eff("CustomDrawFlags", iGCustomDrawFlags.None);
+            var painter = Painter(iGControlPaintFunctions.DrawHeader);
+            if ((flags & iGCustomDrawFlags.Background) != 0) OnCustomDrawColHdrBackground(new iGCustomDrawColHdrEventArgs(g, p, state));
+            else if (painter != null) painter.DrawHeader(g, p.X, p.Y, p.Width, p.Height, iGHeaderPart.Normal, state, RTL);
+            else
+            {
+                var back = h.Eff("BackColor", Header.BackColor.IsEmpty ? SystemColors.Control : Header.BackColor);
+                using (var b = new SolidBrush(state == iGControlState.Hot ? ControlPaint.Light(back) : back)) g.FillRectangle(b, p);
+                ControlPaint.DrawBorder3D(g, p, Border3DStyle.RaisedInner, Border3DSide.Top | Border3DSide.Left);
+                HLine(g, Header.HGridLinesStyle, r.Left, r.Right, r.Bottom);
+                VLine(g, Header.VGridLinesStyle, r.Right, r.Top, r.Bottom);
+            }
+            var ind = painter?.GetHeaderIndent(RTL) ?? new iGIndent(3, 2, 3, 2);
+            var c = Rectangle.FromLTRB(r.Left + ind.Left, r.Top + ind.Top, r.Right - ind.Right, r.Bottom - ind.Bottom);
+            int sort = h.RowIndex == 0 ? SortObject.IndexOf(h.fCol) : -1;
+            if (sort >= 0)
+            {
+                var size = painter?.GetHeaderSortIconSize() ?? new Size(9, 5);
+                var gr = new Rectangle(c.Right - size.Width, c.Top + (c.Height - size.Height) / 2, size.Width, size.Height);
+                bool up = SortObject.fItems[sort].Order == iGSortOrder.Ascending;
+                var pg = Phys(gr);
+                if (painter != null) painter.DrawHeader(g, pg.X, pg.Y, pg.Width, pg.Height, up ? iGHeaderPart.SortUp : iGHeaderPart.SortDown, state, RTL);
+                else g.FillPolygon(SystemBrushes.ControlDark, up
+                    ? new[] { new Point(pg.X, pg.Bottom), new Point(pg.X + pg.Width / 2, pg.Y), new Point(pg.Right, pg.Bottom) }
+                    : new[] { new Point(pg.X, pg.Y), new Point(pg.X + pg.Width / 2, pg.Bottom), new Point(pg.Right, pg.Y) });
+                c.Width -= size.Width + 3;
+            }
+            if ((flags & iGCustomDrawFlags.Foreground) != 0) OnCustomDrawColHdrForeground(new iGCustomDrawColHdrEventArgs(g, Phys(c), state));
+            else DrawContent(g, c, h.Eff("ImageList", Header.ImageList), h.ImageIndex, h.Eff("ImageAlign", iGContentAlignment.MiddleLeft), Convert.ToString(h.Value),
+                HeaderFont(h), h.Eff("ForeColor", SystemColors.ControlText), h.Eff("TextAlign", iGContentAlignment.MiddleLeft),
+                (h.Eff("TextFormatFlags", (iGStringFormatFlags)0) & iGStringFormatFlags.WordWrap) != 0);
+        }
+
+        void PaintGroupBox(Graphics g)
+        {
+            var r = Phys(new Rectangle(BorderSize, BorderSize, ClientSize.Width - 2 * BorderSize, GroupBoxHeight));
+            var painter = Painter(iGControlPaintFunctions.DrawGroupBoxBackground);
+            if (painter != null) painter.DrawGroupBoxBackground(g, r.X, r.Y, r.Width, r.Height, RTL);
+            else g.FillRectangle(SystemBrushes.ControlDark, r);
+            for (int i = 0; i < GroupObject.Count; i++)
+            {
+                var col = GroupObject.fCols[i];
+                var ir = GroupBoxItemRect(i);
+                var p = Phys(ir);
+                g.FillRectangle(SystemBrushes.Control, p);
+                ControlPaint.DrawBorder3D(g, p, Border3DStyle.Raised);
+                DrawContent(g, Rectangle.Inflate(ir, -3, -1), null, -1, 0, col.Text, HeaderFont(col.fHdrCells[0]), SystemColors.ControlText, iGContentAlignment.MiddleLeft, false);
+            }
+        }
+
+        void PaintScrollBar(Graphics g, bool v)
+        {
+            var l = ScrollLayout(v);
+            if (l.Bar.IsEmpty) return;
+            var sb = v ? VScrollBar : HScrollBar;
+            var set = ScrollBarSettings;
+            var face = set.BackColor.IsEmpty ? SystemColors.Control : set.BackColor;
+            var fore = set.ForeColor.IsEmpty ? SystemColors.ControlText : set.ForeColor;
+            bool locked = sb.Locked;
+            using (var b = new SolidBrush(ControlPaint.Light(face))) g.FillRectangle(b, Phys(l.Bar));
+            foreach (var (r, back) in new[] { (l.Back, true), (l.Fwd, false) })
+            {
+                var p = Phys(r);
+                ButtonFace(g, p, face, false);
+                int cx = p.X + p.Width / 2, cy = p.Y + p.Height / 2, d = back ? -1 : 1;
+                if (!v && RTL) d = -d;
+                var pts = v ? new[] { new Point(cx - 4, cy - 2 * d), new Point(cx + 4, cy - 2 * d), new Point(cx, cy + 2 * d) }
+                    : new[] { new Point(cx - 2 * d, cy - 4), new Point(cx - 2 * d, cy + 4), new Point(cx + 2 * d, cy) };
+                using (var b = new SolidBrush(locked ? SystemColors.GrayText : fore)) g.FillPolygon(b, pts);
+            }
+            if (!l.Thumb.IsEmpty) ButtonFace(g, Phys(l.Thumb), face, false);
+            for (int i = 0; i < l.Buttons.Length; i++)
+            {
+                var btn = sb.CustomButtons[i];
+                var p = Phys(l.Buttons[i]);
+                ButtonFace(g, p, fHotKey == btn && btn.Enabled ? ControlPaint.Light(face) : face, fPress == Press.Button && fDown.Vertical == v && fDown.Index == i);
+                var args = new iGScrollBarCustomButtonDrawEventArgs(i);
+                if (v) OnVScrollBarCustomButtonDrawBackground(args); else OnHScrollBarCustomButtonDrawBackground(args);
+                var list = set.ImageList;
+                if (list != null && btn.ImageIndex >= 0 && btn.ImageIndex < list.Images.Count)
+                {
+                    var ir = Align(p, list.ImageSize, iGContentAlignment.MiddleCenter);
+                    if (btn.Enabled) g.DrawImage(list.Images[btn.ImageIndex], ir);
+                    else ControlPaint.DrawImageDisabled(g, list.Images[btn.ImageIndex], ir.X, ir.Y, face);
+                }
+                else if (!string.IsNullOrEmpty(btn.Text))
+                {
+                    var state = g.Save();
+                    g.TranslateTransform(p.X + p.Width / 2f, p.Y + p.Height / 2f);
+                    if (v) g.RotateTransform(90);
+                    using (var b = new SolidBrush(btn.Enabled ? fore : SystemColors.GrayText))
+                    using (var sf = new StringFormat { Alignment = StringAlignment.Center, LineAlignment = StringAlignment.Center })
+                        g.DrawString(btn.Text, Font, b, 0, 0, sf);
+                    g.Restore(state);
+                }
+                if (v) OnVScrollBarCustomButtonDrawForeground(args); else OnHScrollBarCustomButtonDrawForeground(args);
+            }
+        }
+
+        static void ButtonFace(Graphics g, Rectangle p, Color face, bool pressed)
+        {
+            using (var b = new SolidBrush(face)) g.FillRectangle(b, p);
+            ControlPaint.DrawBorder3D(g, p, pressed ? Border3DStyle.SunkenOuter : Border3DStyle.Raised);
         }
 
         // What lies at a client point: Area tells the part; Row/Col/Cell/Hdr/Index/Part the item.

@@ -69,7 +69,8 @@ namespace EvteRio.Windows.iGridLib
 
         // Plain settings
         public iGControlPaintAppearance Appearance { get; set; }
-        public bool AutoResizeCols { get; set; }
+        bool fAutoResizeCols;
+        public bool AutoResizeCols { get => fAutoResizeCols; set { fAutoResizeCols = value; FitCols(); Changed(); } }
         iGBorderStyle fBorderStyle;
         public iGBorderStyle BorderStyle { get => fBorderStyle; set { fBorderStyle = value; Changed(); } }
         int fBorderWidth = 1;
@@ -134,6 +135,15 @@ namespace EvteRio.Windows.iGridLib
             fShownRows = null;
             if (fUpdateCount == 0 && IsHandleCreated) Invalidate();
         }
+
+        // Styles and pens are shared between grids: a change repaints every grid shown.
+        static event Action Restyled;
+        internal static void StyleChanged() => Restyled?.Invoke();
+        void OnRestyled() { if (IsHandleCreated && !IsDisposed && !InvokeRequired) Invalidate(); }
+        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); Restyled += OnRestyled; }
+        protected override void OnHandleDestroyed(EventArgs e) { Restyled -= OnRestyled; base.OnHandleDestroyed(e); }
+        protected override void OnResize(EventArgs e) { base.OnResize(e); FitCols(); Changed(); }
+        protected override void OnRightToLeftChanged(EventArgs e) { base.OnRightToLeftChanged(e); Changed(); }
 
         public void About() =>
             MessageBox.Show(this, "EvteRio.Windows.iGridLib: a plain stand-in grid control.", "About", MessageBoxButtons.OK, MessageBoxIcon.Information);
@@ -359,20 +369,34 @@ namespace EvteRio.Windows.iGridLib
             (cell.Eff("TextFormatFlags", (iGStringFormatFlags)0) & iGStringFormatFlags.WordWrap) != 0;
 
         int ImageWidth(ImageList list, int index) => list != null && index >= 0 && index < list.Images.Count ? list.ImageSize.Width + 2 : 0;
+        int ImageHeight(ImageList list, int index) => list != null && index >= 0 && index < list.Images.Count ? list.ImageSize.Height : 0;
+        const TextFormatFlags Measure = TextFormatFlags.NoPrefix | TextFormatFlags.NoPadding;
 
-        internal int CellContentWidth(iGCell cell) =>
-            TextRenderer.MeasureText(cell.Text, CellFont(cell)).Width + ImageWidth(CellImageList(cell), cell.ImageIndex) + 6;
+        // Content sizes count the level indent, the content indent, the image and the text (or what CustomDraw*Get* answer).
+        internal int CellContentWidth(iGCell cell)
+        {
+            var ind = cell.Eff("ContentIndent", DefaultIndent);
+            int w = (cell.Eff("CustomDrawFlags", iGCustomDrawFlags.None) & iGCustomDrawFlags.Foreground) != 0
+                ? Raised(new iGCustomDrawCellGetWidthEventArgs(0), OnCustomDrawCellGetWidth).Width
+                : TextRenderer.MeasureText(cell.Text, CellFont(cell), Size.Empty, Measure).Width + ImageWidth(CellImageList(cell), cell.ImageIndex);
+            return w + ind.Left + ind.Right + (HasIndent(cell) ? LevelIndent(cell.fRow) : 0) + 1;
+        }
 
         internal int CellContentHeight(iGCell cell, int width)
         {
+            var ind = cell.Eff("ContentIndent", DefaultIndent);
+            if ((cell.Eff("CustomDrawFlags", iGCustomDrawFlags.None) & iGCustomDrawFlags.Foreground) != 0)
+                return Raised(new iGCustomDrawCellGetHeightEventArgs(0), OnCustomDrawCellGetHeight).Height + ind.Top + ind.Bottom + 1;
             var list = CellImageList(cell);
-            int img = list != null && cell.ImageIndex >= 0 ? list.ImageSize.Height : 0;
             var text = cell.Text.Length == 0 ? " " : cell.Text;
+            width -= ind.Left + ind.Right + ImageWidth(list, cell.ImageIndex) + (HasIndent(cell) ? LevelIndent(cell.fRow) : 0);
             var size = WordWrap(cell)
-                ? TextRenderer.MeasureText(text, CellFont(cell), new Size(Math.Max(1, width - 6), 0), TextFormatFlags.WordBreak)
-                : TextRenderer.MeasureText(text, CellFont(cell));
-            return Math.Max(size.Height, img) + 4;
+                ? TextRenderer.MeasureText(text, CellFont(cell), new Size(Math.Max(1, width), 0), Measure | TextFormatFlags.WordBreak)
+                : TextRenderer.MeasureText(text, CellFont(cell), Size.Empty, Measure);
+            return Math.Max(size.Height, ImageHeight(list, cell.ImageIndex)) + ind.Top + ind.Bottom + 1;
         }
+
+        static T Raised<T>(T e, Action<T> raise) { raise(e); return e; }
 
         internal int PreferredHeight(iGRow row)
         {
@@ -380,7 +404,7 @@ namespace EvteRio.Windows.iGridLib
             if (row.Type == iGRowType.Normal)
                 foreach (var c in DisplayedCols()) h = Math.Max(h, CellContentHeight(row.fCells[c.fIndex], c.Width));
             if (row.Type == iGRowType.Normal && RowTextVisible) row.NormalCellHeight = h;
-            if (row.Type != iGRowType.Normal || RowTextVisible) h += CellContentHeight(row.fRowTextCell, CellsArea.Width);
+            if (row.Type != iGRowType.Normal || RowTextVisible) h += CellContentHeight(row.fRowTextCell, CellRect(row.fRowTextCell).Width is int w && w > 0 ? w : CellsArea.Width);
             return h;
         }
 
@@ -389,12 +413,15 @@ namespace EvteRio.Windows.iGridLib
         internal int HeaderTextWidth(iGCol col)
         {
             var h = col.fHdrCells[0];
-            return TextRenderer.MeasureText(Convert.ToString(h.Value), HeaderFont(h)).Width + ImageWidth(h.Eff("ImageList", Header.ImageList), h.ImageIndex) + 10;
+            int w = (h.Eff("CustomDrawFlags", iGCustomDrawFlags.None) & iGCustomDrawFlags.Foreground) != 0
+                ? Raised(new iGCustomDrawColHdrGetWidthEventArgs(0), OnCustomDrawColHdrGetWidth).Width
+                : TextRenderer.MeasureText(Convert.ToString(h.Value), HeaderFont(h), Size.Empty, Measure).Width + ImageWidth(h.Eff("ImageList", Header.ImageList), h.ImageIndex);
+            return w + (SortObject.IndexOf(col) >= 0 ? 12 : 0) + 8;
         }
 
         internal int HeaderPreferredHeight() =>
-            Cols.fList.Select(c => TextRenderer.MeasureText(Convert.ToString(c.fHdrCells[0].Value) + " ", HeaderFont(c.fHdrCells[0])).Height)
-                .DefaultIfEmpty(Font.Height).Max() + 6;
+            Cols.fList.Select(c => c.fHdrCells[0]).Select(h => Math.Max(TextRenderer.MeasureText(Convert.ToString(h.Value) + " ", HeaderFont(h), Size.Empty, Measure).Height,
+                ImageHeight(h.Eff("ImageList", Header.ImageList), h.ImageIndex))).DefaultIfEmpty(Font.Height).Max() + 6;
 
         // The row height that fits the cell fonts (and, with images, the image lists' images).
         public int GetPreferredRowHeight(bool cellFonts, bool images)
