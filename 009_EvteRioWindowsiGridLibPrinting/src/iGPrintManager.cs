@@ -58,10 +58,11 @@ namespace EvteRio.Windows.iGridLib.Printing {
 
         public int CalcPageCount() => Layout().Count;
 
-        /// <summary>Whether the page margins lie inside the printer's printable area (Mono gives none: then the paper's).</summary>
+        /// <summary>Whether the page margins leave room and lie inside the printer's printable area (Mono gives none: then the paper's).</summary>
         public bool IsDocInPrintableArea() {
             var area = Document.DefaultPageSettings.PrintableArea;
-            return (area.IsEmpty ? new RectangleF(Point.Empty, Paper()) : area).Contains(MarginBounds());
+            var bounds = MarginBounds();
+            return bounds.Width > 0 && bounds.Height > 0 && (area.IsEmpty ? new RectangleF(Point.Empty, Paper()) : area).Contains(bounds);
         }
 
         public void Print() {
@@ -71,6 +72,8 @@ namespace EvteRio.Windows.iGridLib.Printing {
         }
 
         public void PrintPreview() {
+            // Else Mono's new preview control would print into the controller a former one left on the document.
+            Document.PrintController = new StandardPrintController();
             using (var dialog = new PrintPreviewDialog { Document = Document })
                 dialog.ShowDialog();
         }

@@ -159,7 +159,7 @@ namespace EvteRio.Windows.iGridLib
     }
 
     // The columns the rows are grouped by, outermost first.
-    public class iGGroupObject
+    public class iGGroupObject : IEnumerable<iGCol>
     {
         readonly iGrid fGrid;
         internal readonly List<iGCol> fCols = new List<iGCol>();
@@ -170,6 +170,8 @@ namespace EvteRio.Windows.iGridLib
         public void Add(int colIndex) => fCols.Add(fGrid.Cols[colIndex]);
         public void Clear() => fCols.Clear();
         internal void Remove(iGCol c) => fCols.Remove(c);
+        public IEnumerator<iGCol> GetEnumerator() => fCols.GetEnumerator();
+        System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator() => GetEnumerator();
     }
 
     public class iGSearchAsType
