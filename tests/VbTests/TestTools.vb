@@ -77,8 +77,11 @@ Public Module TestTools
         Next
     End Sub
 
+    Public PreviewDocument As System.Drawing.Printing.PrintDocument
+
     ' Runs the action while a timer notes the text of each message box that opens and closes it with the
-    ' given answer. Mono's message box form keeps its text in the field msgbox_text.
+    ' given answer (and a print preview dialog: its document in PreviewDocument). Mono's message box form
+    ' keeps its text in the field msgbox_text.
     Public Function AnswerBoxes(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of String)
         Dim shown As New List(Of String)
         Using timer As New Timer With {.Interval = 100}
@@ -88,6 +91,10 @@ Public Module TestTools
                                            If field IsNot Nothing Then
                                                shown.Add(CStr(field.GetValue(f)))
                                                f.DialogResult = answer
+                                           End If
+                                           If TypeOf f Is PrintPreviewDialog Then
+                                               PreviewDocument = DirectCast(f, PrintPreviewDialog).Document
+                                               f.DialogResult = DialogResult.Cancel
                                            End If
                                        Next
                                    End Sub
