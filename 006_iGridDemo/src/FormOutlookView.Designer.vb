@@ -78,12 +78,12 @@ Partial Class FormOutlookView
         iGColPattern5.Width = 120
         iGColPattern6.Key = "Subject"
         iGColPattern6.Text = "Subject"
-        iGColPattern6.Width = 220
+        iGColPattern6.Width = 180
         iGColPattern7.CellStyle = Me.fCellStyleReceived
         iGColPattern7.Key = "Received"
         iGColPattern7.SortOrder = EvteRio.Windows.iGridLib.iGSortOrder.Descending
         iGColPattern7.Text = "Received"
-        iGColPattern7.Width = 130
+        iGColPattern7.Width = 140
         iGColPattern8.CellStyle = Me.fCellStyleSize
         iGColPattern8.Key = "Size"
         iGColPattern8.SortOrder = EvteRio.Windows.iGridLib.iGSortOrder.Descending
