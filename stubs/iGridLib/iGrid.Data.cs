@@ -12,7 +12,7 @@ namespace EvteRio.Windows.iGridLib
         public void Sort()
         {
             if (GroupObject.Count > 0 || Rows.fList.Any(r => r.Type == iGRowType.AutoGroupRow)) Group();
-            else Sort(0, Rows.Count);
+            else Sort(Math.Min(FrozenArea.RowCount, Rows.Count), Math.Max(Rows.Count - FrozenArea.RowCount, 0));
         }
 
         // Sorts rows start..start+count-1 by the SortObject; a row moves with the rows below it of a deeper level.
@@ -91,26 +91,27 @@ namespace EvteRio.Windows.iGridLib
 
         static bool IsNumber(object v) => v is IConvertible && Type.GetTypeCode(v.GetType()) >= TypeCode.SByte && Type.GetTypeCode(v.GetType()) <= TypeCode.Decimal;
 
-        // Rebuilds the auto group rows: rows sorted by the grouped columns, then by the SortObject.
+        // Rebuilds the auto group rows: rows sorted by the grouped columns, then by the SortObject; frozen rows stay on top.
         public void Group()
         {
             OnBeforeContentsGrouped(EventArgs.Empty);
             var cur = fCurCell;
             var curRow = fCurRow;
-            var rows = Rows.fList.Where(r => r.Type != iGRowType.AutoGroupRow).ToList();
+            var frozen = Rows.fList.Take(FrozenArea.RowCount).ToList();
+            var rows = Rows.fList.Skip(frozen.Count).Where(r => r.Type != iGRowType.AutoGroupRow).ToList();
             var groupCols = GroupObject.fCols;
             var keys = groupCols.Select(c => new iGSortObject.Item { Col = c, Order = c.SortOrder, Type = c.SortType == iGSortType.None ? iGSortType.ByValue : c.SortType })
                 .Concat(SortObject.fItems).ToList();
             foreach (var r in rows) if (r.Type == iGRowType.Normal) r.Level = groupCols.Count;
             rows = SortRows(rows, keys);
-            var result = new List<iGRow>();
+            var result = new List<iGRow>(frozen);
             var created = new List<(iGRow group, iGCol col, iGRow first)>();
             iGRow prev = null;
             foreach (var r in rows)
             {
                 int level = 0;
                 if (prev != null)
-                    while (level < groupCols.Count && CompareValues(prev.fCells[groupCols[level].fIndex].Value, r.fCells[groupCols[level].fIndex].Value) == 0) level++;
+                    while (level < groupCols.Count && CompareCells(prev.fCells[groupCols[level].fIndex], r.fCells[groupCols[level].fIndex], keys[level].Type) == 0) level++;
                 for (; level < groupCols.Count; level++)
                 {
                     var src = r.fCells[groupCols[level].fIndex];
