@@ -100,7 +100,8 @@ namespace EvteRio.Windows.iGridLib
         public object Tag { get; set; }
         public bool Visible { get => fVisible; set { fVisible = value; fGrid.Changed(); } }
         public bool Selected { get => fSelected; set { if (fSelected != value) { fSelected = value; fGrid.SelectionChangedBy(); } } }
-        public bool Expanded { get => fExpanded; set => fGrid.SetExpanded(this, value); }
+        // Set by code, it raises no row state events: only the user's toggle does (SetExpanded).
+        public bool Expanded { get => fExpanded; set { fExpanded = value; fGrid.Changed(); } }
         internal void SetExpandedCore(bool value) => fExpanded = value;
         public iGCell RowTextCell => fRowTextCell;
         public iGRowCellCollection Cells => new iGRowCellCollection(this);

@@ -29,4 +29,44 @@ Public Class ProgramTests
         main.Close()
     End Sub
 
+    ' Issue 2: FormMain restores its groups' Expanded attributes from DemoTools.xml, falls back to the height 433 when the
+    ' Height node is missing, and on closing writes the groups' states back to the file.
+    <Fact>
+    Public Sub FormMainKeepsItsGroupsInDemoToolsXml()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ProgramTests" & Process.GetCurrentProcess().Id)
+        Dim file As String = IO.Path.Combine(folder, "Data", "DemoTools.xml")
+        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "bin", "Debug"))
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
+        IO.File.WriteAllText(file, "<DemoTools><FormMain><Groups><Group Name=""How to Start"" Expanded=""True"" />" &
+                             "<Group Name=""Exploring iGrid"" Expanded=""False"" /></Groups></FormMain></DemoTools>")
+        Environment.CurrentDirectory = IO.Path.Combine(folder, "bin", "Debug")
+        ' DemoTools keeps the file it read first; dropping it makes it read this one.
+        Dim doc As Reflection.FieldInfo = GetType(DemoTools).GetField("fDoc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        doc.SetValue(Nothing, Nothing)
+        Dim main As New FormMain()
+        main.Show()
+        Application.DoEvents()
+        Dim groups As New Dictionary(Of String, iGRow)
+        For Each row As iGRow In GridOf(main).Rows
+            If row.Type = iGRowType.Group Then groups.Add(CStr(row.RowTextCell.Value), row)
+        Next
+        Assert.Equal({True, False, False}, {groups("How to Start").Expanded, groups("Exploring iGrid").Expanded, groups("Ideas for Your Apps").Expanded})
+        Assert.Equal(433, main.ClientSize.Height)
+        For Each title As String In {"How to Start", "Exploring iGrid"}
+            Dim b As Rectangle = groups(title).RowTextCell.Bounds
+            Click(GridOf(main), New Point(b.X + 7, b.Y + b.Height \ 2))
+        Next
+        main.Close()
+        Dim saved As New Xml.XmlDocument()
+        saved.Load(file)
+        Dim states As New List(Of String)
+        For Each g As Xml.XmlElement In saved.SelectNodes("/DemoTools/FormMain/Groups/Group")
+            states.Add(g.GetAttribute("Name") & "=" & g.GetAttribute("Expanded"))
+        Next
+        Assert.Equal({"How to Start=False", "Exploring iGrid=True"}, states)
+        doc.SetValue(Nothing, Nothing)
+        UseProgramFolder()
+        IO.Directory.Delete(folder, True)
+    End Sub
+
 End Class

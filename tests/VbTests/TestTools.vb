@@ -106,10 +106,11 @@ Public Module TestTools
     End Function
 
     Public Sub CloseAll()
-        For Each f As Form In New ArrayList(Application.OpenForms)
-            If Not TypeOf f Is FormMain Then f.Close()
-        Next
-        Application.DoEvents()
+        AnswerBoxes(Sub()
+                        For Each f As Form In New ArrayList(Application.OpenForms)
+                            If Not TypeOf f Is FormMain Then f.Close()
+                        Next
+                    End Sub)
     End Sub
 
 End Module
