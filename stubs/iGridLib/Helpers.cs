@@ -174,23 +174,6 @@ namespace EvteRio.Windows.iGridLib
         System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator() => GetEnumerator();
     }
 
-    public class iGSearchAsType
-    {
-        readonly iGrid fGrid;
-        internal iGSearchAsType(iGrid grid) { fGrid = grid; }
-
-        public iGSearchAsTypeMode Mode { get; set; }
-        public iGMatchRule MatchRule { get; set; }
-        public iGCol SearchCol { get; set; }
-        public bool AutoCancel { get; set; } = true;
-        public bool FilterKeepCurRow { get; set; }
-        public bool DisplayKeyboardHint { get; set; } = true;
-        public bool DisplaySearchText { get; set; } = true;
-        public bool StartFromCurRow { get; set; }
-        public string SearchText { get; set; } = string.Empty;
-        public void Cancel() { SearchText = string.Empty; fGrid.Changed(); }
-    }
-
     // Saves and restores the columns' visibility, order and width and the grouping and sorting as text.
     public class iGLayout
     {

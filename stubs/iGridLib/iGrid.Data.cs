@@ -2,13 +2,24 @@
 using System;
 using System.Collections.Generic;
 using System.Data;
-using System.Data.OleDb;
 using System.Linq;
 
 namespace EvteRio.Windows.iGridLib
 {
     public partial class iGrid
     {
+        bool fStaySorted;
+
+        // Keeps the rows sorted by the SortObject: sorts them now and after each committed edit.
+        public bool StaySorted { get => fStaySorted; set { fStaySorted = value; if (value && SortObject.Count > 0) Sort(); } }
+
+        internal void AfterValueCommitted(iGCell cell)
+        {
+            if (!StaySorted || SortObject.Count == 0) return;
+            Sort();
+            cell.EnsureVisible();
+        }
+
         public void Sort()
         {
             if (GroupObject.Count > 0 || Rows.fList.Any(r => r.Type == iGRowType.AutoGroupRow)) Group();
@@ -142,7 +153,7 @@ namespace EvteRio.Windows.iGridLib
         public void FillWithData(DataTable table, bool existingCols) =>
             Fill(table.Columns.Cast<DataColumn>(), table.Rows.Cast<DataRow>().Select(r => r.ItemArray), existingCols);
 
-        public void FillWithData(OleDbCommand command)
+        public void FillWithData(IDbCommand command)
         {
             using (var reader = command.ExecuteReader()) FillWithData(reader);
         }

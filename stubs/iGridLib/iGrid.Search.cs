@@ -1,14 +1,134 @@
 // Stand-in for the grid control library (see README): search-as-type on the grid.
+using System;
+using System.Collections.Generic;
+using System.Drawing;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace EvteRio.Windows.iGridLib
 {
+    // The grid's search-as-type settings; setting SearchText searches as typing it does.
+    public class iGSearchAsType
+    {
+        readonly iGrid fGrid;
+        iGSearchAsTypeMode fMode;
+        internal string fText = string.Empty;
+        internal iGSearchAsType(iGrid grid) { fGrid = grid; }
+
+        public iGSearchAsTypeMode Mode { get => fMode; set { if (value != fMode) { Cancel(); fMode = value; } } }
+        public iGMatchRule MatchRule { get; set; }
+        public iGCol SearchCol { get; set; }
+        public bool AutoCancel { get; set; } = true;
+        public bool FilterKeepCurRow { get; set; }
+        public bool DisplayKeyboardHint { get; set; } = true;
+        public bool DisplaySearchText { get; set; } = true;
+        public bool StartFromCurRow { get; set; }
+        public string SearchText { get => fText; set => fGrid.Search(value ?? string.Empty, true); }
+        public void Cancel() => fGrid.Search(string.Empty, true);
+    }
+
     public partial class iGrid
     {
-        // A character typed while no cell is edited; true when search-as-type took it.
-        internal bool SearchKeyPress(char keyChar) => false;
+        HashSet<iGRow> fFilteredOut = new HashSet<iGRow>();
+        iGRow fSearchRow;
+        Label fSearchLabel;
+        bool fSearchKeyTaken, fSearchHooked;
 
-        // A key pressed while no cell is edited (Escape, Backspace, ...); true when search-as-type took it.
-        internal bool SearchKeyDown(KeyEventArgs e) => false;
+        // A character typed while no cell is edited; true when search-as-type took it.
+        internal bool SearchKeyPress(char keyChar)
+        {
+            var sat = SearchAsType;
+            if (char.IsControl(keyChar)) { bool taken = fSearchKeyTaken; fSearchKeyTaken = false; return taken; }
+            if (sat.Mode == iGSearchAsTypeMode.None || keyChar == ' ' && sat.fText.Length == 0) return false;
+            Search(sat.fText + keyChar, false);
+            return true;
+        }
+
+        // A key pressed while no cell is edited: Backspace drops the last character, Escape cancels.
+        internal bool SearchKeyDown(KeyEventArgs e)
+        {
+            var text = SearchAsType.fText;
+            fSearchKeyTaken = text.Length > 0 && (e.KeyCode == Keys.Escape || e.KeyCode == Keys.Back);
+            if (fSearchKeyTaken) Search(e.KeyCode == Keys.Back ? text.Substring(0, text.Length - 1) : string.Empty, true);
+            return fSearchKeyTaken;
+        }
+
+        // Looks for text in the search column: Seek makes the first matching row current, Filter hides the
+        // normal rows that don't match. A typed character that no row matches is refused (force is false).
+        internal void Search(string text, bool force)
+        {
+            var sat = SearchAsType;
+            var col = sat.SearchCol ?? fCurCell?.fCol ?? DisplayedCols().FirstOrDefault();
+            var found = new List<iGRow>();
+            if (text.Length > 0 && sat.Mode != iGSearchAsTypeMode.None && col != null)
+            {
+                var e = new iGRequestSearchAsTypeMatchRuleEventArgs(col.fIndex, sat.MatchRule);
+                OnRequestSearchAsTypeMatchRule(e);
+                found = Rows.fList.Where(r => r.Type == iGRowType.Normal && (r.Visible || fFilteredOut.Contains(r))
+                    && Matches(r.fCells[col.fIndex], text, e.MatchRule)).ToList();
+                if (found.Count == 0 && !force) return;
+            }
+            sat.fText = text;
+            if (!fSearchHooked)
+            {
+                fSearchHooked = true;
+                CurRowChanged += (s, a) => { if (SearchAsType.AutoCancel && SearchAsType.fText.Length > 0 && fCurRow != fSearchRow) SearchAsType.Cancel(); };
+            }
+            if (sat.Mode == iGSearchAsTypeMode.Seek && found.Count > 0)
+                GoToFound(found.FirstOrDefault(r => sat.StartFromCurRow && fCurRow != null && r.fIndex >= fCurRow.fIndex) ?? found[0], col);
+            if (sat.Mode == iGSearchAsTypeMode.Filter || fFilteredOut.Count > 0)
+            {
+                var hide = new HashSet<iGRow>(text.Length == 0 || sat.Mode != iGSearchAsTypeMode.Filter ? Enumerable.Empty<iGRow>() :
+                    Rows.fList.Where(r => r.Type == iGRowType.Normal && (r.Visible || fFilteredOut.Contains(r)) && !found.Contains(r)
+                        && !(sat.FilterKeepCurRow && r == fCurRow)));
+                if (!hide.SetEquals(fFilteredOut))
+                {
+                    BeginUpdate();
+                    foreach (var r in fFilteredOut) r.Visible = true;
+                    foreach (var r in hide) r.Visible = false;
+                    fFilteredOut = hide;
+                    EndUpdate();
+                    OnSearchAsTypeRowSetChanged(EventArgs.Empty);
+                }
+                if (fCurRow != null && !fCurRow.Visible && found.Count > 0) GoToFound(found[0], col);
+            }
+            fSearchRow = fCurRow;
+            ShowSearchText();
+        }
+
+        bool Matches(iGCell cell, string text, iGMatchRule rule)
+        {
+            if (rule == iGMatchRule.Custom)
+            {
+                var e = new iGSearchAsTypeCustomCompareEventArgs(cell.RowIndex, cell.ColIndex, text);
+                OnSearchAsTypeCustomCompare(e);
+                return e.Match;
+            }
+            return rule == iGMatchRule.Contains ? cell.Text.IndexOf(text, StringComparison.CurrentCultureIgnoreCase) >= 0
+                : cell.Text.StartsWith(text, StringComparison.CurrentCultureIgnoreCase);
+        }
+
+        void GoToFound(iGRow row, iGCol col)
+        {
+            fSearchRow = row;
+            if (RowMode) SetCurRow(row.fIndex);
+            else SetCurrent(row, row.fCells[col.fIndex]);
+            EnsureVisible(row, col);
+        }
+
+        // The search text and the keyboard hint in a box at the bottom left of the cells.
+        void ShowSearchText()
+        {
+            var sat = SearchAsType;
+            var s = sat.DisplaySearchText ? sat.fText : string.Empty;
+            if (sat.DisplayKeyboardHint) s += (s.Length > 0 ? "\n" : string.Empty) + "Backspace: delete a character, Esc: cancel the search";
+            if (sat.fText.Length == 0 || s.Length == 0) { fSearchLabel?.Hide(); return; }
+            if (fSearchLabel == null)
+                Controls.Add(fSearchLabel = new Label { AutoSize = true, BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle, BackColor = SystemColors.Info, ForeColor = SystemColors.InfoText });
+            fSearchLabel.Text = s;
+            var area = CellsAreaBounds;
+            fSearchLabel.Location = new Point(area.Left + 2, area.Bottom - fSearchLabel.PreferredHeight - 2);
+            fSearchLabel.Show();
+        }
     }
 }

@@ -114,7 +114,6 @@ namespace EvteRio.Windows.iGridLib
         public bool SilentValidation { get; set; }
         public bool SingleClickEdit { get; set; }
         public bool SortByLevels { get; set; }
-        public bool StaySorted { get; set; }
         public iGCol TreeCol { get; set; }
         public bool UseXPStyles { get; set; } = true;
 
