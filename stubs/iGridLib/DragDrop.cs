@@ -62,7 +62,8 @@ namespace EvteRio.Windows.iGridLib
             var target = Target(grid, e.Location, out bool move);
             if (target == null) return;
             var pos = target.PointToClient(grid.PointToScreen(e.Location));
-            int index = AllowInsert ? target.DisplayedRows().FirstOrDefault(r => pos.Y < target.RowTop(r) + r.Height / 2)?.Index ?? target.Rows.Count : target.Rows.Count;
+            var at = target.HitTest(pos).Row;
+            int index = !AllowInsert || at == null ? target.Rows.Count : at.Index + (pos.Y < target.RowTop(at) + at.Height / 2 ? 0 : 1);
             var values = rows.Select(r => r.fCells.Select(c => (c.Value, c.ImageIndex, c.Style)).ToList()).ToList();
             grid.BeginUpdate();
             target.BeginUpdate();

@@ -1,0 +1,93 @@
+Imports System.IO
+
+' Search-as-type, columns layout, drag and drop, data filling and the full-featured samples.
+Public Class OpsTests
+
+    Private Function Ctl(Of T As Control)(ByVal form As Form, ByVal name As String) As T
+        Return DirectCast(form.Controls.Find(name, True)(0), T)
+    End Function
+
+    Private Function Centre(ByVal r As Rectangle) As Point
+        Return New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
+    End Function
+
+    Private Function Shown(ByVal grid As iGrid) As List(Of iGRow)
+        Return grid.Rows.Cast(Of iGRow)().Where(Function(r) r.Visible AndAlso r.Type = iGRowType.Normal).ToList()
+    End Function
+
+    ' J12: typing seeks the first name starting with the text; in Filter mode "500" keeps the values above 500.
+    <Fact>
+    Public Sub SearchAsTypeSeeksAndFilters()
+        Dim form As Form = Open(GetType(FormSearchAsType))
+        Dim grid As iGrid = GridOf(form)
+        Click(grid, Centre(grid.Cells(3, 0).Bounds))
+        TypeText(grid, "germ")
+        Dim first As iGRow = grid.Rows.Cast(Of iGRow)().First(Function(r) r.Cells(0).Text.StartsWith("Germ"))
+        Assert.Same(first, grid.CurRow)
+        Ctl(Of RadioButton)(form, "fRadioButtonFilter").PerformClick()
+        Click(grid, Centre(grid.Cells(grid.CurRow.Index, 2).Bounds))
+        TypeText(grid, "500")
+        Assert.NotEmpty(Shown(grid))
+        Assert.All(Shown(grid), Sub(r) Assert.True(CInt(r.Cells(2).Value) > 500))
+        Assert.Equal(grid.Rows.Cast(Of iGRow)().Count(Function(r) CInt(r.Cells(2).Value) > 500), Shown(grid).Count)
+        PressKey(grid, Keys.Escape)
+        Assert.Equal(grid.Rows.Count, Shown(grid).Count)
+        CloseAll()
+    End Sub
+
+    ' J20: the Find box filters the names containing its text, built in and custom alike.
+    <Fact>
+    Public Sub CustomSearchAsTypeFiltersByBox()
+        Dim form As Form = Open(GetType(FormCustomSearchAsType))
+        Dim grid As iGrid = GridOf(form)
+        Ctl(Of TextBox)(form, "fTextBoxSearch").Text = "ab"
+        Dim builtIn As List(Of iGRow) = Shown(grid)
+        Assert.Equal(grid.Rows.Cast(Of iGRow)().Count(Function(r) r.Cells(1).Text.Contains("ab")), builtIn.Count)
+        Ctl(Of RadioButton)(form, "fRadioButtonCustom").PerformClick()
+        Assert.Equal(builtIn, Shown(grid))
+        Ctl(Of TextBox)(form, "fTextBoxSearch").Text = ""
+        Assert.Equal(10000, Shown(grid).Count)
+        CloseAll()
+    End Sub
+
+    ' J22: after a save, sorting, grouping and hiding a column are undone by Restore Layout.
+    <Fact>
+    Public Sub LayoutRestoresSavedColumns()
+        Dim form As Form = Open(GetType(FormLayout))
+        Dim grid As iGrid = GridOf(form)
+        Dim button As Button = Ctl(Of Button)(form, "fButtonSaveRestore")
+        Dim width As Integer = grid.Cols(1).Width
+        button.PerformClick()
+        Click(grid, Centre(grid.Header.Cells(0, 4).Bounds))
+        grid.Cols(1).Width = width + 40
+        Ctl(Of GroupBox)(form, "fGroupBoxVisibleCols").Controls.OfType(Of CheckBox)().Last().Checked = False
+        Assert.Equal(0, grid.Cols(4).SortIndex)
+        Assert.False(grid.Cols(5).Visible)
+        button.PerformClick()
+        Assert.Equal(-1, grid.Cols(4).SortIndex)
+        Assert.Equal(width, grid.Cols(1).Width)
+        Assert.True(grid.Cols(5).Visible)
+        Assert.True(Ctl(Of GroupBox)(form, "fGroupBoxVisibleCols").Controls.OfType(Of CheckBox)().Last().Checked)
+        CloseAll()
+    End Sub
+
+    ' J14: rows 2 to 4 selected in the left grid and dragged to the right one move there.
+    <Fact>
+    Public Sub DragDropMovesSelectedRows()
+        Dim form As Form = Open(GetType(FormDragDrop))
+        Dim left As iGrid = GridOf(form, "fGrid1"), right As iGrid = GridOf(form, "fGrid2")
+        Click(left, Centre(left.Cells(2, 0).Bounds))
+        Raise(left, "OnKeyDown", New KeyEventArgs(Keys.Down Or Keys.Shift))
+        Raise(left, "OnKeyDown", New KeyEventArgs(Keys.Down Or Keys.Shift))
+        Dim p As Point = Centre(left.Cells(3, 0).Bounds)
+        Dim drop As Point = left.PointToClient(right.PointToScreen(New Point(20, 40)))
+        Raise(left, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
+        Raise(left, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, drop.X, drop.Y, 0))
+        Raise(left, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, drop.X, drop.Y, 0))
+        Assert.Equal({"Cell[2, 0]", "Cell[3, 0]", "Cell[4, 0]"}, right.Rows.Cast(Of iGRow)().Select(Function(r) CStr(r.Cells(0).Value)))
+        Assert.Equal(27, left.Rows.Count)
+        Assert.Equal("Cell[5, 0]", left.Cells(2, 0).Value)
+        CloseAll()
+    End Sub
+
+End Class
