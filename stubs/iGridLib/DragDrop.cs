@@ -25,6 +25,7 @@ namespace EvteRio.Windows.iGridLib
             if (!Grids.ContainsKey(grid))
             {
                 grid.CellMouseDown += (s, e) => Press(grid, e);
+                grid.MouseDown += (s, e) => { if (e.Button != MouseButtons.Left) fRows = null; };
                 grid.MouseMove += (s, e) => Move(grid, e);
                 grid.MouseUp += (s, e) => Release(grid, e);
             }
@@ -35,7 +36,7 @@ namespace EvteRio.Windows.iGridLib
         {
             fDragging = false;
             fRows = null;
-            if (!Grids[grid][0] || Control.MouseButtons != MouseButtons.Left) return;
+            if (!Grids[grid][0]) return;
             var row = grid.Rows[e.RowIndex];
             fRows = row.Selected ? grid.SelectedRows.Where(r => r.Type == iGRowType.Normal).ToList() : new List<iGRow> { row };
             fDownPos = e.MousePos;

@@ -15,6 +15,12 @@ Public Class OpsTests
         Return grid.Rows.Cast(Of iGRow)().Where(Function(r) r.Visible AndAlso r.Type = iGRowType.Normal).ToList()
     End Function
 
+    Private Sub Drag(ByVal grid As Control, ByVal from As Point, ByVal [to] As Point)
+        Raise(grid, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, from.X, from.Y, 0))
+        Raise(grid, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, [to].X, [to].Y, 0))
+        Raise(grid, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, [to].X, [to].Y, 0))
+    End Sub
+
     ' J12: typing seeks the first name starting with the text; in Filter mode "500" keeps the values above 500.
     <Fact>
     Public Sub SearchAsTypeSeeksAndFilters()
@@ -32,7 +38,7 @@ Public Class OpsTests
         Assert.Equal(grid.Rows.Cast(Of iGRow)().Count(Function(r) CInt(r.Cells(2).Value) > 500), Shown(grid).Count)
         PressKey(grid, Keys.Escape)
         Assert.Equal(grid.Rows.Count, Shown(grid).Count)
-        CloseAll()
+        AnswerBoxes(AddressOf CloseAll)
     End Sub
 
     ' J20: the Find box filters the names containing its text, built in and custom alike.
@@ -47,7 +53,7 @@ Public Class OpsTests
         Assert.Equal(builtIn, Shown(grid))
         Ctl(Of TextBox)(form, "fTextBoxSearch").Text = ""
         Assert.Equal(10000, Shown(grid).Count)
-        CloseAll()
+        AnswerBoxes(AddressOf CloseAll)
     End Sub
 
     ' J22: after a save, sorting, grouping and hiding a column are undone by Restore Layout.
@@ -59,7 +65,11 @@ Public Class OpsTests
         Dim width As Integer = grid.Cols(1).Width
         button.PerformClick()
         Click(grid, Centre(grid.Header.Cells(0, 4).Bounds))
-        grid.Cols(1).Width = width + 40
+        Dim edge As Rectangle = grid.Header.Cells(0, 1).Bounds
+        Drag(grid, New Point(edge.Right - 1, edge.Y + 5), New Point(edge.Right + 39, edge.Y + 5))
+        Drag(grid, Centre(grid.Header.Cells(0, 2).Bounds), New Point(20, 8))
+        Assert.Equal(width + 40, grid.Cols(1).Width)
+        Assert.Contains(grid.Rows.Cast(Of iGRow)(), Function(r) r.Type = iGRowType.AutoGroupRow)
         Ctl(Of GroupBox)(form, "fGroupBoxVisibleCols").Controls.OfType(Of CheckBox)().Last().Checked = False
         Assert.Equal(0, grid.Cols(4).SortIndex)
         Assert.False(grid.Cols(5).Visible)
@@ -67,8 +77,9 @@ Public Class OpsTests
         Assert.Equal(-1, grid.Cols(4).SortIndex)
         Assert.Equal(width, grid.Cols(1).Width)
         Assert.True(grid.Cols(5).Visible)
+        Assert.DoesNotContain(grid.Rows.Cast(Of iGRow)(), Function(r) r.Type = iGRowType.AutoGroupRow)
         Assert.True(Ctl(Of GroupBox)(form, "fGroupBoxVisibleCols").Controls.OfType(Of CheckBox)().Last().Checked)
-        CloseAll()
+        AnswerBoxes(AddressOf CloseAll)
     End Sub
 
     ' J14: rows 2 to 4 selected in the left grid and dragged to the right one move there.
@@ -79,15 +90,11 @@ Public Class OpsTests
         Click(left, Centre(left.Cells(2, 0).Bounds))
         Raise(left, "OnKeyDown", New KeyEventArgs(Keys.Down Or Keys.Shift))
         Raise(left, "OnKeyDown", New KeyEventArgs(Keys.Down Or Keys.Shift))
-        Dim p As Point = Centre(left.Cells(3, 0).Bounds)
-        Dim drop As Point = left.PointToClient(right.PointToScreen(New Point(20, 40)))
-        Raise(left, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0))
-        Raise(left, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, drop.X, drop.Y, 0))
-        Raise(left, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, drop.X, drop.Y, 0))
+        Drag(left, Centre(left.Cells(3, 0).Bounds), left.PointToClient(right.PointToScreen(New Point(20, 40))))
         Assert.Equal({"Cell[2, 0]", "Cell[3, 0]", "Cell[4, 0]"}, right.Rows.Cast(Of iGRow)().Select(Function(r) CStr(r.Cells(0).Value)))
         Assert.Equal(27, left.Rows.Count)
         Assert.Equal("Cell[5, 0]", left.Cells(2, 0).Value)
-        CloseAll()
+        AnswerBoxes(AddressOf CloseAll)
     End Sub
 
 End Class
