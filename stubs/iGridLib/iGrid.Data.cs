@@ -53,11 +53,19 @@ namespace EvteRio.Windows.iGridLib
                 b.RemoveRange(1, b.Count - 1);
                 b.AddRange(children);
             }
-            var sortable = blocks.Where(b => b[0].Sortable).ToList();
-            var sorted = sortable.Select((b, i) => (b, i)).ToList();
-            sorted.Sort((x, y) => { int c = CompareRows(x.b[0], y.b[0], items); return c != 0 ? c : x.i.CompareTo(y.i); });
-            int k = 0;
-            return blocks.SelectMany(b => b[0].Sortable ? sorted[k++].b : b).ToList();
+            // A row that is not sortable stays in place and parts the rows sorted above it from those below.
+            var result = new List<iGRow>();
+            var run = new List<List<iGRow>>();
+            var byRows = Comparer<List<iGRow>>.Create((x, y) => CompareRows(x[0], y[0], items));
+            foreach (var b in blocks.Append(null))
+                if (b != null && b[0].Sortable) run.Add(b);
+                else
+                {
+                    result.AddRange(run.OrderBy(r => r, byRows).SelectMany(r => r));
+                    run.Clear();
+                    if (b != null) result.AddRange(b);
+                }
+            return result;
         }
 
         int CompareRows(iGRow a, iGRow b, IEnumerable<iGSortObject.Item> items)

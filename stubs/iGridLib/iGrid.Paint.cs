@@ -549,10 +549,13 @@ namespace EvteRio.Windows.iGridLib
                 : new Rectangle(b, ClientSize.Height - b - t, ClientSize.Width - 2 * b - (vShown ? t : 0), t);
             int near = v ? l.Bar.Top : l.Bar.Left, far = v ? l.Bar.Bottom : l.Bar.Right;
             Rectangle Piece(int at, int len) => v ? new Rectangle(l.Bar.X, at, t, len) : new Rectangle(at, l.Bar.Y, len, t);
+            // Buttons that don't fit beside the arrows and a short track share the room left.
+            int all = sb.CustomButtons.Sum(x => ButtonLength(x, t)), room = Math.Max(0, far - near - 3 * t);
+            int Len(int i) => all > room ? Math.Max(4, ButtonLength(sb.CustomButtons[i], t) * room / all) : ButtonLength(sb.CustomButtons[i], t);
             for (int i = 0; i < l.Buttons.Length; i++)
-                if (sb.CustomButtons[i].Align == iGScrollBarCustomButtonAlign.Near) { int n = ButtonLength(sb.CustomButtons[i], t); l.Buttons[i] = Piece(near, n); near += n; }
+                if (sb.CustomButtons[i].Align == iGScrollBarCustomButtonAlign.Near) { int n = Len(i); l.Buttons[i] = Piece(near, n); near += n; }
             for (int i = l.Buttons.Length - 1; i >= 0; i--)
-                if (sb.CustomButtons[i].Align != iGScrollBarCustomButtonAlign.Near) { int n = ButtonLength(sb.CustomButtons[i], t); far -= n; l.Buttons[i] = Piece(far, n); }
+                if (sb.CustomButtons[i].Align != iGScrollBarCustomButtonAlign.Near) { int n = Len(i); far -= n; l.Buttons[i] = Piece(far, n); }
             l.Back = Piece(near, t);
             l.Fwd = Piece(far - t, t);
             int track = Math.Max(0, far - near - 2 * t), max = ScrollMax(v), page = v ? CellsArea.Height : CellsArea.Width;
