@@ -53,12 +53,12 @@ namespace EvteRio.Windows.iGridLib
                 b.RemoveRange(1, b.Count - 1);
                 b.AddRange(children);
             }
-            // A row that is not sortable stays in place and parts the rows sorted above it from those below.
+            // A manual group row or a row that is not sortable stays in place and parts the rows sorted above it from those below.
             var result = new List<iGRow>();
             var run = new List<List<iGRow>>();
             var byRows = Comparer<List<iGRow>>.Create((x, y) => CompareRows(x[0], y[0], items));
             foreach (var b in blocks.Append(null))
-                if (b != null && b[0].Sortable) run.Add(b);
+                if (b != null && b[0].Sortable && b[0].Type == iGRowType.Normal) run.Add(b);
                 else
                 {
                     result.AddRange(run.OrderBy(r => r, byRows).SelectMany(r => r));

@@ -97,4 +97,35 @@ Public Class OpsTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
+    Private Function Names(ByVal grid As iGrid) As String()
+        Return grid.Rows.Cast(Of iGRow)().Where(Function(r) r.Index > 0 AndAlso r.Type = iGRowType.Normal).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray()
+    End Function
+
+    ' J4: a customers file of the test's own is shown with its total; a deleted row and a sort by Name are
+    ' saved on "Save changes?" and shown again on the next opening.
+    <Fact>
+    Public Sub MyCustomersSavesDataAndLayout()
+        Dim data As String = UseProgramFolder()
+        Dim customer As String = "<Customer><Type>1</Type><ID>{0}</ID><Name>{1}</Name><Country>3</Country><Patron>false</Patron><Sales>{2}</Sales><Debt>{3}</Debt></Customer>"
+        File.WriteAllText(Path.Combine(data, "MyCustomers.xml"), "<MyCustomersDS>" & String.Format(customer, "T-1", "Zeta Ltd", 500, 0) &
+            String.Format(customer, "T-2", "Mid GmbH", 1000, 20) & String.Format(customer, "T-3", "Alpha Oy", 100, 0) & "</MyCustomersDS>")
+        File.Delete(Path.Combine(data, "MyCustomersLayout.xml"))
+        Dim form As Form = Open(GetType(FormMyCustomers))
+        Dim grid As iGrid = GridOf(form)
+        Assert.Equal({"Zeta Ltd", "Mid GmbH", "Alpha Oy"}, Names(grid))
+        Assert.Equal("Sales: $1,600, Debt: $20", grid.Rows(grid.Rows.Count - 1).RowTextCell.Value)
+        Click(grid, Centre(grid.Header.Cells(0, grid.Cols("Name").Index).Bounds))
+        Assert.Equal({"Alpha Oy", "Mid GmbH", "Zeta Ltd"}, Names(grid))
+        Dim cell As Rectangle = grid.Cells(2, 0).Bounds
+        Click(grid, New Point(cell.X - 5, cell.Y + 5))
+        Assert.Equal({"Remove the selected rows?"}, AnswerBoxes(Sub() PressKey(grid, Keys.Delete)))
+        Assert.Equal("Sales: $600, Debt: $0", grid.Rows(grid.Rows.Count - 1).RowTextCell.Value)
+        Assert.Equal({"Save changes?"}, AnswerBoxes(Sub() form.Close(), DialogResult.Yes))
+        Assert.DoesNotContain("Mid GmbH", File.ReadAllText(Path.Combine(data, "MyCustomers.xml")))
+        grid = GridOf(Open(GetType(FormMyCustomers)))
+        Assert.Equal({"Alpha Oy", "Zeta Ltd"}, Names(grid))
+        Assert.Equal(0, grid.Cols("Name").SortIndex)
+        AnswerBoxes(AddressOf CloseAll)
+    End Sub
+
 End Class
