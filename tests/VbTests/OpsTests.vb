@@ -38,7 +38,7 @@ Public Class OpsTests
         Assert.Equal(grid.Rows.Cast(Of iGRow)().Count(Function(r) CInt(r.Cells(2).Value) > 500), Shown(grid).Count)
         PressKey(grid, Keys.Escape)
         Assert.Equal(grid.Rows.Count, Shown(grid).Count)
-        AnswerBoxes(AddressOf CloseAll)
+        CloseAll()
     End Sub
 
     ' J20: the Find box filters the names containing its text, built in and custom alike.
@@ -53,7 +53,7 @@ Public Class OpsTests
         Assert.Equal(builtIn, Shown(grid))
         Ctl(Of TextBox)(form, "fTextBoxSearch").Text = ""
         Assert.Equal(10000, Shown(grid).Count)
-        AnswerBoxes(AddressOf CloseAll)
+        CloseAll()
     End Sub
 
     ' J22: after a save, sorting, grouping and hiding a column are undone by Restore Layout.
@@ -79,7 +79,7 @@ Public Class OpsTests
         Assert.True(grid.Cols(5).Visible)
         Assert.DoesNotContain(grid.Rows.Cast(Of iGRow)(), Function(r) r.Type = iGRowType.AutoGroupRow)
         Assert.True(Ctl(Of GroupBox)(form, "fGroupBoxVisibleCols").Controls.OfType(Of CheckBox)().Last().Checked)
-        AnswerBoxes(AddressOf CloseAll)
+        CloseAll()
     End Sub
 
     ' J14: rows 2 to 4 selected in the left grid and dragged to the right one move there.
@@ -94,7 +94,7 @@ Public Class OpsTests
         Assert.Equal({"Cell[2, 0]", "Cell[3, 0]", "Cell[4, 0]"}, right.Rows.Cast(Of iGRow)().Select(Function(r) CStr(r.Cells(0).Value)))
         Assert.Equal(27, left.Rows.Count)
         Assert.Equal("Cell[5, 0]", left.Cells(2, 0).Value)
-        AnswerBoxes(AddressOf CloseAll)
+        CloseAll()
     End Sub
 
     Private Function Names(ByVal grid As iGrid) As String()
@@ -125,7 +125,7 @@ Public Class OpsTests
         grid = GridOf(Open(GetType(FormMyCustomers)))
         Assert.Equal({"Alpha Oy", "Zeta Ltd"}, Names(grid))
         Assert.Equal(0, grid.Cols("Name").SortIndex)
-        AnswerBoxes(AddressOf CloseAll)
+        CloseAll()
     End Sub
 
 End Class
