@@ -93,7 +93,7 @@ namespace EvteRio.Windows.iGridLib
                 if (fCurRow != null && !fCurRow.Visible && found.Count > 0) GoToFound(found[0], col);
             }
             fSearchRow = fCurRow;
-            ShowSearchText();
+            ShowSearchText(col);
         }
 
         bool Matches(iGCell cell, string text, iGMatchRule rule)
@@ -116,8 +116,8 @@ namespace EvteRio.Windows.iGridLib
             EnsureVisible(row, col);
         }
 
-        // The search text and the keyboard hint in a box at the bottom left of the cells.
-        void ShowSearchText()
+        // The search text and the keyboard hint in a box under (or over) the current row's searched cell.
+        void ShowSearchText(iGCol col)
         {
             var sat = SearchAsType;
             var s = sat.DisplaySearchText ? sat.fText : string.Empty;
@@ -127,7 +127,9 @@ namespace EvteRio.Windows.iGridLib
                 Controls.Add(fSearchLabel = new Label { AutoSize = true, BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle, BackColor = SystemColors.Info, ForeColor = SystemColors.InfoText });
             fSearchLabel.Text = s;
             var area = CellsAreaBounds;
-            fSearchLabel.Location = new Point(area.Left + 2, area.Bottom - fSearchLabel.PreferredHeight - 2);
+            var cell = fCurRow != null && col != null ? fCurRow.fCells[col.fIndex].Bounds : Rectangle.Empty;
+            int h = fSearchLabel.PreferredHeight, y = cell.IsEmpty ? area.Top : cell.Bottom + h > area.Bottom ? cell.Top - h : cell.Bottom;
+            fSearchLabel.Location = new Point(cell.IsEmpty ? area.Left : cell.Left, y);
             fSearchLabel.Show();
         }
     }
