@@ -128,4 +128,36 @@ Public Class OpsTests
         CloseAll()
     End Sub
 
+    Private Function GroupTexts(ByVal grid As iGrid) As String()
+        Return grid.Rows.Cast(Of iGRow)().Where(Function(r) r.Type = iGRowType.AutoGroupRow).Select(Function(r) CStr(r.RowTextCell.Value)).ToArray()
+    End Function
+
+    ' J7: the Label's properties under their categories; Alphabetic lists them A to Z without groups.
+    <Fact>
+    Public Sub PropertyGridViews()
+        Dim form As Form = Open(GetType(FormPropertyGrid))
+        Dim grid As iGrid = GridOf(form)
+        Assert.Equal({"Appearance", "Behavior", "Layout"}, GroupTexts(grid))
+        Ctl(Of RadioButton)(form, "fRadioButtonAlphabetic").PerformClick()
+        Assert.Empty(GroupTexts(grid))
+        Dim names As String() = grid.Rows.Cast(Of iGRow)().Select(Function(r) CStr(r.Cells("Name").Value)).ToArray()
+        Assert.Equal(names.OrderBy(Function(n) n, StringComparer.CurrentCulture), names)
+        CloseAll()
+    End Sub
+
+    ' Outlook View: Size arranges the letters under size category groups, each group's letters of one category.
+    <Fact>
+    Public Sub OutlookViewArrangesBySize()
+        Dim form As Form = Open(GetType(FormOutlookView))
+        Dim grid As iGrid = GridOf(form)
+        Assert.StartsWith("Received: ", GroupTexts(grid)(0))
+        Ctl(Of RadioButton)(form, "fRadioButtonSize").PerformClick()
+        Assert.All(GroupTexts(grid), Sub(t) Assert.StartsWith("Size: ", t))
+        Dim category As Object = Nothing
+        For Each r As iGRow In grid.Rows
+            If r.Type = iGRowType.AutoGroupRow Then category = grid.Cells(r.Index + 1, "SizeCategory").Value Else Assert.Equal(category, r.Cells("SizeCategory").Value)
+        Next
+        CloseAll()
+    End Sub
+
 End Class
