@@ -375,17 +375,18 @@ namespace EvteRio.Windows.iGridLib
         internal int CellContentWidth(iGCell cell)
         {
             var ind = cell.Eff("ContentIndent", DefaultIndent);
+            int extra = ind.Left + ind.Right + (HasIndent(cell) ? LevelIndent(cell.fRow) : 0) + 1;
             int w = (cell.Eff("CustomDrawFlags", iGCustomDrawFlags.None) & iGCustomDrawFlags.Foreground) != 0
-                ? Raised(new iGCustomDrawCellGetWidthEventArgs(0), OnCustomDrawCellGetWidth).Width
+                ? Raised(new iGCustomDrawCellGetWidthEventArgs(cell.fCol.Width - extra), OnCustomDrawCellGetWidth).Width
                 : TextRenderer.MeasureText(cell.Text, CellFont(cell), Size.Empty, Measure).Width + ImageWidth(CellImageList(cell), cell.ImageIndex);
-            return w + ind.Left + ind.Right + (HasIndent(cell) ? LevelIndent(cell.fRow) : 0) + 1;
+            return w + extra;
         }
 
         internal int CellContentHeight(iGCell cell, int width)
         {
             var ind = cell.Eff("ContentIndent", DefaultIndent);
             if ((cell.Eff("CustomDrawFlags", iGCustomDrawFlags.None) & iGCustomDrawFlags.Foreground) != 0)
-                return Raised(new iGCustomDrawCellGetHeightEventArgs(0), OnCustomDrawCellGetHeight).Height + ind.Top + ind.Bottom + 1;
+                return Raised(new iGCustomDrawCellGetHeightEventArgs(cell.fRow.Height - ind.Top - ind.Bottom - 1), OnCustomDrawCellGetHeight).Height + ind.Top + ind.Bottom + 1;
             var list = CellImageList(cell);
             var text = cell.Text.Length == 0 ? " " : cell.Text;
             width -= ind.Left + ind.Right + ImageWidth(list, cell.ImageIndex) + (HasIndent(cell) ? LevelIndent(cell.fRow) : 0);
@@ -413,7 +414,7 @@ namespace EvteRio.Windows.iGridLib
         {
             var h = col.fHdrCells[0];
             int w = (h.Eff("CustomDrawFlags", iGCustomDrawFlags.None) & iGCustomDrawFlags.Foreground) != 0
-                ? Raised(new iGCustomDrawColHdrGetWidthEventArgs(0), OnCustomDrawColHdrGetWidth).Width
+                ? Raised(new iGCustomDrawColHdrGetWidthEventArgs(col.Width - 8), OnCustomDrawColHdrGetWidth).Width
                 : TextRenderer.MeasureText(Convert.ToString(h.Value), HeaderFont(h), Size.Empty, Measure).Width + ImageWidth(h.Eff("ImageList", Header.ImageList), h.ImageIndex);
             return w + (SortObject.IndexOf(col) >= 0 ? 12 : 0) + 8;
         }
