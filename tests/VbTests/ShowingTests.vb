@@ -20,11 +20,6 @@ Public Class ShowingTests
         Return False
     End Function
 
-    ' Closes the forms; closing a sample description the first time shows a hint box, answered here.
-    Private Shared Sub Done()
-        AnswerBoxes(AddressOf CloseAll)
-    End Sub
-
     Private Shared Function Find(ByVal form As Form, ByVal name As String) As Control
         Return form.Controls.Find(name, True)(0)
     End Function
@@ -62,7 +57,7 @@ Public Class ShowingTests
         ComponentModel.TypeDescriptor.GetProperties(pen)("Color").SetValue(pen, Color.Black)
         cell = grid.Cells(last - 1, 3).Bounds
         Assert.True(Shows(Painted(grid), New Rectangle(cell.Left, cell.Bottom - 2, cell.Width, 2), Color.Black))
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -73,7 +68,7 @@ Public Class ShowingTests
         Dim fuchsia As iGRow = grid.Rows(1)
         Assert.Equal(iGRowType.ManualGroupRow, fuchsia.Type)
         Assert.True(Shows(b, fuchsia.RowTextCell.Bounds, Color.Fuchsia))
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -83,7 +78,7 @@ Public Class ShowingTests
         Assert.Matches("^The date is \d{4}/\d\d/\d\d The time is \d\d:\d\d:\d\d$", grid.Cells(5, 1).Text)
         Assert.Matches("^\(\d{3}\)\d{3}-\d\d-\d\d$", grid.Cells(5, 2).Text)
         Assert.Matches("^\d{3}\.\d{3}\.\d{3}\.\d{3}$", grid.Cells(5, 3).Text)
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -96,7 +91,7 @@ Public Class ShowingTests
         Dim span As Rectangle = grid.Header.Cells(1, 1).Bounds
         Assert.Equal(grid.Cells(0, 1).Bounds.Right, span.Right)
         Assert.Equal(grid.Cells(0, 3).Bounds.Left, span.Left)
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -110,7 +105,7 @@ Public Class ShowingTests
         Assert.Equal(grid.Rows.Count, CInt(grid.Cells(0, 0).Value))
         Assert.StartsWith("Thread #", grid.Cells(0, 1).Text)
         Assert.True(Shows(Painted(grid), grid.Cells(0, 1).Bounds, grid.Cells(0, 1).BackColor))
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -118,7 +113,7 @@ Public Class ShowingTests
         Dim grid As iGrid = GridOf(Open(GetType(FormImageSizes)))
         Assert.True(grid.Rows(2).Height >= 64 AndAlso grid.Cols(2).Width >= 64)
         Assert.True(grid.Rows(0).Height < 64 AndAlso grid.Cols(0).Width < grid.Cols(2).Width)
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -127,7 +122,7 @@ Public Class ShowingTests
         Assert.Equal(5, grid.Rows.Count)
         Assert.Equal("Cell text", grid.Cells(0, 0).Text)
         Assert.Equal("123", grid.Cells(2, 1).Text)
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -138,7 +133,7 @@ Public Class ShowingTests
         Dim b As Bitmap = Painted(grid)
         Assert.True(Shows(b, grid.Cells(0, 0).Bounds, Color.AliceBlue))
         Assert.True(Shows(b, grid.Cells(4, 1).Bounds, Color.BurlyWood))
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -146,7 +141,7 @@ Public Class ShowingTests
         Dim grid As iGrid = GridOf(Open(GetType(Tutorials.Form3)))
         Assert.Equal("Cherries", grid.Cells(2, 0).Text)
         Assert.True(grid.Cols(0).Width >= TextRenderer.MeasureText("Cherries", grid.Font, Size.Empty, TextFormatFlags.NoPadding).Width)
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -160,7 +155,7 @@ Public Class ShowingTests
         For i As Integer = 1 To grid.Rows.Count - 1
             Assert.True(grid.Cells(i - 1, 4).ForeColor.ToArgb() <= grid.Cells(i, 4).ForeColor.ToArgb())
         Next
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -171,7 +166,7 @@ Public Class ShowingTests
         Assert.True(Shows(b, grid.Header.Cells(0, 1).Bounds, Color.LightBlue))
         Assert.True(Shows(b, grid.Cells(0, 2).Bounds, Color.Black))
         Assert.False(Shows(b, grid.Cells(grid.Rows.Count - 1, 1).Bounds, Color.LightBlue))
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -182,7 +177,7 @@ Public Class ShowingTests
         Dim b As Bitmap = Painted(grid)
         Assert.True(Shows(b, grid.Cells(1, 1).Bounds, Color.Silver))
         Assert.True(Shows(b, grid.Header.Cells(0, 1).Bounds, Color.FromArgb(218, 220, 224)))
-        Done()
+        CloseAll()
     End Sub
 
     <Fact>
@@ -194,7 +189,7 @@ Public Class ShowingTests
         Assert.False(Shows(before, grid.Cells(0, 4).Bounds, Color.Black))
         Assert.True(Shows(b, grid.Cells(0, 4).Bounds, Color.Black))
         Assert.True(Shows(b, grid.Cells(7, 0).Bounds, Color.Black))
-        Done()
+        CloseAll()
     End Sub
 
 End Class
