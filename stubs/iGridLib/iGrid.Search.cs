@@ -78,8 +78,9 @@ namespace EvteRio.Windows.iGridLib
                 GoToFound(found.FirstOrDefault(r => sat.StartFromCurRow && fCurRow != null && r.fIndex >= fCurRow.fIndex) ?? found[0], col);
             if (sat.Mode == iGSearchAsTypeMode.Filter || fFilteredOut.Count > 0)
             {
+                var match = new HashSet<iGRow>(found);
                 var hide = new HashSet<iGRow>(text.Length == 0 || sat.Mode != iGSearchAsTypeMode.Filter ? Enumerable.Empty<iGRow>() :
-                    Rows.fList.Where(r => r.Type == iGRowType.Normal && (r.Visible || fFilteredOut.Contains(r)) && !found.Contains(r)
+                    Rows.fList.Where(r => r.Type == iGRowType.Normal && (r.Visible || fFilteredOut.Contains(r)) && !match.Contains(r)
                         && !(sat.FilterKeepCurRow && r == fCurRow)));
                 if (!hide.SetEquals(fFilteredOut))
                 {
