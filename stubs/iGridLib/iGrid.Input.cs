@@ -94,6 +94,7 @@ namespace EvteRio.Windows.iGridLib
         protected override void OnMouseMove(MouseEventArgs e)
         {
             base.OnMouseMove(e);
+            if (e.Button == MouseButtons.None) fPress = Press.None;
             var q = Phys(e.Location);
             var d = fDown;
             switch (fPress)

@@ -398,6 +398,7 @@ namespace EvteRio.Windows.iGridLib
                 else if (!string.IsNullOrEmpty(btn.Text))
                 {
                     var state = g.Save();
+                    g.IntersectClip(p);
                     g.TranslateTransform(p.X + p.Width / 2f, p.Y + p.Height / 2f);
                     if (v) g.RotateTransform(90);
                     using (var b = new SolidBrush(btn.Enabled ? fore : SystemColors.GrayText))
