@@ -161,6 +161,7 @@ namespace EvteRio.Windows.iGridLib
             get
             {
                 if (fValue == null || fValue is DBNull) return string.Empty;
+                if (fRow.fGrid.ComboText(this) is string item) return item;
                 var fmt = Eff<string>("FormatString", null);
                 var prov = Eff<IFormatProvider>("FormatProvider", null);
                 try
