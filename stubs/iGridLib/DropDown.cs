@@ -141,13 +141,16 @@ namespace EvteRio.Windows.iGridLib
             else if (e.KeyCode == Keys.Escape) fGrid.CancelEditCurCell();
         }
 
-        private void ListKeyPress(object sender, KeyPressEventArgs e)
+        private void ListKeyPress(object sender, KeyPressEventArgs e) => e.Handled = Typed(e.KeyChar);
+
+        // A character typed while the list is open (or the one that opened it) searches by DropDownMode.
+        internal bool Typed(char c)
         {
-            if (e.KeyChar == '\b') fTyped = fTyped.Length > 0 ? fTyped.Substring(0, fTyped.Length - 1) : "";
-            else if (!char.IsControl(e.KeyChar)) fTyped += e.KeyChar;
-            else return;
-            e.Handled = true;
+            if (c == '\b') fTyped = fTyped.Length > 0 ? fTyped.Substring(0, fTyped.Length - 1) : "";
+            else if (!char.IsControl(c)) fTyped += c;
+            else return false;
             if (SearchAsType.DropDownMode != iGSearchAsTypeMode.None) Search(fTyped, SearchAsType.DropDownMode);
+            return true;
         }
 
         private void DrawItem(object sender, DrawItemEventArgs e)

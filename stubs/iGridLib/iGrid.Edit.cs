@@ -58,7 +58,11 @@ namespace EvteRio.Windows.iGridLib
             if (!e.DoDefault) { fCustomEditCell = cell; return false; }
             fEditCell = cell;
             EnsureVisible(cell.fRow, cell.fCol);
-            if (dropDown || noText) OpenDrop(dd, false);
+            if (dropDown || noText)
+            {
+                OpenDrop(dd, false);
+                if (keyChar > ' ') (dd as iGDropDownList)?.Typed(keyChar);
+            }
             else ShowTextBox(cell, keyChar == '\0' || keyChar == '\r' ? e.Text ?? "" : keyChar.ToString(), keyChar > ' ');
             return true;
         }
@@ -209,8 +213,9 @@ namespace EvteRio.Windows.iGridLib
                 text = Convert.ToString(fDrop.SelectedItem);
             }
             else if (fTextBox?.Parent != null) value = Parse(cell, text = fTextBox.Text, out ex);
-            else { CancelEditCurCell(); return false; }
-            return Commit(cell, text, value, ex);
+            else { CancelEditCurCell(); return true; }
+            Commit(cell, text, value, ex);
+            return true;
         }
 
         public void CancelEditCurCell()
@@ -325,7 +330,7 @@ namespace EvteRio.Windows.iGridLib
         }
 
         // A mouse press on a cell: leaving the edited cell commits it; a press on the cell's check box,
-        // combo button or ellipsis button acts on it and makes the cell current (true: handled here).
+        // combo button or ellipsis button acts on it (true: handled here).
         internal bool EditMouseDown(iGCell cell, MouseEventArgs e)
         {
             Hook();
@@ -336,7 +341,6 @@ namespace EvteRio.Windows.iGridLib
             ButtonRects(cell, r, out var combo, out var ellipsis);
             bool onCheck = IsCheck(cell) && CheckRect(cell, r).Contains(e.Location);
             if (!ellipsis.Contains(e.Location) && !combo.Contains(e.Location) && !onCheck) return false;
-            if (fCurCell != cell) SetCurCell(cell);
             if (ellipsis.Contains(e.Location))
             {
                 CommitEditCurCell();
@@ -371,9 +375,8 @@ namespace EvteRio.Windows.iGridLib
         void TrackHot(Point p)
         {
             fMouse = p;
-            var col = CellsAreaBounds.Contains(p) ? Cols.FromX(p.X) : null;
-            var row = col == null ? null : DisplayedRows().FirstOrDefault(r => RowTop(r) <= p.Y && p.Y < RowTop(r) + r.Height);
-            var hot = row?.fCells[col.fIndex];
+            var h = HitTest(p);
+            var hot = h.Area == iGHitArea.Cell ? h.Cell : null;
             if (fHotCell != null && fHotCell != hot) Invalidate(fHotCell.Bounds);
             if (hot != null) Invalidate(hot.Bounds);
             fHotCell = hot;

@@ -28,7 +28,7 @@ Public Class EditingTests
         EditCurCell(grid, ChrW(0), "Kiwis")
         Assert.Equal("Kiwis", grid.Cells(1, 0).Value)
         Assert.Equal("RequestEdit for row 1, column 0, started by the mouse or F2: editing.", form.Controls.Find("fLabelRequestEdit", True)(0).Text)
-        CloseAll()
+        AnswerBoxes(AddressOf CloseAll)
     End Sub
 
     ' J44: Modified is refused with a message; Currency is edited as its raw number.
@@ -44,7 +44,7 @@ Public Class EditingTests
         Editor(grid).Text = "42"
         PressKey(Editor(grid), Keys.Enter)
         Assert.Equal(42, grid.CurCell.Value)
-        CloseAll()
+        AnswerBoxes(AddressOf CloseAll)
     End Sub
 
     ' J13: typing in the Text column lists the cultures that start with the text; Enter takes the first.
@@ -61,7 +61,7 @@ Public Class EditingTests
         Dim first As String = list.Items(0).ToString()
         PressKey(Editor(grid), Keys.Enter)
         Assert.Equal(first, grid.Cells(0, 0).Value)
-        CloseAll()
+        AnswerBoxes(AddressOf CloseAll)
     End Sub
 
 End Class
