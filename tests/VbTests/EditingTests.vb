@@ -1,33 +1,43 @@
-' Editing in cells: the samples' handlers see the edits a user makes and what they set back is honoured.
+' Editing in cells through the grid's own mouse and keyboard handling: the samples' handlers see the edits
+' and what they set back is honoured.
 Public Class EditingTests
 
     Private Function Editor(ByVal grid As iGrid) As TextBox
         Return grid.Controls.OfType(Of TextBox)().FirstOrDefault()
     End Function
 
-    ' Edits the current cell: starts as by keyChar, replaces the editor's text and presses Enter.
-    Private Sub EditCurCell(ByVal grid As iGrid, ByVal keyChar As Char, ByVal text As String)
-        Assert.True(grid.RequestEditCurCell(keyChar))
-        Editor(grid).Text = text
-        PressKey(Editor(grid), Keys.Enter)
-    End Sub
-
     Private Function OpenList(ByVal form As Form) As ListBox
         Return form.Controls.OfType(Of ListBox)().FirstOrDefault()
     End Function
 
-    ' J24: read-only column refuses editing; RequestEdit tells how editing started.
+    Private Function Center(ByVal cell As iGCell) As Point
+        Return New Point(cell.Bounds.X + cell.Bounds.Width \ 2, cell.Bounds.Y + cell.Bounds.Height \ 2)
+    End Function
+
+    ' The button at the cell's right edge (ellipsis, or combo when there is none).
+    Private Function RightButton(ByVal cell As iGCell) As Point
+        Return New Point(cell.Bounds.Right - 6, cell.Bounds.Y + cell.Bounds.Height \ 2)
+    End Function
+
+    Private Sub Commit(ByVal grid As iGrid, ByVal text As String)
+        Editor(grid).Text = text
+        PressKey(Editor(grid), Keys.Enter)
+    End Sub
+
+    ' J24: the read-only column refuses F2; typing starts editing and RequestEdit tells by which key.
     <Fact>
     Public Sub EditingModesHonourReadOnlyAndRequestEdit()
         Dim form As Form = Open(GetType(FormEditingModes))
         Dim grid As iGrid = GridOf(form)
         DirectCast(form.Controls.Find("fCheckBoxReadOnlyCol", True)(0), CheckBox).Checked = True
-        grid.SetCurCell(1, 1)
-        Assert.False(grid.RequestEditCurCell(ChrW(0)))
-        grid.SetCurCell(1, 0)
-        EditCurCell(grid, ChrW(0), "Kiwis")
+        Click(grid, Center(grid.Cells(1, 1)))
+        PressKey(grid, Keys.F2)
+        Assert.Null(Editor(grid))
+        Click(grid, Center(grid.Cells(1, 0)))
+        TypeText(grid, "K")
+        Assert.Equal("RequestEdit for row 1, column 0, started by the key 'K': editing.", form.Controls.Find("fLabelRequestEdit", True)(0).Text)
+        Commit(grid, "Kiwis")
         Assert.Equal("Kiwis", grid.Cells(1, 0).Value)
-        Assert.Equal("RequestEdit for row 1, column 0, started by the mouse or F2: editing.", form.Controls.Find("fLabelRequestEdit", True)(0).Text)
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
@@ -36,14 +46,14 @@ Public Class EditingTests
     Public Sub CellPropertiesEditCurrencyAsNumber()
         Dim form As Form = Open(GetType(FormCellProperties))
         Dim grid As iGrid = GridOf(form, "fGridFormatted")
-        grid.SetCurCell(0, grid.Cols("Modified").Index)
-        Assert.Equal({"This field cannot be edited"}, AnswerBoxes(Sub() grid.RequestEditCurCell(ChrW(0))))
-        grid.SetCurCell(0, grid.Cols("Currency").Index)
-        Assert.True(grid.RequestEditCurCell(ChrW(0)))
-        Assert.Equal(grid.CurCell.Value.ToString(), Editor(grid).Text)
-        Editor(grid).Text = "42"
-        PressKey(Editor(grid), Keys.Enter)
-        Assert.Equal(42, grid.CurCell.Value)
+        Click(grid, Center(grid.Cells(0, "Modified")))
+        Assert.Equal({"This field cannot be edited"}, AnswerBoxes(Sub() PressKey(grid, Keys.F2)))
+        Dim cell As iGCell = grid.Cells(0, "Currency")
+        cell.EnsureVisible()
+        Click(grid, Center(cell), True)
+        Assert.Equal(cell.Value.ToString(), Editor(grid).Text)
+        Commit(grid, "42")
+        Assert.Equal(42, cell.Value)
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
@@ -52,15 +62,96 @@ Public Class EditingTests
     Public Sub AutoCompleteFiltersCultures()
         Dim form As Form = Open(GetType(FormAutoComplete))
         Dim grid As iGrid = GridOf(form)
-        grid.SetCurCell(0, 0)
-        Assert.True(grid.RequestEditCurCell("F"c))
+        Click(grid, Center(grid.Cells(0, 0)))
+        TypeText(grid, "F")
         Editor(grid).Text = "Fre"
         Dim list As ListBox = OpenList(form)
-        Assert.True(list.Items.Count > 0)
+        Assert.NotEmpty(list.Items)
         Assert.All(list.Items.Cast(Of Object)(), Sub(i) Assert.StartsWith("Fre", i.ToString()))
         Dim first As String = list.Items(0).ToString()
         PressKey(Editor(grid), Keys.Enter)
         Assert.Equal(first, grid.Cells(0, 0).Value)
+        AnswerBoxes(AddressOf CloseAll)
+    End Sub
+
+    ' J26: a click on an ellipsis button runs the form's EllipsisButtonClick handler.
+    <Fact>
+    Public Sub EllipsisButtonClickShowsMessage()
+        Dim form As Form = Open(GetType(FormEllipsisButtons))
+        Dim grid As iGrid = GridOf(form)
+        Assert.Equal({"An ellipsis button is clicked."}, AnswerBoxes(Sub() Click(grid, RightButton(grid.Cells(3, 0)))))
+        AnswerBoxes(AddressOf CloseAll)
+    End Sub
+
+    ' J55: the older twin's DrawEllipsisButtonForeground paints a red box on the last column's buttons.
+    <Fact>
+    Public Sub EllipsisBtnsLastColumnButtonsAreRed()
+        Dim form As Form = Open(GetType(FormEllipsisBtns))
+        Dim grid As iGrid = GridOf(form)
+        Dim b As New Bitmap(grid.Width, grid.Height)
+        grid.DrawToBitmap(b, New Rectangle(Point.Empty, grid.Size))
+        Dim r As Rectangle = grid.Cells(0, grid.Cols.Count - 1).Bounds
+        Dim red As Boolean = False
+        For x As Integer = r.Right - 20 To r.Right - 1
+            For y As Integer = r.Top To r.Bottom - 1
+                Dim c As Color = b.GetPixel(x, y)
+                red = red OrElse c.R > 150 AndAlso c.G < 60 AndAlso c.B < 60
+            Next
+        Next
+        Assert.True(red)
+        AnswerBoxes(AddressOf CloseAll)
+    End Sub
+
+    ' J8: the combo button opens the coloured list; a disabled country can't be picked, an enabled one can.
+    <Fact>
+    Public Sub DropDownColorsRefuseDisabledItems()
+        Dim form As Form = Open(GetType(FormDropDownColors))
+        Dim grid As iGrid = GridOf(form)
+        Dim cell As iGCell = grid.Cells(0, 0)
+        Click(grid, Center(cell))
+        Click(grid, RightButton(cell))
+        Dim list As ListBox = OpenList(form)
+        For Each country As String In {"Canada", "Spain"}
+            list.SelectedIndex = list.Items.Cast(Of Object)().ToList().FindIndex(Function(i) i.ToString() = country)
+            Dim r As Rectangle = list.GetItemRectangle(list.SelectedIndex)
+            Raise(list, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 2, 0))
+            Assert.Equal(country = "Canada", OpenList(form) IsNot Nothing)
+        Next
+        Assert.Equal("Spain", cell.Text)
+        AnswerBoxes(AddressOf CloseAll)
+    End Sub
+
+    ' J50: a cell with a list of its own: F4 opens it, Enter in it takes the chosen answer.
+    <Fact>
+    Public Sub TutorialComboCellHasItsOwnList()
+        Dim form As Form = Open(GetType(Tutorials.Form4))
+        Dim grid As iGrid = GridOf(form)
+        Click(grid, Center(grid.Cells(0, 1)))
+        PressKey(grid, Keys.F4)
+        Dim list As ListBox = OpenList(form)
+        Assert.Equal({"Yes", "No"}, list.Items.Cast(Of Object)().Select(Function(i) i.ToString()))
+        list.SelectedIndex = 1
+        PressKey(list, Keys.Enter)
+        Assert.Equal("No", grid.Cells(0, 1).Value)
+        AnswerBoxes(AddressOf CloseAll)
+    End Sub
+
+    ' J45: typing into the test grid and committing logs the editing events with their arguments.
+    <Fact>
+    Public Sub WatchingEventsLogsEditing()
+        Dim form As Form = Open(GetType(FormWatchingEvents))
+        Dim grid As iGrid = GridOf(form, "fGridMain")
+        DirectCast(form.Controls.Find("fButtonCheckAll", True)(0), Button).PerformClick()
+        Click(grid, Center(grid.Cells(2, 3)))
+        TypeText(grid, "x")
+        Commit(grid, "xy")
+        Dim log As iGrid = GridOf(form, "fGridEvents")
+        Dim names As List(Of String) = log.Rows.Cast(Of iGRow)().Select(Function(r) CStr(r.Cells("name").Value)).ToList()
+        For Each name As String In {"RequestEdit", "TextBoxTextChanged", "TextBoxKeyDown", "BeforeCommitEdit", "AfterCommitEdit"}
+            Assert.Contains(name, names)
+        Next
+        Assert.Contains("NewText = xy", CStr(log.Cells(names.LastIndexOf("BeforeCommitEdit"), "args").Value))
+        Assert.Equal("xy", grid.Cells(2, 3).Value)
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
