@@ -132,7 +132,17 @@ Public Class OpsTests
         Return grid.Rows.Cast(Of iGRow)().Where(Function(r) r.Type = iGRowType.AutoGroupRow).Select(Function(r) CStr(r.RowTextCell.Value)).ToArray()
     End Function
 
-    ' J7: the Label's properties under their categories; Alphabetic lists them A to Z without groups.
+    ' Double-clicks the Value of a property, types the text, presses Enter; returns the message boxes' texts.
+    Private Function EditValue(ByVal grid As iGrid, ByVal name As String, ByVal text As String) As List(Of String)
+        Dim row As iGRow = grid.Rows.Cast(Of iGRow)().First(Function(r) r.Type = iGRowType.Normal AndAlso CStr(r.Cells("Name").Value) = name)
+        Click(grid, Centre(row.Cells("Value").Bounds), True)
+        Dim editor As TextBox = grid.Controls.OfType(Of TextBox)().First()
+        editor.Text = text
+        Return AnswerBoxes(Sub() PressKey(editor, Keys.Enter))
+    End Function
+
+    ' J7: the Label's properties under their categories; Alphabetic lists them A to Z without groups; edits
+    ' change the Label, a font or colour text that doesn't convert is refused with a message.
     <Fact>
     Public Sub PropertyGridViews()
         Dim form As Form = Open(GetType(FormPropertyGrid))
@@ -142,6 +152,15 @@ Public Class OpsTests
         Assert.Empty(GroupTexts(grid))
         Dim names As String() = grid.Rows.Cast(Of iGRow)().Select(Function(r) CStr(r.Cells("Name").Value)).ToArray()
         Assert.Equal(names.OrderBy(Function(n) n, StringComparer.CurrentCulture), names)
+        Dim label As Label = Ctl(Of Label)(form, "fLabel")
+        Dim font As Font = label.Font
+        Assert.Empty(EditValue(grid, "Text", "Hello"))
+        Assert.Empty(EditValue(grid, "Location", "20, 30"))
+        Assert.Single(EditValue(grid, "Font", "Arial, abc"))
+        Assert.Single(EditValue(grid, "BackColor", "1, 2"))
+        Assert.Equal("Hello", label.Text)
+        Assert.Equal(New Point(20, 30), label.Location)
+        Assert.Same(font, label.Font)
         CloseAll()
     End Sub
 
