@@ -237,6 +237,7 @@ namespace EvteRio.Windows.iGridLib
             if (e.Result == iGEditResult.Revert || e.Exception != null && e.NewValue == null) return false;
             cell.Value = e.NewValue;
             OnAfterCommitEdit(new iGAfterCommitEditEventArgs(cell.RowIndex, cell.ColIndex));
+            AfterValueCommitted(cell);
             return true;
         }
 
