@@ -100,7 +100,8 @@ namespace EvteRio.Windows.iGridLib
             fTextBox.Font = CellFont(cell);
             fTextBox.BackColor = cell.Eff("BackColor", BackColor);
             fTextBox.ForeColor = cell.Eff("ForeColor", ForeColor);
-            if (!fTextBox.Multiline) r = new Rectangle(r.X + 2, r.Y + Math.Max(0, (r.Height - fTextBox.PreferredHeight) / 2), r.Width - 2, Math.Min(r.Height, fTextBox.PreferredHeight));
+            int h = Math.Min(r.Height, fTextBox.PreferredHeight);
+            if (!fTextBox.Multiline) r = new Rectangle(r.X + 2, align <= 4 ? r.Y + 1 : align >= 256 ? r.Bottom - h : r.Y + (r.Height - h) / 2, r.Width - 2, h);
             fTextBox.Bounds = r;
             Controls.Add(fTextBox);
             fTextBox.Visible = true;
