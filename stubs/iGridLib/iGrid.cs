@@ -78,22 +78,22 @@ namespace EvteRio.Windows.iGridLib
         public Color CellCtrlBackColor { get; set; }
         public Color CellCtrlForeColor { get; set; }
         public bool ColorizeRowLevelIndent { get; set; } = true;
-        public Color CurCellBackColor { get; set; }
-        public Color CurCellForeColor { get; set; }
+        public Color CurCellBackColor { get => Setting(Color.Empty); set => Put(value); }
+        public Color CurCellForeColor { get => Setting(Color.Empty); set => Put(value); }
         public IiGControlPaint CustomControlPaint { get; set; }
-        public bool DrawAsFocused { get; set; }
+        public bool DrawAsFocused { get => Setting(false); set => Put(value); }
         public Image EllipsisButtonGlyph { get; set; }
-        public bool FocusRect { get; set; } = true;
-        public Color FocusRectColor1 { get; set; } = Color.Black;
-        public Color FocusRectColor2 { get; set; } = Color.White;
+        public bool FocusRect { get => Setting(true); set => Put(value); }
+        public Color FocusRectColor1 { get => Setting(Color.Black); set => Put(value); }
+        public Color FocusRectColor2 { get => Setting(Color.White); set => Put(value); }
         public iGCellStyle[] GroupRowLevelStyles { get; set; }
         public iGHighlightSelCellItems HighlightSelCellItems { get; set; }
         public ImageList ImageList { get; set; }
         public bool ImmediateRowResizing { get; set; }
         public iGPressedMouseMoveMode PressedMouseMoveMode { get; set; }
         public bool ReadOnly { get; set; }
-        public bool RowMode { get; set; }
-        public bool RowModeHasCurCell { get; set; }
+        public bool RowMode { get => Setting(false); set => Put(value); }
+        public bool RowModeHasCurCell { get => Setting(false); set => Put(value); }
         public iGRowResizeMode RowResizeMode { get; set; } = iGRowResizeMode.RowHeader;
         public iGRowSelectionInCellModeTypes RowSelectionInCellMode { get; set; } = iGRowSelectionInCellModeTypes.MultipleRows;
         public int RowTextEndColFar { get; set; }
@@ -101,21 +101,26 @@ namespace EvteRio.Windows.iGridLib
         bool fRowTextVisible;
         public bool RowTextVisible { get => fRowTextVisible; set { fRowTextVisible = value; Changed(); } }
         public bool ScrollGroupRows { get; set; }
-        public Color SelCellsBackColor { get; set; } = SystemColors.Highlight;
-        public Color SelCellsBackColorNoFocus { get; set; } = SystemColors.Control;
-        public Color SelCellsForeColor { get; set; } = SystemColors.HighlightText;
-        public Color SelCellsForeColorNoFocus { get; set; } = SystemColors.ControlText;
-        public Color SelRowsBackColor { get; set; } = SystemColors.Highlight;
-        public Color SelRowsBackColorNoFocus { get; set; } = SystemColors.Control;
-        public Color SelRowsForeColor { get; set; } = SystemColors.HighlightText;
-        public Color SelRowsForeColorNoFocus { get; set; } = SystemColors.ControlText;
-        public iGSelectionMode SelectionMode { get; set; } = iGSelectionMode.One;
-        public bool ShowControlsInAllCells { get; set; }
+        public Color SelCellsBackColor { get => Setting(SystemColors.Highlight); set => Put(value); }
+        public Color SelCellsBackColorNoFocus { get => Setting(SystemColors.Control); set => Put(value); }
+        public Color SelCellsForeColor { get => Setting(SystemColors.HighlightText); set => Put(value); }
+        public Color SelCellsForeColorNoFocus { get => Setting(SystemColors.ControlText); set => Put(value); }
+        public Color SelRowsBackColor { get => Setting(SystemColors.Highlight); set => Put(value); }
+        public Color SelRowsBackColorNoFocus { get => Setting(SystemColors.Control); set => Put(value); }
+        public Color SelRowsForeColor { get => Setting(SystemColors.HighlightText); set => Put(value); }
+        public Color SelRowsForeColorNoFocus { get => Setting(SystemColors.ControlText); set => Put(value); }
+        public iGSelectionMode SelectionMode { get => Setting(iGSelectionMode.One); set => Put(value); }
+        public bool ShowControlsInAllCells { get => Setting(false); set => Put(value); }
         public bool SilentValidation { get; set; }
         public bool SingleClickEdit { get; set; }
         public bool SortByLevels { get; set; }
         public iGCol TreeCol { get; set; }
         public bool UseXPStyles { get; set; } = true;
+
+        // Settings whose change repaints the grid.
+        readonly Dictionary<string, object> fSettings = new Dictionary<string, object>();
+        T Setting<T>(T def, [System.Runtime.CompilerServices.CallerMemberName] string n = null) => fSettings.TryGetValue(n, out var v) ? (T)v : def;
+        void Put(object v, [System.Runtime.CompilerServices.CallerMemberName] string n = null) { fSettings[n] = v; Changed(); }
 
         public bool Redraw
         {
