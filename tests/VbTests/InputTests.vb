@@ -199,6 +199,7 @@ Public Class InputTests
                                                Return Enumerable.Range(cell.Left, cell.Width).Any(Function(x) bmp.GetPixel(x, cell.Top + 2).R > bmp.GetPixel(x, cell.Top + 2).G + 30)
                                            End Using
                                        End Function
+        Raise(grid, "OnMouseLeave", EventArgs.Empty)
         Assert.False(pink())
         Hover(grid, Center(cell))
         Assert.True(pink())
