@@ -10,10 +10,6 @@ Public Class EditingTests
         Return form.Controls.OfType(Of ListBox)().FirstOrDefault()
     End Function
 
-    Private Function Center(ByVal cell As iGCell) As Point
-        Return New Point(cell.Bounds.X + cell.Bounds.Width \ 2, cell.Bounds.Y + cell.Bounds.Height \ 2)
-    End Function
-
     ' The button at the cell's right edge (ellipsis, or combo when there is none).
     Private Function RightButton(ByVal cell As iGCell) As Point
         Return New Point(cell.Bounds.Right - 6, cell.Bounds.Y + cell.Bounds.Height \ 2)
@@ -30,10 +26,10 @@ Public Class EditingTests
         Dim form As Form = Open(GetType(FormEditingModes))
         Dim grid As iGrid = GridOf(form)
         DirectCast(form.Controls.Find("fCheckBoxReadOnlyCol", True)(0), CheckBox).Checked = True
-        Click(grid, Center(grid.Cells(1, 1)))
+        Click(grid, Center(grid.Cells(1, 1).Bounds))
         PressKey(grid, Keys.F2)
         Assert.Null(Editor(grid))
-        Click(grid, Center(grid.Cells(1, 0)))
+        Click(grid, Center(grid.Cells(1, 0).Bounds))
         TypeText(grid, "K")
         Assert.Equal("RequestEdit for row 1, column 0, started by the key 'K': editing.", form.Controls.Find("fLabelRequestEdit", True)(0).Text)
         Commit(grid, "Kiwis")
@@ -46,11 +42,11 @@ Public Class EditingTests
     Public Sub CellPropertiesEditCurrencyAsNumber()
         Dim form As Form = Open(GetType(FormCellProperties))
         Dim grid As iGrid = GridOf(form, "fGridFormatted")
-        Click(grid, Center(grid.Cells(0, "Modified")))
+        Click(grid, Center(grid.Cells(0, "Modified").Bounds))
         Assert.Equal({"This field cannot be edited"}, AnswerBoxes(Sub() PressKey(grid, Keys.F2)))
         Dim cell As iGCell = grid.Cells(0, "Currency")
         cell.EnsureVisible()
-        Click(grid, Center(cell), True)
+        Click(grid, Center(cell.Bounds), True)
         Assert.Equal(cell.Value.ToString(), Editor(grid).Text)
         Commit(grid, "42")
         Assert.Equal(42, cell.Value)
@@ -62,7 +58,7 @@ Public Class EditingTests
     Public Sub AutoCompleteFiltersCultures()
         Dim form As Form = Open(GetType(FormAutoComplete))
         Dim grid As iGrid = GridOf(form)
-        Click(grid, Center(grid.Cells(0, 0)))
+        Click(grid, Center(grid.Cells(0, 0).Bounds))
         TypeText(grid, "F")
         Editor(grid).Text = "Fre"
         Dim list As ListBox = OpenList(form)
@@ -108,7 +104,7 @@ Public Class EditingTests
         Dim form As Form = Open(GetType(FormDropDownColors))
         Dim grid As iGrid = GridOf(form)
         Dim cell As iGCell = grid.Cells(0, 0)
-        Click(grid, Center(cell))
+        Click(grid, Center(cell.Bounds))
         Click(grid, RightButton(cell))
         Dim list As ListBox = OpenList(form)
         For Each country As String In {"Canada", "Spain"}
@@ -126,7 +122,7 @@ Public Class EditingTests
     Public Sub TutorialComboCellHasItsOwnList()
         Dim form As Form = Open(GetType(Tutorials.Form4))
         Dim grid As iGrid = GridOf(form)
-        Click(grid, Center(grid.Cells(0, 1)))
+        Click(grid, Center(grid.Cells(0, 1).Bounds))
         PressKey(grid, Keys.F4)
         Dim list As ListBox = OpenList(form)
         Assert.Equal({"Yes", "No"}, list.Items.Cast(Of Object)().Select(Function(i) i.ToString()))
@@ -142,7 +138,7 @@ Public Class EditingTests
         Dim form As Form = Open(GetType(FormWatchingEvents))
         Dim grid As iGrid = GridOf(form, "fGridMain")
         DirectCast(form.Controls.Find("fButtonCheckAll", True)(0), Button).PerformClick()
-        Click(grid, Center(grid.Cells(2, 3)))
+        Click(grid, Center(grid.Cells(2, 3).Bounds))
         TypeText(grid, "x")
         Commit(grid, "xy")
         Dim log As iGrid = GridOf(form, "fGridEvents")

@@ -2,10 +2,6 @@
 ' J52, J53, Outlook View), given through the grid's own input handlers.
 Public Class InputTests
 
-    Private Shared Function Center(ByVal r As Rectangle) As Point
-        Return New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
-    End Function
-
     Private Shared Sub Hover(ByVal grid As iGrid, ByVal p As Point)
         Raise(grid, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y, 0))
     End Sub

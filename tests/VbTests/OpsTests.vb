@@ -7,10 +7,6 @@ Public Class OpsTests
         Return DirectCast(form.Controls.Find(name, True)(0), T)
     End Function
 
-    Private Function Centre(ByVal r As Rectangle) As Point
-        Return New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
-    End Function
-
     Private Function Shown(ByVal grid As iGrid) As List(Of iGRow)
         Return grid.Rows.Cast(Of iGRow)().Where(Function(r) r.Visible AndAlso r.Type = iGRowType.Normal).ToList()
     End Function
@@ -26,12 +22,12 @@ Public Class OpsTests
     Public Sub SearchAsTypeSeeksAndFilters()
         Dim form As Form = Open(GetType(FormSearchAsType))
         Dim grid As iGrid = GridOf(form)
-        Click(grid, Centre(grid.Cells(3, 0).Bounds))
+        Click(grid, Center(grid.Cells(3, 0).Bounds))
         TypeText(grid, "germ")
         Dim first As iGRow = grid.Rows.Cast(Of iGRow)().First(Function(r) r.Cells(0).Text.StartsWith("Germ"))
         Assert.Same(first, grid.CurRow)
         Ctl(Of RadioButton)(form, "fRadioButtonFilter").PerformClick()
-        Click(grid, Centre(grid.Cells(grid.CurRow.Index, 2).Bounds))
+        Click(grid, Center(grid.Cells(grid.CurRow.Index, 2).Bounds))
         TypeText(grid, "500")
         Assert.NotEmpty(Shown(grid))
         Assert.All(Shown(grid), Sub(r) Assert.True(CInt(r.Cells(2).Value) > 500))
@@ -64,10 +60,10 @@ Public Class OpsTests
         Dim button As Button = Ctl(Of Button)(form, "fButtonSaveRestore")
         Dim width As Integer = grid.Cols(1).Width
         button.PerformClick()
-        Click(grid, Centre(grid.Header.Cells(0, 4).Bounds))
+        Click(grid, Center(grid.Header.Cells(0, 4).Bounds))
         Dim edge As Rectangle = grid.Header.Cells(0, 1).Bounds
         Drag(grid, New Point(edge.Right - 1, edge.Y + 5), New Point(edge.Right + 39, edge.Y + 5))
-        Drag(grid, Centre(grid.Header.Cells(0, 2).Bounds), New Point(20, 8))
+        Drag(grid, Center(grid.Header.Cells(0, 2).Bounds), New Point(20, 8))
         Assert.Equal(width + 40, grid.Cols(1).Width)
         Assert.Contains(grid.Rows.Cast(Of iGRow)(), Function(r) r.Type = iGRowType.AutoGroupRow)
         Ctl(Of GroupBox)(form, "fGroupBoxVisibleCols").Controls.OfType(Of CheckBox)().Last().Checked = False
@@ -87,10 +83,10 @@ Public Class OpsTests
     Public Sub DragDropMovesSelectedRows()
         Dim form As Form = Open(GetType(FormDragDrop))
         Dim left As iGrid = GridOf(form, "fGrid1"), right As iGrid = GridOf(form, "fGrid2")
-        Click(left, Centre(left.Cells(2, 0).Bounds))
+        Click(left, Center(left.Cells(2, 0).Bounds))
         Raise(left, "OnKeyDown", New KeyEventArgs(Keys.Down Or Keys.Shift))
         Raise(left, "OnKeyDown", New KeyEventArgs(Keys.Down Or Keys.Shift))
-        Drag(left, Centre(left.Cells(3, 0).Bounds), left.PointToClient(right.PointToScreen(New Point(20, 40))))
+        Drag(left, Center(left.Cells(3, 0).Bounds), left.PointToClient(right.PointToScreen(New Point(20, 40))))
         Assert.Equal({"Cell[2, 0]", "Cell[3, 0]", "Cell[4, 0]"}, right.Rows.Cast(Of iGRow)().Select(Function(r) CStr(r.Cells(0).Value)))
         Assert.Equal(27, left.Rows.Count)
         Assert.Equal("Cell[5, 0]", left.Cells(2, 0).Value)
@@ -114,7 +110,7 @@ Public Class OpsTests
         Dim grid As iGrid = GridOf(form)
         Assert.Equal({"Zeta Ltd", "Mid GmbH", "Alpha Oy"}, Names(grid))
         Assert.Equal("Sales: $1,600, Debt: $20", grid.Rows(grid.Rows.Count - 1).RowTextCell.Value)
-        Click(grid, Centre(grid.Header.Cells(0, grid.Cols("Name").Index).Bounds))
+        Click(grid, Center(grid.Header.Cells(0, grid.Cols("Name").Index).Bounds))
         Assert.Equal({"Alpha Oy", "Mid GmbH", "Zeta Ltd"}, Names(grid))
         Dim cell As Rectangle = grid.Cells(2, 0).Bounds
         Click(grid, New Point(cell.X - 5, cell.Y + 5))
@@ -135,7 +131,7 @@ Public Class OpsTests
     ' Double-clicks the Value of a property, types the text, presses Enter; returns the message boxes' texts.
     Private Function EditValue(ByVal grid As iGrid, ByVal name As String, ByVal text As String) As List(Of String)
         Dim row As iGRow = grid.Rows.Cast(Of iGRow)().First(Function(r) r.Type = iGRowType.Normal AndAlso CStr(r.Cells("Name").Value) = name)
-        Click(grid, Centre(row.Cells("Value").Bounds), True)
+        Click(grid, Center(row.Cells("Value").Bounds), True)
         Dim editor As TextBox = grid.Controls.OfType(Of TextBox)().First()
         editor.Text = text
         Return AnswerBoxes(Sub() PressKey(editor, Keys.Enter))

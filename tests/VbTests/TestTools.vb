@@ -53,6 +53,10 @@ Public Module TestTools
         Application.DoEvents()
     End Sub
 
+    Public Function Center(ByVal r As Rectangle) As Point
+        Return New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
+    End Function
+
     Public Sub Click(ByVal target As Control, ByVal p As Point, Optional ByVal twice As Boolean = False)
         Dim e As New MouseEventArgs(MouseButtons.Left, If(twice, 2, 1), p.X, p.Y, 0)
         Raise(target, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y, 0))
