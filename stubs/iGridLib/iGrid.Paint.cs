@@ -145,7 +145,7 @@ namespace EvteRio.Windows.iGridLib
             {
                 var list = CellImageList(cell);
                 var show = cell.Eff("Flags", iGCellFlags.NotSet);
-                if (show == iGCellFlags.NotSet) show = iGCellFlags.DisplayText | iGCellFlags.DisplayImage;
+                if ((show & (iGCellFlags.DisplayText | iGCellFlags.DisplayImage)) == 0) show |= iGCellFlags.DisplayText | iGCellFlags.DisplayImage;
                 var text = cell.Eff("Type", iGCellType.Text) == iGCellType.Check || (show & iGCellFlags.DisplayText) == 0 ? "" : cell.Text;
                 DrawContent(g, c, list, (show & iGCellFlags.DisplayImage) == 0 ? -1 : cell.ImageIndex, cell.Eff("ImageAlign", iGContentAlignment.MiddleLeft), text, dyn.Font ?? CellFont(cell),
                     Enabled ? fore : SystemColors.GrayText, cell.Eff("TextAlign", iGContentAlignment.MiddleLeft), WordWrap(cell));
