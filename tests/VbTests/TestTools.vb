@@ -31,6 +31,8 @@ Public Module TestTools
 
     Public Function Open(ByVal formType As Type) As Form
         UseProgramFolder()
+        ' The display's own pointer goes to the corner, so that no real mouse event reaches the new form.
+        Cursor.Position = Point.Empty
         Dim f As Form = DemoTools.ShowForm(formType)
         Application.DoEvents()
         Return f
