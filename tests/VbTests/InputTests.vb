@@ -41,10 +41,6 @@ Public Class InputTests
         Return grid.Rows.Cast(Of iGRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
     End Function
 
-    Private Shared Function Find(ByVal form As Form, ByVal name As String) As Control
-        Return form.Controls.Find(name, True)(0)
-    End Function
-
     ' J1: Expand All, a hot sample title, a group's tree button and the wheel; the groups and the scroll position come back.
     <Fact>
     Public Sub FormMainGroupsComeBack()
@@ -190,8 +186,7 @@ Public Class InputTests
         Dim grid As iGrid = GridOf(Open(GetType(FormCustomDraw)))
         Dim cell As Rectangle = grid.Cells(0, 1).Bounds
         Dim pink As Func(Of Boolean) = Function()
-                                           Using bmp As New Bitmap(grid.Width, grid.Height)
-                                               grid.DrawToBitmap(bmp, New Rectangle(Point.Empty, grid.Size))
+                                           Using bmp As Bitmap = Painted(grid)
                                                Return Enumerable.Range(cell.Left, cell.Width).Any(Function(x) bmp.GetPixel(x, cell.Top + 2).R > bmp.GetPixel(x, cell.Top + 2).G + 30)
                                            End Using
                                        End Function

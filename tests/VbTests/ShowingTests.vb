@@ -4,12 +4,6 @@ Imports System.Xml
 ' grid's content or the picture the grid paints.
 Public Class ShowingTests
 
-    Private Shared Function Painted(ByVal grid As iGrid) As Bitmap
-        Dim b As New Bitmap(grid.Width, grid.Height)
-        grid.DrawToBitmap(b, New Rectangle(Point.Empty, grid.Size))
-        Return b
-    End Function
-
     ' True when some pixel of the area has the colour.
     Private Shared Function Shows(ByVal b As Bitmap, ByVal area As Rectangle, ByVal c As Color) As Boolean
         For x As Integer = Math.Max(0, area.Left) To Math.Min(b.Width, area.Right) - 1
@@ -18,10 +12,6 @@ Public Class ShowingTests
             Next
         Next
         Return False
-    End Function
-
-    Private Shared Function Find(ByVal form As Form, ByVal name As String) As Control
-        Return form.Controls.Find(name, True)(0)
     End Function
 
     <Fact>

@@ -55,6 +55,16 @@ Public Module TestTools
         Application.DoEvents()
     End Sub
 
+    Public Function Find(ByVal form As Form, ByVal name As String) As Control
+        Return form.Controls.Find(name, True)(0)
+    End Function
+
+    Public Function Painted(ByVal grid As iGrid) As Bitmap
+        Dim b As New Bitmap(grid.Width, grid.Height)
+        grid.DrawToBitmap(b, New Rectangle(Point.Empty, grid.Size))
+        Return b
+    End Function
+
     Public Function Center(ByVal r As Rectangle) As Point
         Return New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
     End Function
