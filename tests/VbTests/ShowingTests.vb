@@ -37,6 +37,22 @@ Public Class ShowingTests
         main.Close()
     End Sub
 
+    ' J44: the help link on a property selected in the Cell tab builds its help address (a hash that wraps) and
+    ' the program goes on.
+    <Fact>
+    Public Sub J44_CellPropertiesHelpLinkOnASelectedProperty()
+        Dim form As Form = Open(GetType(FormCellProperties))
+        Dim props As PropertyGrid = DirectCast(Find(form, "fPropertyGridCell"), PropertyGrid)
+        Dim item As GridItem = props.SelectedGridItem
+        While item.Parent IsNot Nothing
+            item = item.Parent
+        End While
+        props.SelectedGridItem = item.GridItems(0).GridItems.Cast(Of GridItem)().First(Function(i) i.Label = "ImageIndex")
+        Assert.Empty(AnswerBoxes(Sub() Raise(Find(form, "fLinkLabelHelp"), "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))))
+        Assert.Empty(Errors)
+        CloseAll()
+    End Sub
+
     <Fact>
     Public Sub J25_GridLinesShowTheirPensAndAPropertyGridChange()
         Dim grid As iGrid = GridOf(Open(GetType(FormGridLines)))
