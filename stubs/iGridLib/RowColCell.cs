@@ -134,7 +134,7 @@ namespace EvteRio.Windows.iGridLib
         public int ColIndex => fCol.fIndex;
         public bool IsRowText => fRow.fRowTextCell == this;
         public object Value { get => fValue; set { fValue = value; fRow.fGrid.Changed(); } }
-        public int ImageIndex { get => fImageIndex; set { fImageIndex = value; fRow.fGrid.Changed(); } }
+        public int ImageIndex { get => fImageIndex >= 0 ? fImageIndex : fRow.fGrid.ComboImage(this); set { fImageIndex = value; fRow.fGrid.Changed(); } }
         iGCellStyle fStyle;
         public iGCellStyle Style { get => fStyle; set { fStyle = value; fRow.fGrid.Changed(); } }
         public bool Selected { get => fSelected; set { if (fSelected != value) { fSelected = value; fRow.fGrid.SelectionChangedBy(); } } }

@@ -135,7 +135,7 @@ namespace EvteRio.Windows.iGridLib
                 {
                     var src = r.fCells[groupCols[level].fIndex];
                     var g = new iGRow(this, DefaultAutoGroupRow) { Level = level };
-                    g.fRowTextCell.Value = src.Value;
+                    g.fRowTextCell.Value = ComboText(src) ?? src.Value;
                     g.fRowTextCell.ImageIndex = src.ImageIndex;
                     g.fRowTextCell.Font = src.Font;
                     result.Add(g);

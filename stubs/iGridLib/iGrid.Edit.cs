@@ -37,6 +37,9 @@ namespace EvteRio.Windows.iGridLib
         // The text of the drop-down list item that holds a combo cell's value (null when none has a text of its own).
         internal string ComboText(iGCell c) =>
             (DropOf(c) as iGDropDownList)?.Items.FirstOrDefault(i => Equals(i.Value, c.Value))?.Text;
+        // Its image, which the combo cell reports as its ImageIndex when it has none of its own (-1: none).
+        internal int ComboImage(iGCell c) =>
+            (DropOf(c) as iGDropDownList)?.Items.FirstOrDefault(i => Equals(i.Value, c.Value))?.ImageIndex ?? -1;
 
         // Starts editing a cell; keyChar is the typed character, or '\0' for a double click, F2 or a single click.
         internal bool StartEdit(iGCell cell, char keyChar) => BeginEdit(cell, keyChar, false);

@@ -98,13 +98,14 @@ Public Class OpsTests
     End Function
 
     ' J4: a customers file of the test's own is shown with its total; a deleted row and a sort by Name are
-    ' saved on "Save changes?" and shown again on the next opening.
+    ' saved on "Save changes?" and shown again on the next opening. Grouped by Country, then Type, the group
+    ' rows show the country's name and flag and the kind of customers.
     <Fact>
     Public Sub MyCustomersSavesDataAndLayout()
         Dim data As String = UseProgramFolder()
-        Dim customer As String = "<Customer><Type>1</Type><ID>{0}</ID><Name>{1}</Name><Country>3</Country><Patron>false</Patron><Sales>{2}</Sales><Debt>{3}</Debt></Customer>"
-        File.WriteAllText(Path.Combine(data, "MyCustomers.xml"), "<MyCustomersDS>" & String.Format(customer, "T-1", "Zeta Ltd", 500, 0) &
-            String.Format(customer, "T-2", "Mid GmbH", 1000, 20) & String.Format(customer, "T-3", "Alpha Oy", 100, 0) & "</MyCustomersDS>")
+        Dim customer As String = "<Customer><Type>{4}</Type><ID>{0}</ID><Name>{1}</Name><Country>3</Country><Patron>false</Patron><Sales>{2}</Sales><Debt>{3}</Debt></Customer>"
+        File.WriteAllText(Path.Combine(data, "MyCustomers.xml"), "<MyCustomersDS>" & String.Format(customer, "T-1", "Zeta Ltd", 500, 0, 1) &
+            String.Format(customer, "T-2", "Mid GmbH", 1000, 20, 1) & String.Format(customer, "T-3", "Alpha Oy", 100, 0, 0) & "</MyCustomersDS>")
         File.Delete(Path.Combine(data, "MyCustomersLayout.xml"))
         Dim form As Form = Open(GetType(FormMyCustomers))
         Dim grid As iGrid = GridOf(form)
@@ -121,6 +122,10 @@ Public Class OpsTests
         grid = GridOf(Open(GetType(FormMyCustomers)))
         Assert.Equal({"Alpha Oy", "Zeta Ltd"}, Names(grid))
         Assert.Equal(0, grid.Cols("Name").SortIndex)
+        Drag(grid, Center(grid.Header.Cells(0, grid.Cols("Country").Index).Bounds), New Point(20, 8))
+        Drag(grid, Center(grid.Header.Cells(0, grid.Cols("Type").Index).Bounds), New Point(20, 8))
+        Assert.Equal({"Finland", "Private customers", "Companies"}, GroupTexts(grid))
+        Assert.Equal(3, grid.Rows.Cast(Of iGRow)().First(Function(r) r.Type = iGRowType.AutoGroupRow).RowTextCell.ImageIndex)
         CloseAll()
     End Sub
 
