@@ -121,7 +121,7 @@ namespace EvteRio.Windows.iGridLib
         {
             var matches = Items.Where(i => SearchAsType.IsMatch(i.ToString(), typed)).ToList();
             Fill(mode == iGSearchAsTypeMode.Filter ? matches : Items.ToList());
-            fList.SelectedItem = matches.FirstOrDefault(i => i.Enabled);
+            fSelectedItem = fList.SelectedItem = matches.FirstOrDefault(i => i.Enabled);
             return matches.Count > 0;
         }
 
@@ -139,6 +139,17 @@ namespace EvteRio.Windows.iGridLib
         {
             if (e.KeyCode == Keys.Enter) Commit();
             else if (e.KeyCode == Keys.Escape) fGrid.CancelEditCurCell();
+            else if (e.KeyCode >= Keys.PageUp && e.KeyCode <= Keys.Down && e.KeyCode != Keys.Left && e.KeyCode != Keys.Right) e.Handled = Step(e.KeyCode);
+        }
+
+        // Up and Down move to the next enabled item; Page Up/Down, Home and End to the enabled item nearest their target.
+        private bool Step(Keys key)
+        {
+            int n = fList.Items.Count, move = key == Keys.Up || key == Keys.PageUp || key == Keys.Home ? -1 : 1;
+            int step = key == Keys.Up || key == Keys.Down ? 1 : key == Keys.Home || key == Keys.End ? n : Math.Max(1, fList.ClientSize.Height / fList.ItemHeight - 1);
+            for (int i = Math.Max(0, Math.Min(n - 1, fList.SelectedIndex + move * step)); i >= 0 && i < n; i += step == 1 ? move : -move)
+                if (((iGDropDownListItem)fList.Items[i]).Enabled) { fList.SelectedIndex = i; break; }
+            return true;
         }
 
         private void ListKeyPress(object sender, KeyPressEventArgs e) => e.Handled = Typed(e.KeyChar);

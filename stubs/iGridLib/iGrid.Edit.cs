@@ -211,6 +211,9 @@ namespace EvteRio.Windows.iGridLib
             object value;
             string text;
             Exception ex = null;
+            // A disabled list item, selected or named by the typed text, is never committed: the old value stays.
+            var item = fDrop != null && (!fDropIsAutoComplete || fDrop.SelectedItem != null) ? fDrop.SelectedItem : fTextBox?.Parent != null ? DropOf(cell)?.GetItemByText(fTextBox.Text) : null;
+            if ((item as iGDropDownListItem)?.Enabled == false) { CancelEditCurCell(); return true; }
             if (fDrop != null && (!fDropIsAutoComplete || fDrop.SelectedItem != null))
             {
                 value = fDrop.GetItemValue(fDrop.SelectedItem);
