@@ -114,6 +114,21 @@ Public Class EditingTests
             Assert.Equal(country = "Canada", OpenList(form) IsNot Nothing)
         Next
         Assert.Equal("Spain", cell.Text)
+        Dim combo As iGCell = grid.Cells(0, 1)
+        combo.Value = cell.Value
+        ' Clicking another cell never takes a disabled item left selected in the list; Home skips Canada.
+        Click(grid, RightButton(cell))
+        OpenList(form).SelectedIndex = 0
+        Click(grid, Center(grid.Cells(1, 0).Bounds))
+        Assert.Equal("Spain", cell.Text)
+        Click(grid, RightButton(cell))
+        PressKey(OpenList(form), Keys.Home)
+        Click(grid, Center(combo.Bounds))
+        Assert.Equal("Finland", cell.Text)
+        ' Enter on a typed disabled name keeps the old value: neither Russia nor the list's earlier Finland.
+        TypeText(grid, "R")
+        Commit(grid, "Russia")
+        Assert.Equal("Spain", combo.Text)
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
