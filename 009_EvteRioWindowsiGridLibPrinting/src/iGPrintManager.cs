@@ -99,11 +99,14 @@ namespace EvteRio.Windows.iGridLib.Printing {
 
         void Document_PrintPage(object sender, PrintPageEventArgs e) {
             // On a printer, points scaled to hundredths of an inch are its Display unit, and Mono places text by them.
+            // Mono hands every page of a print job the same Graphics: the unit and scale are undone after each page.
+            var state = e.Graphics.Save();
             if (!Document.PrintController.IsPreview) {
                 e.Graphics.PageUnit = GraphicsUnit.Point;
                 e.Graphics.ScaleTransform(0.72f, 0.72f);
             }
             DrawPage(e.Graphics, fPage);
+            e.Graphics.Restore(state);
             e.HasMorePages = ++fPage < fLastPage;
         }
 
