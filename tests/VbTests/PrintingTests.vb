@@ -22,6 +22,30 @@ Public Class PrintingTests
         Return controller.GetPreviewPageInfo().Select(Function(p) DirectCast(p.Image, Bitmap)).ToArray()
     End Function
 
+    ' A printer as under Mono: one Graphics for every page of the job. Keeps each page as printed.
+    Private Class OneGraphicsPrinter
+        Inherits PrintController
+        Public ReadOnly Pages As New List(Of Bitmap)
+        Private ReadOnly fPage As New Bitmap(900, 1200)
+        Private ReadOnly fGraphics As Graphics = Graphics.FromImage(fPage)
+
+        Public Overrides Function OnStartPage(ByVal document As PrintDocument, ByVal e As PrintPageEventArgs) As Graphics
+            fGraphics.Clear(Color.White)
+            Return fGraphics
+        End Function
+
+        Public Overrides Sub OnEndPage(ByVal document As PrintDocument, ByVal e As PrintPageEventArgs)
+            fGraphics.Flush()
+            Pages.Add(New Bitmap(fPage))
+        End Sub
+    End Class
+
+    ' Width of what is drawn on the page: from the leftmost to the rightmost column that is not all white.
+    Private Shared Function DrawnWidth(ByVal page As Bitmap) As Integer
+        Dim used = Enumerable.Range(0, page.Width).Where(Function(x) Enumerable.Range(0, page.Height).Any(Function(y) page.GetPixel(x, y).ToArgb() <> Color.White.ToArgb())).ToList()
+        Return used.Last() - used.First() + 1
+    End Function
+
     ' Runs of the colour down the page at x.
     Private Shared Function Runs(ByVal page As Bitmap, ByVal x As Integer, ByVal color As Color) As Integer
         Dim count As Integer = 0
@@ -68,6 +92,11 @@ Public Class PrintingTests
         Dim perPage As Integer = (ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom - grid.Header.Height) \ grid.Rows(0).Height
         Dim pages() As Bitmap = Render(PreviewDocument)
         Assert.Equal((150 + perPage - 1) \ perPage, pages.Length)
+        Dim printer As New OneGraphicsPrinter
+        PreviewDocument.PrintController = printer
+        Find(Of Button)(form, "fButtonPrint").PerformClick()
+        Assert.Equal(pages.Length, printer.Pages.Count)
+        Assert.Equal(DrawnWidth(printer.Pages(0)), DrawnWidth(printer.Pages.Last()))
         ' Rows of the light green Check column.
         Dim x As Integer = ps.Margins.Left + grid.Cols(0).Width + grid.Cols(1).Width + 2
         Assert.Equal(perPage, Runs(pages(0), x, Color.LightGreen))
