@@ -516,8 +516,9 @@ namespace EvteRio.Windows.iGridLib
         }
 
         // Tree levels: a row's level indent and tree button lie in the first column and in its row text cell.
+        // A grouped grid's normal rows get none, so that a narrow first column (an icon) still shows.
         internal const int LevelWidth = 16;
-        internal int LevelIndent(iGRow row) => row.Level > 0 || row.Type != iGRowType.Normal || row.TreeButton == iGTreeButtonState.Visible ? (row.Level + 1) * LevelWidth : 0;
+        internal int LevelIndent(iGRow row) => row.Level > 0 && GroupObject.Count == 0 || row.Type != iGRowType.Normal || row.TreeButton == iGTreeButtonState.Visible ? (row.Level + 1) * LevelWidth : 0;
         internal bool HasIndent(iGCell cell) => cell.IsRowText || cell.fCol == DisplayedCols().FirstOrDefault();
 
         internal Rectangle TreeButtonRect(iGRow row)

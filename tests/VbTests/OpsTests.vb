@@ -165,7 +165,8 @@ Public Class OpsTests
         CloseAll()
     End Sub
 
-    ' Outlook View: Size arranges the letters under size category groups, each group's letters of one category.
+    ' Outlook View: Size arranges the letters under size category groups, each group's letters of one category;
+    ' the importance icons show.
     <Fact>
     Public Sub OutlookViewArrangesBySize()
         Dim form As Form = Open(GetType(FormOutlookView))
@@ -177,6 +178,10 @@ Public Class OpsTests
         For Each r As iGRow In grid.Rows
             If r.Type = iGRowType.AutoGroupRow Then category = grid.Cells(r.Index + 1, "SizeCategory").Value Else Assert.Equal(category, r.Cells("SizeCategory").Value)
         Next
+        Dim high As iGRow = grid.Rows.Cast(Of iGRow)().First(Function(r) r.Type = iGRowType.Normal AndAlso r.Cells("Importance").ImageIndex = 0)
+        high.EnsureVisible()
+        Dim b As Bitmap = Painted(grid), icon As Rectangle = high.Cells("Importance").Bounds
+        Assert.Contains(Color.Red.ToArgb(), Enumerable.Range(icon.Left, icon.Width).Select(Function(x) b.GetPixel(x, icon.Top + icon.Height \ 2).ToArgb()))
         CloseAll()
     End Sub
 
