@@ -164,15 +164,18 @@ namespace EvteRio.Windows.iGridLib
             if (!autoComplete) fDropControl.Focus();
         }
 
-        // Below the cell (above it when there is no room below), as wide as the control asks or as the cell.
+        // Below the cell (above it when it does not fit below and there is more room above), as wide as the
+        // control asks or as the cell, and no taller than the room on its side, so that it is seen whole.
         void PlaceDrop()
         {
             var host = fDropControl.Parent;
             var r = host.RectangleToClient(RectangleToScreen(fEditCell.Bounds));
             int w = Math.Max(fDrop.Width > 0 ? fDrop.Width : r.Width, fDrop.MinWidth), h = fDrop.Height;
             if (fDrop.MaxWidth > 0) w = Math.Min(w, fDrop.MaxWidth);
-            int y = r.Bottom + h > host.ClientSize.Height && r.Top - h >= 0 ? r.Top - h : r.Bottom;
-            fDropControl.Bounds = new Rectangle(Math.Max(0, Math.Min(r.X, host.ClientSize.Width - w)), y, w, h);
+            int below = host.ClientSize.Height - r.Bottom;
+            bool up = h > below && r.Top > below;
+            h = Math.Min(h, up ? r.Top : below);
+            fDropControl.Bounds = new Rectangle(Math.Max(0, Math.Min(r.X, host.ClientSize.Width - w)), up ? r.Top - h : r.Bottom, w, h);
         }
 
         void DropLeave(object sender, EventArgs e) => Later(() =>

@@ -54,6 +54,7 @@ Public Class EditingTests
     End Sub
 
     ' J13: typing in the Text column lists the cultures that start with the text; Enter takes the first.
+    ' Under the last row the Seek list is seen whole within the form.
     <Fact>
     Public Sub AutoCompleteFiltersCultures()
         Dim form As Form = Open(GetType(FormAutoComplete))
@@ -67,6 +68,11 @@ Public Class EditingTests
         Dim first As String = list.Items(0).ToString()
         PressKey(Editor(grid), Keys.Enter)
         Assert.Equal(first, grid.Cells(0, 0).Value)
+        DirectCast(Find(form, "fRadioButtonAutoCompleteSeek"), RadioButton).PerformClick()
+        Click(grid, Center(grid.Cells(9, 0).Bounds))
+        TypeText(grid, "S")
+        Editor(grid).Text = "Sw"
+        Assert.True(form.ClientRectangle.Contains(OpenList(form).Bounds))
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
