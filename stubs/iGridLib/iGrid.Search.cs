@@ -53,8 +53,9 @@ namespace EvteRio.Windows.iGridLib
             return fSearchKeyTaken;
         }
 
-        // Looks for text in the search column: Seek makes the first matching row current, Filter hides the
-        // normal rows that don't match. A typed character that no row matches is refused (force is false).
+        // Looks for text in the search column: Seek makes the first matching row current, Filter decides over all
+        // normal rows (also those the code hid) and hides those that don't match. A typed character that no row
+        // matches is refused (force is false).
         internal void Search(string text, bool force)
         {
             var sat = SearchAsType;
@@ -64,7 +65,7 @@ namespace EvteRio.Windows.iGridLib
             {
                 var e = new iGRequestSearchAsTypeMatchRuleEventArgs(col.fIndex, sat.MatchRule);
                 OnRequestSearchAsTypeMatchRule(e);
-                found = Rows.fList.Where(r => r.Type == iGRowType.Normal && (r.Visible || fFilteredOut.Contains(r))
+                found = Rows.fList.Where(r => r.Type == iGRowType.Normal && (sat.Mode == iGSearchAsTypeMode.Filter || r.Visible || fFilteredOut.Contains(r))
                     && Matches(r.fCells[col.fIndex], text, e.MatchRule)).ToList();
                 if (found.Count == 0 && !force) return;
             }
@@ -80,13 +81,13 @@ namespace EvteRio.Windows.iGridLib
             {
                 var match = new HashSet<iGRow>(found);
                 var hide = new HashSet<iGRow>(text.Length == 0 || sat.Mode != iGSearchAsTypeMode.Filter ? Enumerable.Empty<iGRow>() :
-                    Rows.fList.Where(r => r.Type == iGRowType.Normal && (r.Visible || fFilteredOut.Contains(r)) && !match.Contains(r)
+                    Rows.fList.Where(r => r.Type == iGRowType.Normal && !match.Contains(r)
                         && !(sat.FilterKeepCurRow && r == fCurRow)));
-                if (!hide.SetEquals(fFilteredOut))
+                var rows = sat.Mode == iGSearchAsTypeMode.Filter ? Rows.fList.Where(r => r.Type == iGRowType.Normal).ToList() : fFilteredOut.ToList();
+                if (rows.Any(r => r.Visible == hide.Contains(r)))
                 {
                     BeginUpdate();
-                    foreach (var r in fFilteredOut) r.Visible = true;
-                    foreach (var r in hide) r.Visible = false;
+                    foreach (var r in rows) r.Visible = !hide.Contains(r);
                     fFilteredOut = hide;
                     EndUpdate();
                     OnSearchAsTypeRowSetChanged(EventArgs.Empty);

@@ -37,7 +37,8 @@ Public Class OpsTests
         CloseAll()
     End Sub
 
-    ' J20: the Find box filters the names containing its text, built in and custom alike.
+    ' J20: the Find box filters the names containing its text, built in and custom alike; emptied, it shows
+    ' every row again, also after a switch from custom to built in.
     <Fact>
     Public Sub CustomSearchAsTypeFiltersByBox()
         Dim form As Form = Open(GetType(FormCustomSearchAsType))
@@ -47,6 +48,10 @@ Public Class OpsTests
         Assert.Equal(grid.Rows.Cast(Of iGRow)().Count(Function(r) r.Cells(1).Text.Contains("ab")), builtIn.Count)
         Ctl(Of RadioButton)(form, "fRadioButtonCustom").PerformClick()
         Assert.Equal(builtIn, Shown(grid))
+        Ctl(Of TextBox)(form, "fTextBoxSearch").Text = ""
+        Assert.Equal(10000, Shown(grid).Count)
+        Ctl(Of TextBox)(form, "fTextBoxSearch").Text = "ab"
+        Ctl(Of RadioButton)(form, "fRadioButtonBuiltIn").PerformClick()
         Ctl(Of TextBox)(form, "fTextBoxSearch").Text = ""
         Assert.Equal(10000, Shown(grid).Count)
         CloseAll()
