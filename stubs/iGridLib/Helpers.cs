@@ -48,11 +48,12 @@ namespace EvteRio.Windows.iGridLib
     {
         readonly iGrid fGrid;
         bool fVisible;
+        iGControlPaintAppearance fAppearance;
         internal int fWidth = 20;
         internal iGRowHeader(iGrid grid) { fGrid = grid; }
 
         public bool Visible { get => fVisible; set { fVisible = value; fGrid.Changed(); } }
-        public iGControlPaintAppearance Appearance { get; set; }
+        public iGControlPaintAppearance Appearance { get => fAppearance; set { fAppearance = value; fGrid.Changed(); } }
         public Color BackColor { get; set; }
         public iGPenStyle HGridLinesStyle { get; set; } = new iGPenStyle(SystemColors.ControlDark, 1, DashStyle.Solid);
         public iGPenStyle VGridLinesStyle { get; set; } = new iGPenStyle(SystemColors.ControlDark, 1, DashStyle.Solid);

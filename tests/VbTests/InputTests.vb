@@ -112,10 +112,12 @@ Public Class InputTests
         main.Close()
     End Sub
 
-    ' J10: Row Header: dragging row edges stops at the handler's 100 px and leaves the prohibited row; a double click fits.
+    ' J10: Row Header: dragging row edges stops at the handler's 100 px and leaves the prohibited row; a double click fits;
+    ' choosing Flat repaints the grid.
     <Fact>
     Public Sub RowHeaderResizing()
-        Dim grid As iGrid = GridOf(Open(GetType(FormRowHeader)))
+        Dim form As Form = Open(GetType(FormRowHeader))
+        Dim grid As iGrid = GridOf(form)
         Dim edge As Func(Of Integer, Point) = Function(i) New Point(grid.CellsAreaBounds.Left - 4, grid.Cells(i, 0).Bounds.Bottom - 1)
         Drag(grid, edge(1), 0, 300)
         Assert.Equal(100, grid.Rows(1).Height)
@@ -124,6 +126,10 @@ Public Class InputTests
         Assert.Equal(height, grid.Rows(2).Height)
         Click(grid, edge(0), True)
         Assert.True(grid.Rows(0).Height < 50)
+        Dim repainted As Boolean = False
+        AddHandler grid.Invalidated, Sub() repainted = True
+        DirectCast(Find(form, "fRadioButtonFlat"), RadioButton).Checked = True
+        Assert.True(repainted)
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
