@@ -21,7 +21,7 @@ namespace EvteRio.Windows.iGridLib
             Key = p.Key; Text = p.Text; MinWidth = p.MinWidth; MaxWidth = p.MaxWidth; Width = p.Width;
             Visible = p.Visible; AllowGrouping = p.AllowGrouping; AllowMoving = p.AllowMoving;
             AllowSizing = p.AllowSizing; IncludeInSelect = p.IncludeInSelect;
-            CellStyle = p == grid.DefaultCol ? null : p.CellStyle;
+            CellStyle = p == grid.DefaultCol ? p.CellStyle?.Clone() : p.CellStyle;
             ColHdrStyle = p == grid.DefaultCol ? null : p.ColHdrStyle;
             CellStyle = CellStyle ?? new iGCellStyle();
             ColHdrStyle = ColHdrStyle ?? new iGColHdrStyle();

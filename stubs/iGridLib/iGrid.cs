@@ -82,7 +82,7 @@ namespace EvteRio.Windows.iGridLib
         public Color CurCellForeColor { get => Setting(Color.Empty); set => Put(value); }
         public IiGControlPaint CustomControlPaint { get; set; }
         public bool DrawAsFocused { get => Setting(false); set => Put(value); }
-        public Image EllipsisButtonGlyph { get; set; }
+        public Image EllipsisButtonGlyph { get => Setting<Image>(null); set => Put(value); }
         public bool FocusRect { get => Setting(true); set => Put(value); }
         public Color FocusRectColor1 { get => Setting(Color.Black); set => Put(value); }
         public Color FocusRectColor2 { get => Setting(Color.White); set => Put(value); }

@@ -76,12 +76,19 @@ Public Class EditingTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J26: a click on an ellipsis button runs the form's EllipsisButtonClick handler.
+    ' J26: a click on an ellipsis button (the Combo column's too) runs the form's EllipsisButtonClick handler; Use Custom
+    ' Glyph repaints the grid.
     <Fact>
     Public Sub EllipsisButtonClickShowsMessage()
         Dim form As Form = Open(GetType(FormEllipsisButtons))
         Dim grid As iGrid = GridOf(form)
-        Assert.Equal({"An ellipsis button is clicked."}, AnswerBoxes(Sub() Click(grid, RightButton(grid.Cells(3, 0)))))
+        For Each col As Integer In {0, 2}
+            Assert.Equal({"An ellipsis button is clicked."}, AnswerBoxes(Sub() Click(grid, RightButton(grid.Cells(3, col)))))
+        Next
+        Dim repainted As Boolean = False
+        AddHandler grid.Invalidated, Sub() repainted = True
+        DirectCast(Find(form, "fCheckBox"), CheckBox).Checked = True
+        Assert.True(repainted)
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
