@@ -407,7 +407,15 @@ namespace EvteRio.Windows.iGridLib
                 {
                     var state = StateOf(cell, combo);
                     if (Custom(iGControlPaintFunctions.DrawComboButton)) CustomControlPaint.DrawComboButton(g, combo.X, combo.Y, combo.Width, combo.Height, state);
-                    else ControlPaint.DrawComboButton(g, combo, state == iGControlState.Pressed ? ButtonState.Pushed : ButtonState.Normal);
+                    else
+                    {
+                        // In the grid's CellCtrlBackColor, its arrow in CellCtrlForeColor (system colours when empty).
+                        using (var b = new SolidBrush(CellCtrlBackColor.IsEmpty ? SystemColors.Control : CellCtrlBackColor)) g.FillRectangle(b, combo);
+                        ControlPaint.DrawBorder3D(g, combo, state == iGControlState.Pressed ? Border3DStyle.Sunken : Border3DStyle.Raised);
+                        int cx = combo.X + combo.Width / 2, cy = combo.Y + combo.Height / 2;
+                        using (var b = new SolidBrush(CellCtrlForeColor.IsEmpty ? SystemColors.ControlText : CellCtrlForeColor))
+                            g.FillPolygon(b, new[] { new Point(cx - 4, cy - 2), new Point(cx + 4, cy - 2), new Point(cx, cy + 2) });
+                    }
                     bounds.Width = combo.X - bounds.X;
                 }
             }

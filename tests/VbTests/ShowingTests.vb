@@ -67,13 +67,18 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J27_ColorsShowTheHeaderAndGroupRowColours()
+    Public Sub J27_ColorsShowTheHeaderGroupRowAndComboButtonColours()
         Dim grid As iGrid = GridOf(Open(GetType(FormColors)))
         Dim b As Bitmap = Painted(grid)
         Assert.True(Shows(b, grid.Header.Cells(0, 1).Bounds, grid.Header.BackColor))
         Dim fuchsia As iGRow = grid.Rows(1)
         Assert.Equal(iGRowType.ManualGroupRow, fuchsia.Type)
         Assert.True(Shows(b, fuchsia.RowTextCell.Bounds, Color.Fuchsia))
+        Dim combo As Rectangle = grid.Cells(2, 2).Bounds
+        Click(grid, Center(combo))
+        combo = New Rectangle(combo.Right - 10, combo.Top, 10, combo.Height)
+        b = Painted(grid)
+        Assert.True(Shows(b, combo, Color.SkyBlue) AndAlso Shows(b, combo, Color.FromArgb(0, 0, 192)))
         CloseAll()
     End Sub
 
