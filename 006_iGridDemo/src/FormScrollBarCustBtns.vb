@@ -15,7 +15,7 @@ Partial Public Class FormScrollBarCustBtns
     End Sub
 
     ''' <summary>
-    ''' Index 2 is the third vertical custom button, "About", so its click is
+    ''' Index 2 is the third vertical custom button, "About", whose action is None, so its click is
     ''' handled here. Buttons 0 and 1 run their own grid actions. Reordering the buttons breaks
     ''' this.
     ''' </summary>

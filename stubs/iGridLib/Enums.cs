@@ -4,7 +4,7 @@ using System;
 namespace EvteRio.Windows.iGridLib
 {
     // Where names share a value, their order makes Mono's ToString give the current name.
-    public enum iGActions { FirstRow = 1, LastRow, PreviousPage, NextPage, FirstColumn, LastColumn, SelectAll, DeselectAll, ExpandAll = 9, ExpandAllGroupRows = 9, CollapseAll = 10, CollapseAllGroupRows = 10, About = 11, CustomAction10 }
+    public enum iGActions { None = 0, FirstRow = 1, LastRow, PreviousPage, NextPage, FirstColumn, LastColumn, SelectAll, DeselectAll, ExpandAll = 9, ExpandAllGroupRows = 9, CollapseAll = 10, CollapseAllGroupRows = 10, About = 11, CustomAction10 }
     public enum iGBool { True = 0, False = 1, NotSet = 2, Default = 2 }
     public enum iGBorderStyle { Standard, Fixed3D }
     [Flags] public enum iGCellFlags { NotSet = 0, DisplayText = 1, DisplayImage = 2, WordWrap = 4 }

@@ -9,6 +9,7 @@ namespace EvteRio.Windows.iGridLib
         private bool fEnabled;
         internal iGScrollBarCustomButtonCollection Owner;
 
+        public iGScrollBarCustomButton() : this(default, default, -1, null, true, null) { }
         public iGScrollBarCustomButton(iGScrollBarCustomButtonAlign align, iGActions action, int imageIndex, string text, bool enabled, object tag)
         {
             Align = align; Action = action; ImageIndex = imageIndex; Text = text; fEnabled = enabled; Tag = tag;

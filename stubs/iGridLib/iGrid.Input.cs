@@ -500,9 +500,6 @@ namespace EvteRio.Windows.iGridLib
                     Changed();
                     VScrollBar.Value = VScrollBar.fValue;
                     break;
-                case iGActions.About:
-                    About();
-                    break;
             }
         }
 

@@ -219,14 +219,14 @@ Public Class InputTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J33, J53: the About button at the bottom of the vertical scroll bar: its action and the form's handler each show the box.
+    ' J33, J53: the About button at the bottom of the vertical scroll bar: the form's handler shows the box, once.
     <Fact>
     Public Sub ScrollBarAboutButton()
         For Each t As Type In {GetType(FormScrollBarCustomButtons), GetType(FormScrollBarCustBtns)}
             Dim grid As iGrid = GridOf(Open(t))
             Dim p As Point = ScrollButton(grid, True, 2)
             Dim boxes As List(Of String) = AnswerBoxes(Sub() Click(grid, p))
-            Assert.Equal(2, boxes.Count)
+            Assert.Equal(1, boxes.Count)
             Assert.Contains("stand-in", boxes(0))
         Next
         AnswerBoxes(AddressOf CloseAll)
