@@ -132,6 +132,8 @@ Public Class OpsTests
         Assert.Equal({"Finland", "Private customers", "Companies"}, GroupTexts(grid))
         Assert.Equal(3, grid.Rows.Cast(Of iGRow)().First(Function(r) r.Type = iGRowType.AutoGroupRow).RowTextCell.ImageIndex)
         CloseAll()
+        ' The grouped layout stays out of the other tests' My Customers.
+        File.Delete(Path.Combine(data, "MyCustomersLayout.xml"))
     End Sub
 
     Private Function GroupTexts(ByVal grid As iGrid) As String()
