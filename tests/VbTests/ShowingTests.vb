@@ -61,7 +61,8 @@ Public Class ShowingTests
         Assert.True(Shows(Painted(grid), New Rectangle(cell.Right - 2, cell.Top, 2, cell.Height - 2), Color.Red))
         Dim pen As iGPenStyle = grid.GridLines.Horizontal
         ComponentModel.TypeDescriptor.GetProperties(pen)("Color").SetValue(pen, Color.Black)
-        cell = grid.Cells(last - 1, 3).Bounds
+        ' A normal row followed by a normal row (the random groups may put a group row after any other).
+        cell = grid.Cells(Enumerable.Range(0, last).First(Function(i) grid.Rows(i).Type = iGRowType.Normal AndAlso grid.Rows(i + 1).Type = iGRowType.Normal), 3).Bounds
         Assert.True(Shows(Painted(grid), New Rectangle(cell.Left, cell.Bottom - 2, cell.Width, 2), Color.Black))
         CloseAll()
     End Sub
