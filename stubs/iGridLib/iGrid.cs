@@ -380,7 +380,9 @@ namespace EvteRio.Windows.iGridLib
         internal int CellContentWidth(iGCell cell)
         {
             var ind = cell.Eff("ContentIndent", DefaultIndent);
-            int extra = ind.Left + ind.Right + (HasIndent(cell) ? LevelIndent(cell.fRow) : 0) + 1;
+            // The combo and ellipsis buttons that show in the cell (on hover, when current, or in all cells) take room too.
+            ButtonRects(cell, new Rectangle(0, 0, 4 * SystemInformation.VerticalScrollBarWidth, 1), out var combo, out var ellipsis);
+            int extra = ind.Left + ind.Right + (HasIndent(cell) ? LevelIndent(cell.fRow) : 0) + 1 + combo.Width + ellipsis.Width;
             int w = (cell.Eff("CustomDrawFlags", iGCustomDrawFlags.None) & iGCustomDrawFlags.Foreground) != 0
                 ? Raised(new iGCustomDrawCellGetWidthEventArgs(cell.fCol.Width - extra), OnCustomDrawCellGetWidth).Width
                 : TextRenderer.MeasureText(cell.Text, CellFont(cell), Size.Empty, Measure).Width + ImageWidth(CellImageList(cell), cell.ImageIndex);

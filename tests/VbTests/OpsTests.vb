@@ -116,6 +116,9 @@ Public Class OpsTests
         Dim grid As iGrid = GridOf(form)
         Assert.Equal({"Zeta Ltd", "Mid GmbH", "Alpha Oy"}, Names(grid))
         Assert.Equal("Sales: $1,600, Debt: $20", grid.Rows(grid.Rows.Count - 1).RowTextCell.Value)
+        ' Fitted to its content, Country holds the flag, the name and the combo button that shows on the hovered cell.
+        Dim country As iGCol = grid.Cols("Country")
+        Assert.True(country.Width >= country.CellStyle.ImageList.ImageSize.Width + TextRenderer.MeasureText(grid.Cells(1, country.Index).Text, grid.Font, Size.Empty, TextFormatFlags.NoPadding).Width + SystemInformation.VerticalScrollBarWidth)
         Click(grid, Center(grid.Header.Cells(0, grid.Cols("Name").Index).Bounds))
         Assert.Equal({"Alpha Oy", "Mid GmbH", "Zeta Ltd"}, Names(grid))
         Dim cell As Rectangle = grid.Cells(2, 0).Bounds
