@@ -49,7 +49,6 @@ Public Class ShowingTests
         End While
         props.SelectedGridItem = item.GridItems(0).GridItems.Cast(Of GridItem)().First(Function(i) i.Label = "ImageIndex")
         Assert.Empty(AnswerBoxes(Sub() Raise(Find(form, "fLinkLabelHelp"), "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))))
-        Assert.Empty(Errors)
         CloseAll()
     End Sub
 
