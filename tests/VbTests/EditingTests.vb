@@ -85,10 +85,7 @@ Public Class EditingTests
         For Each col As Integer In {0, 2}
             Assert.Equal({"An ellipsis button is clicked."}, AnswerBoxes(Sub() Click(grid, RightButton(grid.Cells(3, col)))))
         Next
-        Dim repainted As Boolean = False
-        AddHandler grid.Invalidated, Sub() repainted = True
-        DirectCast(Find(form, "fCheckBox"), CheckBox).Checked = True
-        Assert.True(repainted)
+        Assert.True(Repaints(grid, Sub() DirectCast(Find(form, "fCheckBox"), CheckBox).Checked = True))
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 

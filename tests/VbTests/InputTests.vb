@@ -126,10 +126,7 @@ Public Class InputTests
         Assert.Equal(height, grid.Rows(2).Height)
         Click(grid, edge(0), True)
         Assert.True(grid.Rows(0).Height < 50)
-        Dim repainted As Boolean = False
-        AddHandler grid.Invalidated, Sub() repainted = True
-        DirectCast(Find(form, "fRadioButtonFlat"), RadioButton).Checked = True
-        Assert.True(repainted)
+        Assert.True(Repaints(grid, Sub() DirectCast(Find(form, "fRadioButtonFlat"), RadioButton).Checked = True))
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 

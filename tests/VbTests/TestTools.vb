@@ -65,6 +65,14 @@ Public Module TestTools
         Return b
     End Function
 
+    ' True when the action makes the control repaint.
+    Public Function Repaints(ByVal target As Control, ByVal action As Action) As Boolean
+        Dim repainted As Boolean = False
+        AddHandler target.Invalidated, Sub() repainted = True
+        action()
+        Return repainted
+    End Function
+
     Public Function Center(ByVal r As Rectangle) As Point
         Return New Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
     End Function
