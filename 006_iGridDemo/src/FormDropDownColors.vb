@@ -66,6 +66,7 @@ Partial Public Class FormDropDownColors
 			.CellStyle.Type = iGCellType.Combo
 			.CellStyle.ImageAlign = iGContentAlignment.MiddleLeft
 			.CellStyle.TextAlign = iGContentAlignment.MiddleLeft
+			.CellStyle.TypeFlags = iGCellTypeFlags.NoTextEdit
 		End With
 
 		With fGrid.Cols.Add()

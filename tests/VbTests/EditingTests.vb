@@ -139,6 +139,11 @@ Public Class EditingTests
         TypeText(grid, "R")
         Commit(grid, "Russia")
         Assert.Equal("Spain", combo.Text)
+        ' The Drop-Down Column is a list only: F2 opens its list, not a text box.
+        Click(grid, Center(grid.Cells(1, 0).Bounds))
+        PressKey(grid, Keys.F2)
+        Assert.Null(Editor(grid))
+        Assert.NotNull(OpenList(form))
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
