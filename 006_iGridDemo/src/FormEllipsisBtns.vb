@@ -111,7 +111,7 @@ Public Class FormEllipsisBtns
             Dim r As Rectangle = e.Bounds
             ' This shrinks by 4 pixels on each side, so a 20 by 18 button paints a 12 by 10 box.
             r.Inflate(-4, -4)
-            If r.Width <= 0 AndAlso r.Height <= 0 Then Exit Sub
+            If r.Width <= 0 OrElse r.Height <= 0 Then Exit Sub
 
             'Custom ellipsis button picture painting
             Dim colorDark As Color

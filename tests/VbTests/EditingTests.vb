@@ -105,6 +105,9 @@ Public Class EditingTests
             Next
         Next
         Assert.True(red)
+        ' A last column too narrow for the box (its button 8 px wide) still paints.
+        grid.Cols(grid.Cols.Count - 1).Width = 16
+        Painted(grid)
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
