@@ -131,9 +131,12 @@ Public Class FormBindToDataTable
     End Sub
 
     Private Sub SaveData()
+        ' Without a connection LoadData made no adapter, so there is nothing to save.
+        If Me.fDataAdapter Is Nothing Then Return
         Try
             Me.fDataAdapter.Update(Me.fDataSet)
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -215,7 +218,7 @@ Public Class FormBindToDataTable
             ' Catch any data parsing, format or other commit typecast errors, reject them only
             If Not e.Exception Is Nothing Then
                 MessageBox.Show(e.Exception.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                e.Result = iGEditResult.Proceed
+                e.Result = iGEditResult.Revert
                 Return
             End If
 
@@ -230,7 +233,7 @@ Public Class FormBindToDataTable
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            e.Result = iGEditResult.Proceed
+            e.Result = iGEditResult.Revert
         End Try
 
     End Sub
