@@ -44,11 +44,15 @@ Public Class FormCustomDraw
     End Sub
 
     Private Sub fGrid_DrawCellBackground(ByVal sender As Object, ByVal e As iGCustomDrawCellEventArgs) Handles fGrid.CustomDrawCellBackground
-        e.Graphics.FillRectangle(GetBrushForState(e.State), e.Bounds)
+        Using brush As Brush = GetBrushForState(e.State)
+            e.Graphics.FillRectangle(brush, e.Bounds)
+        End Using
     End Sub
 
     Private Sub fGrid_DrawColHdrBackground(ByVal sender As Object, ByVal e As iGCustomDrawColHdrEventArgs) Handles fGrid.CustomDrawColHdrBackground
-        e.Graphics.FillRectangle(GetBrushForState(e.State), e.Bounds)
+        Using brush As Brush = GetBrushForState(e.State)
+            e.Graphics.FillRectangle(brush, e.Bounds)
+        End Using
     End Sub
 
     Private Sub fGrid_DrawColHdrForeground(ByVal sender As Object, ByVal e As iGCustomDrawColHdrEventArgs) Handles fGrid.CustomDrawColHdrForeground

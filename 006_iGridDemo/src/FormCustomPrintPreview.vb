@@ -370,6 +370,7 @@ Public Class FormCustomPrintPreview
 	Private Sub fButtonPreferences_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fButtonPreferences.Click
 		Dim dialog As New FormPrintingPreferences(fPrintManager)
 		dialog.ShowDialog()
+		dialog.Dispose()
 	End Sub
 
 	Private Sub fButtonPageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fButtonPageSetup.Click

@@ -96,6 +96,7 @@ Public Class FormEllipsisBtns
             Dim backBrush As New Drawing2D.LinearGradientBrush(e.Bounds, colorDark, colorBright, 45.0F)
 
             e.Graphics.FillRectangle(backBrush, e.Bounds)
+            backBrush.Dispose()
             ' The outline is one pixel smaller than the bounds because DrawRectangle covers Width
             ' + 1 by Height + 1 pixels.
             e.Graphics.DrawRectangle(SystemPens.ControlDark, e.Bounds.X, e.Bounds.Y, e.Bounds.Width - 1, e.Bounds.Height - 1)
@@ -129,6 +130,7 @@ Public Class FormEllipsisBtns
             Dim backBrush As New Drawing2D.LinearGradientBrush(r, colorDark, colorBright, 45.0F)
 
             e.Graphics.FillRectangle(backBrush, r)
+            backBrush.Dispose()
             e.Graphics.DrawRectangle(Pens.DarkRed, r.X, r.Y, r.Width - 1, r.Height - 1)
 
             'No need to paint glyph, we have painted the whole foreground here

@@ -115,6 +115,7 @@ Partial Public Class FormEllipsisButtons
             ' Second, fill the rectangle with the linear gradient color.
 
             e.Graphics.FillRectangle(bkBrush, e.Bounds)
+            bkBrush.Dispose()
 
             ' Third, draw the border using the system colors.
 
@@ -164,6 +165,7 @@ Partial Public Class FormEllipsisButtons
             ' Second, fill the rectangle with the linear gradient color.
 
             e.Graphics.FillRectangle(bkBrush, r)
+            bkBrush.Dispose()
 
             ' Third, draw the border.
 
