@@ -168,6 +168,11 @@ Public Class FormPrintingBasics
         pm.PageFooter.MiddleSection.Font = New Font("Times", 10)
 
         pm.PrintPreview(fGrid)
+        pm.DocumentHeader.MiddleSection.Font.Dispose()
+        pm.DocumentFooter.LeftSection.Font.Dispose()
+        pm.DocumentFooter.RightSection.Font.Dispose()
+        pm.PageHeader.MiddleSection.Font.Dispose()
+        pm.PageFooter.MiddleSection.Font.Dispose()
         pm = Nothing
     End Sub
 

@@ -102,8 +102,20 @@ Public Class PrintingTests
         Assert.Equal(perPage, Runs(pages(0), x, Color.LightGreen))
         Find(Of RadioButton)(form, "fRadioButtonPlain").Checked = True
         Assert.Equal(0, Runs(Render(PreviewDocument)(0), x, Color.LightGreen))
-        AnswerBoxes(Sub() Find(Of Button)(form, "fButtonCustomPreview").PerformClick())
-        Assert.NotEqual(0, Runs(Render(PreviewDocument)(0), x - 3, Color.Blue))
+        ' The customized preview's fonts go when it closes, so its page is rendered while it is open.
+        Dim custom As Bitmap = Nothing
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       Dim dialog As PrintPreviewDialog = Application.OpenForms.OfType(Of PrintPreviewDialog)().FirstOrDefault()
+                                       If dialog Is Nothing Then Return
+                                       timer.Stop()
+                                       custom = Render(dialog.Document)(0)
+                                       dialog.DialogResult = DialogResult.Cancel
+                                   End Sub
+            timer.Start()
+            Find(Of Button)(form, "fButtonCustomPreview").PerformClick()
+        End Using
+        Assert.NotEqual(0, Runs(custom, x - 3, Color.Blue))
         CloseAll()
     End Sub
 
