@@ -66,8 +66,8 @@ namespace EvteRio.Utils
                     if (lowerArg.Length >= 4 && lowerArg.Substring(0,4)=="dll:")
                     { // Dll path arg
                         // A dll: argument whose file does not exist shows an error but does not
-                        // stop parsing. It is only fatal if no valid path remains, and then the
-                        // check below fails.
+                        // stop parsing. It is only fatal if no valid path remains for install, and
+                        // then the check below fails.
                         string dllPath = arg.Substring(4, arg.Length - 4);
                         if (!File.Exists(dllPath))
                         {
@@ -103,9 +103,8 @@ namespace EvteRio.Utils
                         MessageBoxButtons.OK, MessageBoxIcon.Error);
                     return 1;
                 }
-                // A library path is required for uninstall too, even though Uninstall never uses
-                // it.
-                if (libPaths.Count == 0)
+                // A library path is required for install only; Uninstall never uses it.
+                if (action == Action.Install && libPaths.Count == 0)
                 {
                     MessageBox.Show("Path Not Specified", Application.ProductName,
                         MessageBoxButtons.OK, MessageBoxIcon.Error);

@@ -61,7 +61,7 @@ namespace EvteRio.Utils
                     {
                         string filePath = arg.Substring(4, arg.Length - 4);
                         // A missing file is reported but skipped rather than fatal. Path Not
-                        // Specified still fires later if no valid path remains.
+                        // Specified still fires later if no valid path remains for install.
                         if (!System.IO.File.Exists(filePath))
                         {
                             System.Windows.Forms.MessageBox.Show(null, "InvalideArgument:\n" 
@@ -107,7 +107,7 @@ namespace EvteRio.Utils
                     return 1;
                 }
 
-                if (libPathList.Count == 0)
+                if (action == Action.Install && libPathList.Count == 0)
                 {
                     System.Windows.Forms.MessageBox.Show(null, "Path Not Specified", 
                         System.Windows.Forms.Application.ProductName, 

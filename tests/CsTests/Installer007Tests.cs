@@ -12,4 +12,12 @@ public class Installer007Tests
         Assert.Equal(1, InstallerRun.Main("iGridToolBoxInstaller007", shown, "i", "vstab:T", "dll:/nonexistent/a.dll"));
         Assert.Equal(new[] { "Action Not Specified", "InvalideArgument:\ndll:/nonexistent/a.dll", "Path Not Specified" }, shown);
     }
+
+    [Fact]
+    public void UninstallWithOnlyATabNamePassesTheArgumentChecks()
+    {
+        var shown = new List<string>();
+        InstallerRun.Main("iGridToolBoxInstaller007", shown, "u", "vstab:T");
+        Assert.Empty(shown);
+    }
 }
