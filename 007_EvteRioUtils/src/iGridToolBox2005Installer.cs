@@ -159,9 +159,10 @@ namespace EvteRio.Utils
             EnvDTE.DTE dte = GetDTE();
             try
             {
-                // GetTempFileName creates an empty file. Only its base name is used, to get a
-                // folder name under the temp path that is unlikely to clash.
-                string rndFilename = Path.GetFileNameWithoutExtension(Path.GetTempFileName());
+                // GetTempFileName creates an empty file. Its base name gives a folder name under
+                // the temp path that is unlikely to clash. Both are deleted after Close below.
+                string tempFile = Path.GetTempFileName();
+                string rndFilename = Path.GetFileNameWithoutExtension(tempFile);
                 string tempSolDir = String.Format("{0}{1}", Path.GetTempPath(), rndFilename);
 
                 Solution2 sln = dte.Solution as Solution2;
@@ -218,6 +219,9 @@ namespace EvteRio.Utils
                 finally
                 {
                     dte.Solution.Close(false);
+                    File.Delete(tempFile);
+                    if (Directory.Exists(tempSolDir))
+                        Directory.Delete(tempSolDir, true);
                 }
             }
             finally

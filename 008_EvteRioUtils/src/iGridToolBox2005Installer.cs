@@ -174,10 +174,10 @@ namespace EvteRio.Utils
 
                 try
                 {
-                    string tempFileName = System.IO.Path.GetFileNameWithoutExtension(
-                        System.IO.Path.GetTempFileName());
+                    string tempFilePath = System.IO.Path.GetTempFileName();
+                    string tempFileName = System.IO.Path.GetFileNameWithoutExtension(tempFilePath);
                     // The temp file's name without its extension gives a unique folder name under
-                    // the temp path for the dummy project.
+                    // the temp path for the dummy project. Both are deleted when it is closed.
                     string tempDir = string.Format("{0}{1}", System.IO.Path.GetTempPath(), tempFileName);
 
                     Solution2 solution = dte.Solution as Solution2;
@@ -235,6 +235,11 @@ namespace EvteRio.Utils
                     {
                         // close the dummy solution
                         dte.Solution.Close(false);
+                        System.IO.File.Delete(tempFilePath);
+                        if (System.IO.Directory.Exists(tempDir))
+                        {
+                            System.IO.Directory.Delete(tempDir, true);
+                        }
                     }
                 }
                 finally
