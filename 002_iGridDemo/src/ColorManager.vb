@@ -42,6 +42,7 @@ Friend Class ColorManager
 
         Dim imageList As New ImageList
         imageList.ImageSize = New Size(16, 13)
+        imageList.ColorDepth = ColorDepth.Depth24Bit
 
         Dim c As Color
         For Each c In colors

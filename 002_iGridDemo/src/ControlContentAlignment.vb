@@ -30,7 +30,7 @@ Friend Class ControlContentAlignment
    Private Sub fCheckBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
    fCheckBoxMiddleCenter.Click, fCheckBoxBottomCenter.Click, fCheckBoxBottomLeft.Click, _
    fCheckBoxBottomRight.Click, fCheckBoxMiddleLeft.Click, fCheckBoxMiddleRight.Click, _
-   fCheckBoxTopCenter.Click, fCheckBoxTopCenter.Click, fCheckBoxTopLeft.Click, fCheckBoxTopRight.Click
+   fCheckBoxTopCenter.Click, fCheckBoxTopLeft.Click, fCheckBoxTopRight.Click
       ' Clear the other boxes first so that exactly one stays checked.
       SetAllNotChecked()
       CType(sender, CheckBox).Checked = True
