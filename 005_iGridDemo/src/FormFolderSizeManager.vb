@@ -291,6 +291,7 @@ Public Class FormFolderSizeManager
             sf.LineAlignment = StringAlignment.Center
 
             e.Graphics.DrawString(String.Format("{0:F2}%", (pct * 100.0)), Me.Font, SystemBrushes.ControlText, rect, sf)
+            sf.Dispose()
         End If
     End Sub
 
@@ -467,11 +468,11 @@ Public Class FormFolderSizeManager
             End If
 
             If Not ok And index > 0 Then
-                ok = fGrid.Rows(index - 1).Level = level
+                ok = fGrid.Rows(index - 1).Level >= level
             End If
 
-            ' If no neighbour has the same level, the row above is taken as the parent, and it
-            ' loses its expand button.
+            ' A deeper row above belongs to a sibling. If no sibling is left, the row above is the
+            ' parent, and it loses its expand button.
             If Not ok And index > 0 Then
                 fGrid.Rows(index - 1).TreeButton = iGTreeButtonState.Hidden
             End If
