@@ -42,6 +42,7 @@ Partial Public Class Form1
 		Dim DataReader As OleDbDataReader = cmd.ExecuteReader()
 		' fill the grid using the reader ...
 		Me.fGrid.FillWithData(DataReader)
+		DataReader.Close()
 		Me.AdjustRowHeight()
 	End Sub
 

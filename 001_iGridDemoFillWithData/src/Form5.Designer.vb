@@ -8,6 +8,9 @@ Partial Class Form5
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
+        If disposing AndAlso fFontGreatSales IsNot Nothing Then
+            fFontGreatSales.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 
