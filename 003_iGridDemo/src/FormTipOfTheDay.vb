@@ -36,7 +36,7 @@ Friend Class FormTipOfTheDay
             Return fLabelDemoName.Text
         End Get
         Set(ByVal aValue As String)
-            fLabelDemoName.Text = aValue.Replace("&", "&&")
+            fLabelDemoName.Text = aValue
         End Set
     End Property
 
