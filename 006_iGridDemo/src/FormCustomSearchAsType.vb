@@ -139,8 +139,13 @@ Public Class FormCustomSearchAsType
 
             Dim oldCount As Integer = Me.fGrid.Rows.Count
 
-            ' Non-numeric text makes Integer.Parse throw; the Finally still ends the update.
-            Me.fGrid.Rows.Count = Integer.Parse(Me.fTextBoxRowCount.Text)
+            ' Non-numeric, empty or negative text is refused with a message; the Finally still ends the update.
+            Dim newCount As Integer
+            If Not Integer.TryParse(Me.fTextBoxRowCount.Text, newCount) OrElse newCount < 0 Then
+                MessageBox.Show("Invalid row count")
+                Exit Sub
+            End If
+            Me.fGrid.Rows.Count = newCount
 
             If oldCount < Me.fGrid.Rows.Count Then
 

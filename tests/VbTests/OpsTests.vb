@@ -57,6 +57,19 @@ Public Class OpsTests
         CloseAll()
     End Sub
 
+    ' J20: Apply with a row count that is not a number, empty or negative gets a message and keeps the rows.
+    <Fact>
+    Public Sub CustomSearchAsTypeRefusesBadRowCount()
+        Dim form As Form = Open(GetType(FormCustomSearchAsType))
+        Dim grid As iGrid = GridOf(form)
+        For Each text As String In {"abc", "", "-5"}
+            Ctl(Of TextBox)(form, "fTextBoxRowCount").Text = text
+            Assert.Equal({"Invalid row count"}, AnswerBoxes(Sub() Ctl(Of Button)(form, "fButtonApply").PerformClick()))
+            Assert.Equal(10000, grid.Rows.Count)
+        Next
+        CloseAll()
+    End Sub
+
     ' J22: after a save, sorting, grouping and hiding a column are undone by Restore Layout.
     <Fact>
     Public Sub LayoutRestoresSavedColumns()
