@@ -155,6 +155,8 @@ Public Class FormCustomSearchAsType
                 If Me.fRadioButtonBuiltIn.Checked Then
                     Me.fGrid.SearchAsType.Cancel()
                 End If
+                ' The search text is applied again, so the added rows are filtered too.
+                Me.Filter()
 
             End If
 
