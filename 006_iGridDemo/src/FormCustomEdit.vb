@@ -84,7 +84,8 @@ Public Class FormCustomEdit
 
         fDateTimePicker.Bounds = r
 
-        fDateTimePicker.Value = CDate(fCell.Value)
+        ' An empty cell (a null database value) opens the picker on today's date.
+        fDateTimePicker.Value = If(IsDate(fCell.Value), CDate(fCell.Value), Date.Today)
 
         fDateTimePicker.Visible = True
         fDateTimePicker.Focus()
