@@ -12,9 +12,9 @@ Public Class FormRowColKeys
             With fGrid.Header.Cells(0, 0)
                 .Value = "Row" & vbCrLf & "keys"
                 .SpanRows = 2
-                ' The And keeps at most the NoWrap flag from the column header style and clears
-                ' every other flag.
-                .TextFormatFlags = fGrid.Cols(0).ColHdrStyle.TextFormatFlags And EvteRio.Windows.iGridLib.iGStringFormatFlags.NoWrap
+                ' The And Not keeps the column header style's flags and removes only NoWrap, so the
+                ' two-line caption can wrap.
+                .TextFormatFlags = fGrid.Cols(0).ColHdrStyle.TextFormatFlags And Not EvteRio.Windows.iGridLib.iGStringFormatFlags.NoWrap
                 .TextAlign = EvteRio.Windows.iGridLib.iGContentAlignment.MiddleCenter
             End With
             With fGrid.Header.Cells(1, 1)
