@@ -6,12 +6,12 @@ Public Class FormColors
         Try
             Dim row As EvteRio.Windows.iGridLib.iGRow
             For Each row In Me.fGrid.Rows
-                ' Rounds the scaled height to whole pixels, e.g. 50 at dy 1.25 gives 63.
-                row.Height = CType((row.Height * dy) + 0.5, Integer)
+                ' CType rounds the scaled height to the nearest whole pixel, e.g. 12 at dy 1.25 gives 15.
+                row.Height = CType(row.Height * dy, Integer)
             Next row
             Dim col As EvteRio.Windows.iGridLib.iGCol
             For Each col In Me.fGrid.Cols
-                col.Width = CType((col.Width * dx) + 0.5, Integer)
+                col.Width = CType(col.Width * dx, Integer)
             Next col
         Finally
             ' Every BeginUpdate is matched here, even when a resize throws.
