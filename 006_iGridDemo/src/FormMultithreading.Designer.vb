@@ -44,12 +44,12 @@ Partial Class FormMultithreading
 #End Region
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        Me.fThread1.Abort()
-        Me.fThread2.Abort()
-        Me.fThread3.Abort()
-        Me.fThread1.Join()
-        Me.fThread2.Join()
-        Me.fThread3.Join()
+        Me.fThread1?.Abort()
+        Me.fThread2?.Abort()
+        Me.fThread3?.Abort()
+        Me.fThread1?.Join()
+        Me.fThread2?.Join()
+        Me.fThread3?.Join()
 
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
