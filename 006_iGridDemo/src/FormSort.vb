@@ -112,7 +112,7 @@ Public Class FormSort
     Private Function GetRandomString(ByVal random As Random, ByVal length As Integer) As String
         Dim builder As New System.Text.StringBuilder(length)
         Dim charIndex As Integer
-        For charIndex = 0 To length
+        For charIndex = 0 To length - 1
             If random.Next(0, 2) = 1 Then
                 builder.Append(Chr(random.Next(97, 122)))
             Else
