@@ -55,7 +55,9 @@ Partial Public Class FormDropDownColors
 			Dim flag As New Bitmap(24, 16)
 			Using g As Graphics = Graphics.FromImage(flag)
 				g.Clear(fItemBackColors(CInt(c)))
-				g.FillRectangle(New SolidBrush(fItemForeColors(CInt(c))), 8, 0, 8, 16)
+				Using brush As New SolidBrush(fItemForeColors(CInt(c)))
+					g.FillRectangle(brush, 8, 0, 8, 16)
+				End Using
 			End Using
 			fImageList.Images.Add(flag)
 		Next c
