@@ -104,17 +104,7 @@ Public Class PrintingTests
         Assert.Equal(0, Runs(Render(PreviewDocument)(0), x, Color.LightGreen))
         ' The customized preview's fonts go when it closes, so its page is rendered while it is open.
         Dim custom As Bitmap = Nothing
-        Using timer As New Timer With {.Interval = 100}
-            AddHandler timer.Tick, Sub()
-                                       Dim dialog As PrintPreviewDialog = Application.OpenForms.OfType(Of PrintPreviewDialog)().FirstOrDefault()
-                                       If dialog Is Nothing Then Return
-                                       timer.Stop()
-                                       custom = Render(dialog.Document)(0)
-                                       dialog.DialogResult = DialogResult.Cancel
-                                   End Sub
-            timer.Start()
-            Find(Of Button)(form, "fButtonCustomPreview").PerformClick()
-        End Using
+        AnswerBoxes(Sub() Find(Of Button)(form, "fButtonCustomPreview").PerformClick(), onPreview:=Sub(document) custom = Render(document)(0))
         Assert.NotEqual(0, Runs(custom, x - 3, Color.Blue))
         CloseAll()
     End Sub

@@ -104,9 +104,9 @@ Public Module TestTools
     Public PreviewDocument As System.Drawing.Printing.PrintDocument
 
     ' Runs the action while a timer notes the text of each message box that opens and closes it with the
-    ' given answer (and a print preview dialog: its document in PreviewDocument). Mono's message box form
-    ' keeps its text in the field msgbox_text.
-    Public Function AnswerBoxes(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK) As List(Of String)
+    ' given answer (and a print preview dialog: its document in PreviewDocument, handed to onPreview while the
+    ' dialog is open). Mono's message box form keeps its text in the field msgbox_text.
+    Public Function AnswerBoxes(ByVal action As Action, Optional ByVal answer As DialogResult = DialogResult.OK, Optional ByVal onPreview As Action(Of System.Drawing.Printing.PrintDocument) = Nothing) As List(Of String)
         Dim shown As New List(Of String)
         Using timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick, Sub()
@@ -118,6 +118,7 @@ Public Module TestTools
                                            End If
                                            If TypeOf f Is PrintPreviewDialog Then
                                                PreviewDocument = DirectCast(f, PrintPreviewDialog).Document
+                                               If onPreview IsNot Nothing Then onPreview(PreviewDocument)
                                                f.DialogResult = DialogResult.Cancel
                                            End If
                                        Next
