@@ -2,14 +2,14 @@ using System.Collections.Generic;
 using Xunit;
 
 [Collection("Installers")]
-public class Installer007Tests
+public class Installer2005Tests
 {
     [Fact]
     public void BadArgumentsShowTheirMessagesAndExitWith1()
     {
         var shown = new List<string>();
-        Assert.Equal(1, InstallerRun.Main("iGridToolBoxInstaller007", shown));
-        Assert.Equal(1, InstallerRun.Main("iGridToolBoxInstaller007", shown, "i", "vstab:T", "dll:/nonexistent/a.dll"));
+        Assert.Equal(1, InstallerRun.Main("iGridToolBox2005Installer", shown));
+        Assert.Equal(1, InstallerRun.Main("iGridToolBox2005Installer", shown, "i", "vstab:T", "dll:/nonexistent/a.dll"));
         Assert.Equal(new[] { "Action Not Specified", "InvalideArgument:\ndll:/nonexistent/a.dll", "Path Not Specified" }, shown);
     }
 
@@ -17,7 +17,7 @@ public class Installer007Tests
     public void UninstallWithOnlyATabNamePassesTheArgumentChecks()
     {
         var shown = new List<string>();
-        InstallerRun.Main("iGridToolBoxInstaller007", shown, "u", "vstab:T");
+        InstallerRun.Main("iGridToolBox2005Installer", shown, "u", "vstab:T");
         Assert.Empty(shown);
     }
 }
