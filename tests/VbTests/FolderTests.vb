@@ -1,6 +1,6 @@
 Imports System.IO
 
-' Folder Size Manager (005) as FormMain opens it, with its first drive row pointed at a folder tree the test makes:
+' Folder Size Manager as FormMain opens it, with its first drive row pointed at a folder tree the test makes:
 ' the row's path (its row text) is what the form lists when the row is expanded.
 Public Class FolderTests
 
