@@ -9,12 +9,12 @@ Public Module TestTools
     ' Exceptions thrown out of the forms' event handlers (Mono would otherwise end the message loop).
     Public ReadOnly Errors As New List(Of Exception)
 
-    ' Makes a fresh copy of 006's Data and Media folders and makes the current directory two levels below it,
+    ' Makes a fresh copy of the program's Data and Media folders and makes the current directory two levels below it,
     ' where the program's ..\..\Data paths find it. Returns the copy's Data folder.
     Public Function UseProgramFolder() As String
         If fProgramFolder Is Nothing Then
             AddHandler Application.ThreadException, Sub(sender, e) Errors.Add(e.Exception)
-            Dim src As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../006_iGridDemo/src"))
+            Dim src As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../iGridDemo"))
             Dim root As String = Path.Combine(Path.GetTempPath(), "iGridDemoTests" & Process.GetCurrentProcess().Id)
             For Each folder As String In New String() {"Data", "Media"}
                 For Each f As String In Directory.GetFiles(Path.Combine(src, folder))
