@@ -20,7 +20,7 @@ Public Class EditingTests
         PressKey(Editor(grid), Keys.Enter)
     End Sub
 
-    ' J24: the read-only column refuses F2; typing starts editing and RequestEdit tells by which key.
+    ' The read-only column refuses F2; typing starts editing and RequestEdit tells by which key.
     <Fact>
     Public Sub EditingModesHonourReadOnlyAndRequestEdit()
         Dim form As Form = Open(GetType(FormEditingModes))
@@ -37,7 +37,7 @@ Public Class EditingTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J44: Modified is refused with a message; Currency is edited as its raw number.
+    ' Modified is refused with a message; Currency is edited as its raw number.
     <Fact>
     Public Sub CellPropertiesEditCurrencyAsNumber()
         Dim form As Form = Open(GetType(FormCellProperties))
@@ -53,7 +53,7 @@ Public Class EditingTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J13: typing in the Text column lists the cultures that start with the text; Enter takes the first.
+    ' Typing in the Text column lists the cultures that start with the text; Enter takes the first.
     ' Under the last row the Seek list is seen whole within the form.
     <Fact>
     Public Sub AutoCompleteFiltersCultures()
@@ -76,7 +76,7 @@ Public Class EditingTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J26: a click on an ellipsis button (the Combo column's too) runs the form's EllipsisButtonClick handler; Use Custom
+    ' A click on an ellipsis button (the Combo column's too) runs the form's EllipsisButtonClick handler; Use Custom
     ' Glyph repaints the grid.
     <Fact>
     Public Sub EllipsisButtonClickShowsMessage()
@@ -89,7 +89,7 @@ Public Class EditingTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J55: the older twin's DrawEllipsisButtonForeground paints a red box on the last column's buttons.
+    ' The older twin's DrawEllipsisButtonForeground paints a red box on the last column's buttons.
     <Fact>
     Public Sub EllipsisBtnsLastColumnButtonsAreRed()
         Dim form As Form = Open(GetType(FormEllipsisBtns))
@@ -111,7 +111,7 @@ Public Class EditingTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J8: the combo button opens the coloured list; a disabled country can't be picked, an enabled one can.
+    ' The combo button opens the coloured list; a disabled country can't be picked, an enabled one can.
     <Fact>
     Public Sub DropDownColorsRefuseDisabledItems()
         Dim form As Form = Open(GetType(FormDropDownColors))
@@ -150,7 +150,7 @@ Public Class EditingTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J50: a cell with a list of its own: F4 opens it, Enter in it takes the chosen answer.
+    ' A cell with a list of its own: F4 opens it, Enter in it takes the chosen answer.
     <Fact>
     Public Sub TutorialComboCellHasItsOwnList()
         Dim form As Form = Open(GetType(Tutorials.Form4))
@@ -165,7 +165,7 @@ Public Class EditingTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J45: typing into the test grid and committing logs the editing events with their arguments.
+    ' Typing into the test grid and committing logs the editing events with their arguments.
     <Fact>
     Public Sub WatchingEventsLogsEditing()
         Dim form As Form = Open(GetType(FormWatchingEvents))

@@ -30,7 +30,7 @@ Public Class FolderTests
         Directory.Delete(fRoot, True)
     End Sub
 
-    ' Issue 3: the Size column's style formats byte counts through SizeFormatProvider; folders show "---" capacity.
+    ' The Size column's style formats byte counts through SizeFormatProvider; folders show "---" capacity.
     <Fact>
     Public Sub SizesShowInTheLargestFittingUnit()
         Dim grid As iGrid = OpenOnTree()
@@ -42,7 +42,7 @@ Public Class FolderTests
         Finish()
     End Sub
 
-    ' Issue 9: expanding folders lists their subfolders sorted by name, each with its size and share of its parent.
+    ' Expanding folders lists their subfolders sorted by name, each with its size and share of its parent.
     <Fact>
     Public Sub ExpandedFoldersShowSizesAndSharesOfTheirParent()
         Dim grid As iGrid = OpenOnTree()

@@ -1,5 +1,4 @@
-' The user's mouse and keyboard on the samples' grids (J1, J9, J10, J11, J19, J23, J28, J31, J33, J34, J46, J51,
-' J52, J53, Outlook View), given through the grid's own input handlers.
+' The user's mouse and keyboard on the samples' grids, given through the grid's own input handlers.
 Public Class InputTests
 
     Private Shared Sub Hover(ByVal grid As iGrid, ByVal p As Point)
@@ -41,7 +40,7 @@ Public Class InputTests
         Return grid.Rows.Cast(Of iGRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
     End Function
 
-    ' J1: Expand All, a hot sample title, a group's tree button and the wheel; the groups and the scroll position come back.
+    ' Expand All, a hot sample title, a group's tree button and the wheel; the groups and the scroll position come back.
     <Fact>
     Public Sub FormMainGroupsComeBack()
         UseProgramFolder()
@@ -72,7 +71,7 @@ Public Class InputTests
         main.Close()
     End Sub
 
-    ' J51, J52: samples clicked in FormMain: Help > Sample Description shows the sample's description, a later opening
+    ' Samples clicked in FormMain: Help > Sample Description shows the sample's description, a later opening
     ' shows the tip of the day, whose cleared check box stops the tips; Help > About shows the grid's box.
     <Fact>
     Public Sub SampleHelpWindows()
@@ -112,7 +111,7 @@ Public Class InputTests
         main.Close()
     End Sub
 
-    ' J10: Row Header: dragging row edges stops at the handler's 100 px and leaves the prohibited row; a double click fits;
+    ' Row Header: dragging row edges stops at the handler's 100 px and leaves the prohibited row; a double click fits;
     ' choosing Flat repaints the grid.
     <Fact>
     Public Sub RowHeaderResizing()
@@ -130,7 +129,7 @@ Public Class InputTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J11: Selection Modes: in MultiExtended a click and Shift+Down list two cells, a row header click lists its row.
+    ' Selection Modes: in MultiExtended a click and Shift+Down list two cells, a row header click lists its row.
     <Fact>
     Public Sub SelectionModesLists()
         Dim form As Form = Open(GetType(FormSelectionModes))
@@ -145,7 +144,7 @@ Public Class InputTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J19: Custom Row & Column Headers: the clicked cell shows in the footer, Left stops before the two strip columns,
+    ' Custom Row & Column Headers: the clicked cell shows in the footer, Left stops before the two strip columns,
     ' whose header refuses the press.
     <Fact>
     Public Sub CustomHeadersFollowCurrentCell()
@@ -162,7 +161,7 @@ Public Class InputTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J23: Actions of Scroll Bar Custom Buttons: collapse, expand, last row, select and deselect all, last column.
+    ' Actions of Scroll Bar Custom Buttons: collapse, expand, last row, select and deselect all, last column.
     <Fact>
     Public Sub ScrollBarButtonActions()
         Dim grid As iGrid = GridOf(Open(GetType(FormScrollBarBtnAction)))
@@ -183,7 +182,7 @@ Public Class InputTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J28: Custom Draw Cells: the hatch under the mouse turns from light blue to the hot pink.
+    ' Custom Draw Cells: the hatch under the mouse turns from light blue to the hot pink.
     <Fact>
     Public Sub CustomDrawHotCell()
         Dim grid As iGrid = GridOf(Open(GetType(FormCustomDraw)))
@@ -200,7 +199,7 @@ Public Class InputTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J31: Row & Column Keys: Find Cell makes the keyed cell current and scrolls to it; an unknown key gets the code's message.
+    ' Row & Column Keys: Find Cell makes the keyed cell current and scrolls to it; an unknown key gets the code's message.
     <Fact>
     Public Sub FindCellByKeys()
         Dim form As Form = Open(GetType(FormRowColKeys))
@@ -216,7 +215,7 @@ Public Class InputTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J33, J53: the About button at the bottom of the vertical scroll bar: the form's handler shows the box, once.
+    ' The About button at the bottom of the vertical scroll bar: the form's handler shows the box, once.
     <Fact>
     Public Sub ScrollBarAboutButton()
         For Each t As Type In {GetType(FormScrollBarCustomButtons), GetType(FormScrollBarCustBtns)}
@@ -229,7 +228,7 @@ Public Class InputTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J34: Non-Selectable: Down skips the grey cell, the first column takes no click, a header click sorts each block.
+    ' Non-Selectable: Down skips the grey cell, the first column takes no click, a header click sorts each block.
     <Fact>
     Public Sub NonSelectableCellsAndBlocks()
         Dim grid As iGrid = GridOf(Open(GetType(FormNonSelectable)))
@@ -249,7 +248,7 @@ Public Class InputTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J46: Sort Sample: a click highlights the column's header; Foreground Color sorts the rows by the cells' colours.
+    ' Sort Sample: a click highlights the column's header; Foreground Color sorts the rows by the cells' colours.
     <Fact>
     Public Sub SortSampleButtons()
         Dim form As Form = Open(GetType(FormSort))
@@ -262,7 +261,7 @@ Public Class InputTests
         AnswerBoxes(AddressOf CloseAll)
     End Sub
 
-    ' J9: Styling: a header dragged into the group box groups by it; a group row's tree button collapses it.
+    ' Styling: a header dragged into the group box groups by it; a group row's tree button collapses it.
     <Fact>
     Public Sub StylingGroupBoxAndTree()
         Dim grid As iGrid = GridOf(Open(GetType(FormStyling)))

@@ -17,7 +17,7 @@ Public Class OpsTests
         Raise(grid, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, [to].X, [to].Y, 0))
     End Sub
 
-    ' J12: typing seeks the first name starting with the text; in Filter mode "500" keeps the values above 500.
+    ' Typing seeks the first name starting with the text; in Filter mode "500" keeps the values above 500.
     <Fact>
     Public Sub SearchAsTypeSeeksAndFilters()
         Dim form As Form = Open(GetType(FormSearchAsType))
@@ -37,7 +37,7 @@ Public Class OpsTests
         CloseAll()
     End Sub
 
-    ' J20: the Find box filters the names containing its text, built in and custom alike; emptied, it shows
+    ' The Find box filters the names containing its text, built in and custom alike; emptied, it shows
     ' every row again, also after a switch from custom to built in.
     <Fact>
     Public Sub CustomSearchAsTypeFiltersByBox()
@@ -57,7 +57,7 @@ Public Class OpsTests
         CloseAll()
     End Sub
 
-    ' J20: Apply with a row count that is not a number, empty or negative gets a message and keeps the rows.
+    ' Apply with a row count that is not a number, empty or negative gets a message and keeps the rows.
     <Fact>
     Public Sub CustomSearchAsTypeRefusesBadRowCount()
         Dim form As Form = Open(GetType(FormCustomSearchAsType))
@@ -70,7 +70,7 @@ Public Class OpsTests
         CloseAll()
     End Sub
 
-    ' J22: after a save, sorting, grouping and hiding a column are undone by Restore Layout.
+    ' After a save, sorting, grouping and hiding a column are undone by Restore Layout.
     <Fact>
     Public Sub LayoutRestoresSavedColumns()
         Dim form As Form = Open(GetType(FormLayout))
@@ -96,7 +96,7 @@ Public Class OpsTests
         CloseAll()
     End Sub
 
-    ' J14: rows 2 to 4 selected in the left grid and dragged to the right one move there.
+    ' Rows 2 to 4 selected in the left grid and dragged to the right one move there.
     <Fact>
     Public Sub DragDropMovesSelectedRows()
         Dim form As Form = Open(GetType(FormDragDrop))
@@ -115,7 +115,7 @@ Public Class OpsTests
         Return grid.Rows.Cast(Of iGRow)().Where(Function(r) r.Index > 0 AndAlso r.Type = iGRowType.Normal).Select(Function(r) CStr(r.Cells("Name").Value)).ToArray()
     End Function
 
-    ' J4: a customers file of the test's own is shown with its total; a deleted row and a sort by Name are
+    ' A customers file of the test's own is shown with its total; a deleted row and a sort by Name are
     ' saved on "Save changes?" and shown again on the next opening. Grouped by Country, then Type, the group
     ' rows show the country's name and flag and the kind of customers.
     <Fact>
@@ -165,7 +165,7 @@ Public Class OpsTests
         Return AnswerBoxes(Sub() PressKey(editor, Keys.Enter))
     End Function
 
-    ' J7: the Label's properties under their categories; Alphabetic lists them A to Z without groups; edits
+    ' The Label's properties under their categories; Alphabetic lists them A to Z without groups; edits
     ' change the Label, a font or colour text that doesn't convert is refused with a message.
     <Fact>
     Public Sub PropertyGridViews()

@@ -1,7 +1,7 @@
 Imports System.Drawing.Printing
 Imports System.IO
 
-' J0, J15, J16, J17: printing through the forms; pages rendered from the document their print manager previews.
+' Printing through the forms; pages rendered from the document their print manager previews.
 Public Class PrintingTests
 
     ' Opens the sample, answering the help windows' message boxes.

@@ -1,4 +1,4 @@
-' J0: every sample that FormMain lists opens through DemoTools.ShowForm.
+' Every sample that FormMain lists opens through DemoTools.ShowForm.
 Public Class ProgramTests
 
     <Fact>
@@ -29,7 +29,7 @@ Public Class ProgramTests
         main.Close()
     End Sub
 
-    ' Issue 2: FormMain restores its groups' Expanded attributes from DemoTools.xml, falls back to the height 433 when the
+    ' FormMain restores its groups' Expanded attributes from DemoTools.xml, falls back to the height 433 when the
     ' Height node is missing, and on closing writes the groups' states back to the file.
     <Fact>
     Public Sub FormMainKeepsItsGroupsInDemoToolsXml()

@@ -15,7 +15,7 @@ Public Class ShowingTests
     End Function
 
     <Fact>
-    Public Sub J1_FormMainShowsTheGroupsAsDemoToolsXmlSays()
+    Public Sub FormMainShowsTheGroupsAsDemoToolsXmlSays()
         Dim xml As New XmlDocument()
         xml.Load(System.IO.Path.Combine(UseProgramFolder(), "DemoTools.xml"))
         Dim main As New FormMain()
@@ -37,10 +37,10 @@ Public Class ShowingTests
         main.Close()
     End Sub
 
-    ' J44: the help link on a property selected in the Cell tab builds its help address (a hash that wraps) and
+    ' The help link on a property selected in the Cell tab builds its help address (a hash that wraps) and
     ' the program goes on.
     <Fact>
-    Public Sub J44_CellPropertiesHelpLinkOnASelectedProperty()
+    Public Sub CellPropertiesHelpLinkOnASelectedProperty()
         Dim form As Form = Open(GetType(FormCellProperties))
         Dim props As PropertyGrid = DirectCast(Find(form, "fPropertyGridCell"), PropertyGrid)
         Dim item As GridItem = props.SelectedGridItem
@@ -53,7 +53,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J25_GridLinesShowTheirPensAndAPropertyGridChange()
+    Public Sub GridLinesShowTheirPensAndAPropertyGridChange()
         Dim grid As iGrid = GridOf(Open(GetType(FormGridLines)))
         Dim last As Integer = grid.Rows.Count - 1
         Dim cell As Rectangle = grid.Cells(last, 7).Bounds
@@ -67,7 +67,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J27_ColorsShowTheHeaderGroupRowAndComboButtonColours()
+    Public Sub ColorsShowTheHeaderGroupRowAndComboButtonColours()
         Dim grid As iGrid = GridOf(Open(GetType(FormColors)))
         Dim b As Bitmap = Painted(grid)
         Assert.True(Shows(b, grid.Header.Cells(0, 1).Bounds, grid.Header.BackColor))
@@ -83,7 +83,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J30_FormattingShowsTheFormattedValues()
+    Public Sub FormattingShowsTheFormattedValues()
         Dim grid As iGrid = GridOf(Open(GetType(FormFormatting)))
         Assert.Equal(1000, grid.Rows.Count)
         Assert.Matches("^The date is \d{4}/\d\d/\d\d The time is \d\d:\d\d:\d\d$", grid.Cells(5, 1).Text)
@@ -93,7 +93,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J32_RightToLeftMirrorsTheColumns()
+    Public Sub RightToLeftMirrorsTheColumns()
         Dim form As Form = Open(GetType(FormRightToLeft))
         Dim grid As iGrid = GridOf(form)
         Assert.True(grid.Cells(0, 0).Bounds.Left < grid.Cells(0, 1).Bounds.Left)
@@ -106,7 +106,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J21_MultithreadingShowsTheNewestMessageOnTop()
+    Public Sub MultithreadingShowsTheNewestMessageOnTop()
         Dim grid As iGrid = GridOf(Open(GetType(FormMultithreading)))
         Dim until As Date = Now.AddSeconds(3)
         While Now < until
@@ -120,7 +120,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J54_ImageSizesFitTheLargestImage()
+    Public Sub ImageSizesFitTheLargestImage()
         Dim grid As iGrid = GridOf(Open(GetType(FormImageSizes)))
         Assert.True(grid.Rows(2).Height >= 64 AndAlso grid.Cols(2).Width >= 64)
         Assert.True(grid.Rows(0).Height < 64 AndAlso grid.Cols(0).Width < grid.Cols(2).Width)
@@ -128,7 +128,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J47_HowToStart1ShowsTheCells()
+    Public Sub HowToStart1ShowsTheCells()
         Dim grid As iGrid = GridOf(Open(GetType(Tutorials.Form1)))
         Assert.Equal(5, grid.Rows.Count)
         Assert.Equal("Cell text", grid.Cells(0, 0).Text)
@@ -137,7 +137,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J48_HowToStart2ShowsTheFormatting()
+    Public Sub HowToStart2ShowsTheFormatting()
         Dim form As Form = Open(GetType(Tutorials.Form2))
         Dim grid As iGrid = GridOf(form)
         DirectCast(Find(form, "fButtonFormat"), Button).PerformClick()
@@ -148,7 +148,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J49_HowToStart3FitsTheColumns()
+    Public Sub HowToStart3FitsTheColumns()
         Dim grid As iGrid = GridOf(Open(GetType(Tutorials.Form3)))
         Assert.Equal("Cherries", grid.Cells(2, 0).Text)
         Assert.True(grid.Cols(0).Width >= TextRenderer.MeasureText("Cherries", grid.Font, Size.Empty, TextFormatFlags.NoPadding).Width)
@@ -156,7 +156,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J46_SortSampleSortsByForeColour()
+    Public Sub SortSampleSortsByForeColour()
         Dim form As Form = Open(GetType(FormSort))
         Dim grid As iGrid = GridOf(form)
         Assert.Equal(1000, grid.Rows.Count)
@@ -170,7 +170,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J28_CustomDrawCellsShowTheHandlersDrawing()
+    Public Sub CustomDrawCellsShowTheHandlersDrawing()
         Dim grid As iGrid = GridOf(Open(GetType(FormCustomDraw)))
         Dim b As Bitmap = Painted(grid)
         Assert.True(Shows(b, grid.Cells(0, 1).Bounds, Color.LightBlue))
@@ -181,7 +181,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J9_StylingPaintsThroughTheKryptonPalette()
+    Public Sub StylingPaintsThroughTheKryptonPalette()
         Dim form As Form = Open(GetType(FormStyling))
         Dim grid As iGrid = GridOf(form)
         DirectCast(Find(form, "fRadioButtonStyleOffice2007Silver"), RadioButton).Checked = True
@@ -192,7 +192,7 @@ Public Class ShowingTests
     End Sub
 
     <Fact>
-    Public Sub J19_CustomHeadersPointAtTheCurrentCell()
+    Public Sub CustomHeadersPointAtTheCurrentCell()
         Dim grid As iGrid = GridOf(Open(GetType(FormCustRowColHdrs)))
         Dim before As Bitmap = Painted(grid)
         grid.SetCurCell(7, 4)
