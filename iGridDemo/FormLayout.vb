@@ -54,7 +54,7 @@ Public Class FormLayout
         For Each col In fGrid.Cols
             checkBoxCol = New System.Windows.Forms.CheckBox
             checkBoxCol.Tag = col
-            checkBoxCol.Text = DirectCast(col.Text, String)
+            checkBoxCol.Text = col.Text
             checkBoxCol.Location = New Point(fCheckBoxVisibility.Location.X, h)
             ' Set before the handler is attached, so no visibility change fires during setup.
             checkBoxCol.Checked = True
