@@ -44,8 +44,8 @@ Partial Public Class FormMyCustomers
             ' Integer because they are read with DirectCast to Integer.
             fGrid.Cols("Sales").DefaultCellValue = 0
             fGrid.Cols("Debt").DefaultCellValue = 0
-            fGrid.Cols("Type").DefaultCellValue = 0
-            fGrid.Cols("Country").DefaultCellValue = 2
+            fGrid.Cols("Type").DefaultCellValue = CInt(CustomerType.[Private])
+            fGrid.Cols("Country").DefaultCellValue = CInt(Countries.Canada)
 
             ' Group headers share the translucent subtotal colour.
             fCellStyleSubTotals.BackColor = Color.FromArgb(110, fCellStyleSubTotals.BackColor)
