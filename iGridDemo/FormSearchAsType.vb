@@ -19,7 +19,7 @@ Public Class FormSearchAsType
 
             ' ... also add a column for int values
             With fGrid.Cols.Add("Greater than", 80)
-                CType(.CellStyle, iGStyleBase).TextAlign = CType(4, iGContentAlignment)
+                .CellStyle.TextAlign = iGContentAlignment.TopRight
             End With
 
             ' Set before rows are added so every new row gets this height.
