@@ -68,13 +68,10 @@ Public Class FormSort
                 .Text = .SortType.ToString()
                 .CellStyle.Font = New Font(Font, FontStyle.Bold)
 
-                Dim cellFrom As iGCell
-                For Each cellFrom In .Cells
+                For Each cell In .Cells
                     ' Red runs from 100 to 255, and green and blue stay zero.
-                    cellFrom.ForeColor = Color.FromArgb(random.Next(100, 256), 0, 0)
-
-                    Dim cellTo As iGCell = cellFrom
-                    cellTo.Value = cellFrom.ForeColor.ToString()
+                    cell.ForeColor = Color.FromArgb(random.Next(100, 256), 0, 0)
+                    cell.Value = cell.ForeColor.ToString()
                 Next
             End With
 
