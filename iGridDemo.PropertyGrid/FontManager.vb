@@ -35,8 +35,8 @@ Public Class FontManager
    Public Shared Sub InitializeCell(ByVal grid As iGrid, ByVal cell As iGCell, ByVal value As Font)
       cell.Value = value
       cell.ValueType = GetType(Font)
-      cell.Type = CType(1, iGCellType)
-      cell.TypeFlags = CType(16, iGCellTypeFlags)
+      cell.Type = iGCellType.ComplexObject
+      cell.TypeFlags = iGCellTypeFlags.HasEllipsisButton
       cell.FormatProvider = New FontFormatProvider()
       cell.FormatString = "{0}"
       AdjustCellFontAfterEdit(grid, cell)
