@@ -279,11 +279,10 @@ namespace EvteRio.Utils
 
         private void Register()
         {
-		    IOleMessageFilter oldFilter, filter;
-		    filter = this;
+		    IOleMessageFilter oldFilter;
 		    // This object becomes the thread's message filter. Main is STAThread, so the filter
 		    // applies to the IDE calls made on this thread.
-		    CoRegisterMessageFilter(filter, out oldFilter);
+		    CoRegisterMessageFilter(this, out oldFilter);
         }
 
         private void Revoke()
