@@ -202,32 +202,32 @@ namespace EvteRio.Utils
 
                         Window window = dte.Windows.Item(EnvDTE.Constants.vsWindowKindToolbox);
                         ToolBox toolBox = window.Object as ToolBox;
-                        ToolBoxTab existingTab = null;
+                        ToolBoxTab tab = null;
                         // Any existing tab with this name is deleted so the tab is rebuilt from
                         // scratch. A lookup that throws because the tab is missing lands in the
                         // catch block, and either way a new tab is then added.
                         try
                         {
-                            existingTab = toolBox.ToolBoxTabs.Item(tabName);
-                            existingTab.Delete();
-                            existingTab = null;
+                            tab = toolBox.ToolBoxTabs.Item(tabName);
+                            tab.Delete();
+                            tab = null;
                         }
                         catch
                         {
-                            existingTab = null;
+                            tab = null;
                         }
 
-                        if (existingTab == null)
+                        if (tab == null)
                         {
-                            existingTab = toolBox.ToolBoxTabs.Add(tabName);
+                            tab = toolBox.ToolBoxTabs.Add(tabName);
                         }
-                        existingTab.Activate();
+                        tab.Activate();
 
                         // Each path is added as a .NET component, and all of its toolbox-capable
                         // types are loaded into the tab.
                         foreach (string libPath in libPaths)
                         {
-                            existingTab.ToolBoxItems.Add(tabName, libPath,
+                            tab.ToolBoxItems.Add(tabName, libPath,
                                 vsToolBoxItemFormat.vsToolBoxItemFormatDotNETComponent);
                         }
                     }
