@@ -231,7 +231,7 @@ namespace EvteRio.Windows.iGridLib.Printing {
             }
             // The grouped columns, as header buttons.
             foreach (var col in Grid.GroupObject as IEnumerable<iGCol> ?? Enumerable.Empty<iGCol>()) {
-                var text = Convert.ToString(col.Text);
+                var text = col.Text;
                 var box = new Rectangle(x, r.Y + 3, (int)g.MeasureString(text, font).Width + 10, r.Height - 6);
                 Fill(g, PrintColor(SystemColors.Control, true, false), box);
                 using (var pen = new Pen(GridLineColor)) g.DrawRectangle(pen, box);
