@@ -68,8 +68,8 @@ Public Class FormCellProperties
             col0 = grid.Cols.Add("Icon", "Icon")
             col0.DefaultCellImageIndex = 0
             col0.ImageIndex = 0
-            col0.SortType = CType(4, iGSortType)
-            col0.CellStyle.ReadOnly = CType(0, iGBool)
+            col0.SortType = iGSortType.ImageIndex
+            col0.CellStyle.ReadOnly = iGBool.True
             col0 = Nothing
 
             Dim col1 As iGCol
@@ -79,8 +79,8 @@ Public Class FormCellProperties
 
             Dim col2 As iGCol
             col2 = grid.Cols.Add("Type", "Type")
-            col2.CellStyle.TypeFlags = CType(16, iGCellTypeFlags)
-            col2.CellStyle.SingleClickEdit = CType(0, iGBool)
+            col2.CellStyle.TypeFlags = iGCellTypeFlags.ValueType
+            col2.CellStyle.SingleClickEdit = iGBool.True
             col2.DefaultCellValue = "Type0"
             col2.DefaultCellImageIndex = 0
             col2.ImageIndex = 1
@@ -96,8 +96,8 @@ Public Class FormCellProperties
             Dim col4 As iGCol
             col4 = grid.Cols.Add("Drop-Down List", "Drop-Down List")
             col4.CellStyle.DropDownControl = fDropDownList
-            col4.CellStyle.TypeFlags = CType(4, iGCellTypeFlags)
-            col4.CellStyle.SingleClickEdit = CType(0, iGBool)
+            col4.CellStyle.TypeFlags = iGCellTypeFlags.NoEdit
+            col4.CellStyle.SingleClickEdit = iGBool.True
             ' Requires fDropDownList to hold at least one item. The designer adds four.
             col4.DefaultCellValue = fDropDownList.Items(0).Value
             col4.ImageIndex = 3
@@ -105,16 +105,16 @@ Public Class FormCellProperties
 
             Dim col4f As iGCol
             col4f = grid.Cols.Add("Combo", "Combo")
-            col4f.CellStyle.TypeFlags = CType(16, iGCellTypeFlags)
+            col4f.CellStyle.TypeFlags = iGCellTypeFlags.ValueType
             col4f.CellStyle.DropDownControl = fDropDownList
-            col4f.CellStyle.SingleClickEdit = CType(0, iGBool)
+            col4f.CellStyle.SingleClickEdit = iGBool.True
             col4f.DefaultCellValue = fDropDownList.Items(0).Value
             col4f.ImageIndex = 4
             col4f = Nothing
 
             Dim col5 As iGCol
             col5 = grid.Cols.Add("Multiline", "Multiline")
-            col5.CellStyle.TextFormatFlags = CType(4096, iGStringFormatFlags)
+            col5.CellStyle.TextFormatFlags = iGStringFormatFlags.WordWrap
             col5.DefaultCellValue = "Row #X" & vbCrLf & "Col #Y"
             col5.ImageIndex = 5
             col5 = Nothing
@@ -126,28 +126,28 @@ Public Class FormCellProperties
             col6.CellStyle.TextAlign = iGContentAlignment.TopRight
             col6.DefaultCellValue = 1234567
             col6.ImageIndex = 6
-            col6.SortType = CType(64, iGSortType)
+            col6.SortType = iGSortType.NumericCurrency
             col6 = Nothing
 
             Dim col7 As iGCol
             col7 = grid.Cols.Add("Check Three State", "Check Three State")
-            col7.CellStyle.Type = CType(2, iGCellType)
-            col7.CellStyle.TypeFlags = CType(2, iGCellTypeFlags)
+            col7.CellStyle.Type = iGCellType.Check
+            col7.CellStyle.TypeFlags = iGCellTypeFlags.ThreeState
             col7.DefaultCellValue = CheckState.Indeterminate
             col7.ImageIndex = 7
             col7 = Nothing
 
             Dim col8 As iGCol
             col8 = grid.Cols.Add("Check Two State", "Check Two State")
-            col8.CellStyle.Type = CType(2, iGCellType)
+            col8.CellStyle.Type = iGCellType.Check
             col8.DefaultCellValue = CheckState.Checked
             col8.ImageIndex = 8
             col8 = Nothing
 
             Dim col9 As iGCol
             col9 = grid.Cols.Add("Description", "Description")
-            col9.CellStyle.TextFormatFlags = CType(4096, iGStringFormatFlags)
-            col9.CellStyle.TextTrimming = CType(3, iGStringTrimming)
+            col9.CellStyle.TextFormatFlags = iGStringFormatFlags.WordWrap
+            col9.CellStyle.TextTrimming = iGStringTrimming.EllipsisCharacter
             col9.DefaultCellValue = "This is a longer piece of text which can wrap onto a second line if the NoWrap flag is not included in a cell style’s TextFormatFlags property."
             col9 = Nothing
 
@@ -348,7 +348,7 @@ Public Class FormCellProperties
     ''' </summary>
     Private Sub SetRandomImageAndTextAlignment(ByVal cell As iGCell, ByVal random As Random)
         cell.TextPosToImage = GetRandomTextPosToImage(random)
-        If cell.TextPosToImage = CType(0, iGTextPosToImage) Then
+        If cell.TextPosToImage = iGTextPosToImage.ImageBeforeText Then
             cell.ImageAlign = GetRandomContentAlignment(random, False, False, True)
         Else
             cell.ImageAlign = GetRandomContentAlignment(random, False, True, False)
@@ -361,7 +361,7 @@ Public Class FormCellProperties
     ''' </summary>
     Private Sub SetRandomImageAndTextAlignment(ByVal colHdr As iGColHdr, ByVal random As Random)
         colHdr.TextPosToImage = GetRandomTextPosToImage(random)
-        If colHdr.TextPosToImage = CType(0, iGTextPosToImage) Then
+        If colHdr.TextPosToImage = iGTextPosToImage.ImageBeforeText Then
             colHdr.ImageAlign = GetRandomContentAlignment(random, False, False, True)
         Else
             colHdr.ImageAlign = GetRandomContentAlignment(random, False, True, False)
@@ -375,9 +375,9 @@ Public Class FormCellProperties
     Private Function GetRandomTextPosToImage(ByVal random As Random) As iGTextPosToImage
         Dim temp As Integer = random.Next(2)
         If temp = 0 Then
-            Return CType(0, iGTextPosToImage)
+            Return iGTextPosToImage.ImageBeforeText
         Else
-            Return CType(1, iGTextPosToImage)
+            Return iGTextPosToImage.TextBeforeImage
         End If
     End Function
 
