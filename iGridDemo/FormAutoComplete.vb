@@ -43,7 +43,7 @@ Partial Public Class FormAutoComplete
 
 			col = fGrid.Cols.Add("Drop-Down")
 			col.CellStyle.DropDownControl = fCultureList
-			col.CellStyle.TypeFlags = CType(4, iGCellTypeFlags)
+			col.CellStyle.TypeFlags = iGCellTypeFlags.NoTextEdit
 			col.CellStyle.ValueType = GetType(System.String)
 			col.DefaultCellValue = displayNames(0)
 
