@@ -373,8 +373,7 @@ Public Class FormCellProperties
     ''' Picks value 0 or 1 with even odds.
     ''' </summary>
     Private Function GetRandomTextPosToImage(ByVal random As Random) As iGTextPosToImage
-        Dim temp As Integer = random.Next(2)
-        If temp = 0 Then
+        If random.Next(2) = 0 Then
             Return iGTextPosToImage.ImageBeforeText
         Else
             Return iGTextPosToImage.TextBeforeImage
@@ -388,8 +387,7 @@ Public Class FormCellProperties
     ''' 3.
     ''' </summary>
     Private Function GetRandomContentAlignment(ByVal random As Random, ByVal allowCenter As Boolean, ByVal allowHCenter As Boolean, ByVal allowVCenter As Boolean) As iGContentAlignment
-        Dim temp As Integer = random.Next(9)
-        Select Case temp
+        Select Case random.Next(9)
             Case 0
                 If allowHCenter Then
                     Return iGContentAlignment.BottomCenter
