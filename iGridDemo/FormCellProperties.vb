@@ -64,92 +64,92 @@ Public Class FormCellProperties
         ' and fGrid_RequestEdit find columns by these keys, so renaming a key breaks them.
         grid.Cols.Clear()
         If formatted Then
-            Dim col0 As iGCol
-            col0 = grid.Cols.Add("Icon", "Icon")
-            col0.DefaultCellImageIndex = 0
-            col0.ImageIndex = 0
-            col0.SortType = iGSortType.ImageIndex
-            col0.CellStyle.ReadOnly = iGBool.True
-            col0 = Nothing
+            Dim colIcon As iGCol
+            colIcon = grid.Cols.Add("Icon", "Icon")
+            colIcon.DefaultCellImageIndex = 0
+            colIcon.ImageIndex = 0
+            colIcon.SortType = iGSortType.ImageIndex
+            colIcon.CellStyle.ReadOnly = iGBool.True
+            colIcon = Nothing
 
-            Dim col1 As iGCol
-            col1 = grid.Cols.Add("File Name", "File Name")
-            col1.DefaultCellValue = "12345.bak"
-            col1 = Nothing
+            Dim colFileName As iGCol
+            colFileName = grid.Cols.Add("File Name", "File Name")
+            colFileName.DefaultCellValue = "12345.bak"
+            colFileName = Nothing
 
-            Dim col2 As iGCol
-            col2 = grid.Cols.Add("Type", "Type")
-            col2.CellStyle.TypeFlags = iGCellTypeFlags.ValueType
-            col2.CellStyle.SingleClickEdit = iGBool.True
-            col2.DefaultCellValue = "Type0"
-            col2.DefaultCellImageIndex = 0
-            col2.ImageIndex = 1
-            col2 = Nothing
+            Dim colType As iGCol
+            colType = grid.Cols.Add("Type", "Type")
+            colType.CellStyle.TypeFlags = iGCellTypeFlags.ValueType
+            colType.CellStyle.SingleClickEdit = iGBool.True
+            colType.DefaultCellValue = "Type0"
+            colType.DefaultCellImageIndex = 0
+            colType.ImageIndex = 1
+            colType = Nothing
 
-            Dim col3 As iGCol
-            col3 = grid.Cols.Add("Modified", "Modified")
-            col3.CellStyle.FormatString = "{0:D}"
-            col3.DefaultCellValue = Date.Today
-            col3.ImageIndex = 2
-            col3 = Nothing
+            Dim colModified As iGCol
+            colModified = grid.Cols.Add("Modified", "Modified")
+            colModified.CellStyle.FormatString = "{0:D}"
+            colModified.DefaultCellValue = Date.Today
+            colModified.ImageIndex = 2
+            colModified = Nothing
 
-            Dim col4 As iGCol
-            col4 = grid.Cols.Add("Drop-Down List", "Drop-Down List")
-            col4.CellStyle.DropDownControl = fDropDownList
-            col4.CellStyle.TypeFlags = iGCellTypeFlags.NoEdit
-            col4.CellStyle.SingleClickEdit = iGBool.True
+            Dim colDropDownList As iGCol
+            colDropDownList = grid.Cols.Add("Drop-Down List", "Drop-Down List")
+            colDropDownList.CellStyle.DropDownControl = fDropDownList
+            colDropDownList.CellStyle.TypeFlags = iGCellTypeFlags.NoEdit
+            colDropDownList.CellStyle.SingleClickEdit = iGBool.True
             ' Requires fDropDownList to hold at least one item. The designer adds four.
-            col4.DefaultCellValue = fDropDownList.Items(0).Value
-            col4.ImageIndex = 3
-            col4 = Nothing
+            colDropDownList.DefaultCellValue = fDropDownList.Items(0).Value
+            colDropDownList.ImageIndex = 3
+            colDropDownList = Nothing
 
-            Dim col4f As iGCol
-            col4f = grid.Cols.Add("Combo", "Combo")
-            col4f.CellStyle.TypeFlags = iGCellTypeFlags.ValueType
-            col4f.CellStyle.DropDownControl = fDropDownList
-            col4f.CellStyle.SingleClickEdit = iGBool.True
-            col4f.DefaultCellValue = fDropDownList.Items(0).Value
-            col4f.ImageIndex = 4
-            col4f = Nothing
+            Dim colCombo As iGCol
+            colCombo = grid.Cols.Add("Combo", "Combo")
+            colCombo.CellStyle.TypeFlags = iGCellTypeFlags.ValueType
+            colCombo.CellStyle.DropDownControl = fDropDownList
+            colCombo.CellStyle.SingleClickEdit = iGBool.True
+            colCombo.DefaultCellValue = fDropDownList.Items(0).Value
+            colCombo.ImageIndex = 4
+            colCombo = Nothing
 
-            Dim col5 As iGCol
-            col5 = grid.Cols.Add("Multiline", "Multiline")
-            col5.CellStyle.TextFormatFlags = iGStringFormatFlags.WordWrap
-            col5.DefaultCellValue = "Row #X" & vbCrLf & "Col #Y"
-            col5.ImageIndex = 5
-            col5 = Nothing
+            Dim colMultiline As iGCol
+            colMultiline = grid.Cols.Add("Multiline", "Multiline")
+            colMultiline.CellStyle.TextFormatFlags = iGStringFormatFlags.WordWrap
+            colMultiline.DefaultCellValue = "Row #X" & vbCrLf & "Col #Y"
+            colMultiline.ImageIndex = 5
+            colMultiline = Nothing
 
-            Dim col6 As iGCol
-            col6 = grid.Cols.Add("Currency", "Currency")
-            col6.CellStyle.FormatString = "{0:c}"
-            col6.CellStyle.Font = New Font(Font, FontStyle.Bold)
-            col6.CellStyle.TextAlign = iGContentAlignment.TopRight
-            col6.DefaultCellValue = 1234567
-            col6.ImageIndex = 6
-            col6.SortType = iGSortType.NumericCurrency
-            col6 = Nothing
+            Dim colCurrency As iGCol
+            colCurrency = grid.Cols.Add("Currency", "Currency")
+            colCurrency.CellStyle.FormatString = "{0:c}"
+            colCurrency.CellStyle.Font = New Font(Font, FontStyle.Bold)
+            colCurrency.CellStyle.TextAlign = iGContentAlignment.TopRight
+            colCurrency.DefaultCellValue = 1234567
+            colCurrency.ImageIndex = 6
+            colCurrency.SortType = iGSortType.NumericCurrency
+            colCurrency = Nothing
 
-            Dim col7 As iGCol
-            col7 = grid.Cols.Add("Check Three State", "Check Three State")
-            col7.CellStyle.Type = iGCellType.Check
-            col7.CellStyle.TypeFlags = iGCellTypeFlags.ThreeState
-            col7.DefaultCellValue = CheckState.Indeterminate
-            col7.ImageIndex = 7
-            col7 = Nothing
+            Dim colCheckThreeState As iGCol
+            colCheckThreeState = grid.Cols.Add("Check Three State", "Check Three State")
+            colCheckThreeState.CellStyle.Type = iGCellType.Check
+            colCheckThreeState.CellStyle.TypeFlags = iGCellTypeFlags.ThreeState
+            colCheckThreeState.DefaultCellValue = CheckState.Indeterminate
+            colCheckThreeState.ImageIndex = 7
+            colCheckThreeState = Nothing
 
-            Dim col8 As iGCol
-            col8 = grid.Cols.Add("Check Two State", "Check Two State")
-            col8.CellStyle.Type = iGCellType.Check
-            col8.DefaultCellValue = CheckState.Checked
-            col8.ImageIndex = 8
-            col8 = Nothing
+            Dim colCheckTwoState As iGCol
+            colCheckTwoState = grid.Cols.Add("Check Two State", "Check Two State")
+            colCheckTwoState.CellStyle.Type = iGCellType.Check
+            colCheckTwoState.DefaultCellValue = CheckState.Checked
+            colCheckTwoState.ImageIndex = 8
+            colCheckTwoState = Nothing
 
-            Dim col9 As iGCol
-            col9 = grid.Cols.Add("Description", "Description")
-            col9.CellStyle.TextFormatFlags = iGStringFormatFlags.WordWrap
-            col9.CellStyle.TextTrimming = iGStringTrimming.EllipsisCharacter
-            col9.DefaultCellValue = "This is a longer piece of text which can wrap onto a second line if the NoWrap flag is not included in a cell style’s TextFormatFlags property."
-            col9 = Nothing
+            Dim colDescription As iGCol
+            colDescription = grid.Cols.Add("Description", "Description")
+            colDescription.CellStyle.TextFormatFlags = iGStringFormatFlags.WordWrap
+            colDescription.CellStyle.TextTrimming = iGStringTrimming.EllipsisCharacter
+            colDescription.DefaultCellValue = "This is a longer piece of text which can wrap onto a second line if the NoWrap flag is not included in a cell style’s TextFormatFlags property."
+            colDescription = Nothing
 
             Dim random1 As Random = New Random
             Dim iColHdr As iGColHdr
@@ -176,7 +176,7 @@ Public Class FormCellProperties
         grid.Rows.Clear()
 
         If formatted Then
-            Dim cell0, cell1, cell2, cell3, cell3f, cell4, cell5, cell6, cell7, cell8, cell9, cell10 As iGCell
+            Dim cellIcon, cellFileName, cellType, cellDropDownList, cellCombo, cellModified, cellMultiline, cellCurrency, cellCheckThreeState, cellCheckTwoState, cellDescription, rowCell As iGCell
 
             ' Rows are added before the per-column loops, since each Cols(key).Cells walks only
             ' the rows that already exist.
@@ -184,77 +184,77 @@ Public Class FormCellProperties
 
             Dim random1 As Random = New Random
 
-            For Each cell0 In grid.Cols("Icon").Cells
-                SetRandomImageListAndIndex(grid, cell0, random1)
-                cell0.ImageAlign = GetRandomContentAlignment(random1, True, True, True)
+            For Each cellIcon In grid.Cols("Icon").Cells
+                SetRandomImageListAndIndex(grid, cellIcon, random1)
+                cellIcon.ImageAlign = GetRandomContentAlignment(random1, True, True, True)
             Next
 
-            For Each cell1 In grid.Cols("File Name").Cells
+            For Each cellFileName In grid.Cols("File Name").Cells
                 ' Next(999999) gives 0 to 998998 at most 999998, e.g. "48213.bak".
-                cell1.Value = random1.Next(999999).ToString + ".bak"
-                cell1.TextAlign = GetRandomContentAlignment(random1, True, True, True)
+                cellFileName.Value = random1.Next(999999).ToString + ".bak"
+                cellFileName.TextAlign = GetRandomContentAlignment(random1, True, True, True)
             Next
 
-            For Each cell2 In grid.Cols("Type").Cells
-                SetRandomImageAndTextAlignment(cell2, random1)
-                SetRandomImageListAndIndex(grid, cell2, random1)
+            For Each cellType In grid.Cols("Type").Cells
+                SetRandomImageAndTextAlignment(cellType, random1)
+                SetRandomImageListAndIndex(grid, cellType, random1)
                 ' The text follows the image index just drawn, e.g. index 3 gives "Type3".
-                cell2.Value = "Type" + cell2.ImageIndex.ToString
+                cellType.Value = "Type" + cellType.ImageIndex.ToString
             Next
 
-            For Each cell3 In grid.Cols("Drop-Down List").Cells
-                SetRandomImageAndTextAlignment(cell3, random1)
-                SetRandomDropDownValue(cell3, random1)
+            For Each cellDropDownList In grid.Cols("Drop-Down List").Cells
+                SetRandomImageAndTextAlignment(cellDropDownList, random1)
+                SetRandomDropDownValue(cellDropDownList, random1)
             Next
 
-            For Each cell3f In grid.Cols("Combo").Cells
-                SetRandomImageAndTextAlignment(cell3f, random1)
-                SetRandomDropDownValue(cell3f, random1)
+            For Each cellCombo In grid.Cols("Combo").Cells
+                SetRandomImageAndTextAlignment(cellCombo, random1)
+                SetRandomDropDownValue(cellCombo, random1)
             Next
 
-            For Each cell4 In grid.Cols("Modified").Cells
+            For Each cellModified In grid.Cols("Modified").Cells
                 ' Upper bounds are exclusive: years 2000 to 2004, months 1 to 12, days 1 to 27.
                 ' Capping the day at 27 keeps every month valid.
-                cell4.Value = New Date(random1.Next(2000, 2005), random1.Next(1, 13), random1.Next(1, 28))
+                cellModified.Value = New Date(random1.Next(2000, 2005), random1.Next(1, 13), random1.Next(1, 28))
             Next
 
-            For Each cell5 In grid.Cols("Multiline").Cells
+            For Each cellMultiline In grid.Cols("Multiline").Cells
                 ' Multiline is column index 6, so the first row reads "Row #0" and "Col #6" on two
                 ' lines.
-                cell5.Value = String.Format("Row #{0}" + vbCrLf + "Col #{1}", cell5.RowIndex, cell5.ColIndex)
+                cellMultiline.Value = String.Format("Row #{0}" + vbCrLf + "Col #{1}", cellMultiline.RowIndex, cellMultiline.ColIndex)
             Next
 
-            For Each cell6 In grid.Cols("Currency").Cells
-                cell6.Value = random1.Next(1000000)
+            For Each cellCurrency In grid.Cols("Currency").Cells
+                cellCurrency.Value = random1.Next(1000000)
                 ' Red is 100 to 255 with green and blue at 0, so every value is drawn in a shade
                 ' of red.
-                cell6.ForeColor = Color.FromArgb(random1.Next(100, 256), 0, 0)
+                cellCurrency.ForeColor = Color.FromArgb(random1.Next(100, 256), 0, 0)
             Next
 
-            For Each cell7 In grid.Cols("Check Three State").Cells
+            For Each cellCheckThreeState In grid.Cols("Check Three State").Cells
                 ' Next(3) yields 0, 1 or 2, the Unchecked, Checked and Indeterminate values of
                 ' CheckState.
-                cell7.Value = CType(random1.Next(3), CheckState)
+                cellCheckThreeState.Value = CType(random1.Next(3), CheckState)
                 Select Case random1.Next(3)
                     Case 0
-                        cell7.ImageAlign = iGContentAlignment.TopCenter
+                        cellCheckThreeState.ImageAlign = iGContentAlignment.TopCenter
                     Case 1
-                        cell7.ImageAlign = iGContentAlignment.MiddleCenter
+                        cellCheckThreeState.ImageAlign = iGContentAlignment.MiddleCenter
                     Case 2
-                        cell7.ImageAlign = iGContentAlignment.BottomCenter
+                        cellCheckThreeState.ImageAlign = iGContentAlignment.BottomCenter
                 End Select
             Next
 
-            For Each cell8 In grid.Cols("Check Two State").Cells
+            For Each cellCheckTwoState In grid.Cols("Check Two State").Cells
                 ' Stores a Boolean here, while the three-state column stores CheckState values.
-                cell8.Value = (random1.Next(2) = 1)
-                cell8.ImageAlign = GetRandomContentAlignment(random1, True, True, True)
+                cellCheckTwoState.Value = (random1.Next(2) = 1)
+                cellCheckTwoState.ImageAlign = GetRandomContentAlignment(random1, True, True, True)
             Next
 
-            For Each cell9 In grid.Cols("Description").Cells
+            For Each cellDescription In grid.Cols("Description").Cells
                 ' Next(11) gives 0 to 10, the eleven images in fImageListLarge.
-                cell9.ImageIndex = random1.Next(11)
-                cell9.ImageAlign = GetRandomContentAlignment(random1, False, False, True)
+                cellDescription.ImageIndex = random1.Next(11)
+                cellDescription.ImageAlign = GetRandomContentAlignment(random1, False, False, True)
             Next
 
             ' The styling below touches rows up to index 4, so it runs only when at least five
@@ -262,12 +262,12 @@ Public Class FormCellProperties
             If rowCount >= 5 Then
                 ' One Font instance is shared by every cell of the row.
                 Dim font1 As New Font("Tahoma", 10, FontStyle.Bold)
-                For Each cell10 In grid.Rows(1).Cells
-                    cell10.Font = font1
+                For Each rowCell In grid.Rows(1).Cells
+                    rowCell.Font = font1
                 Next
                 Dim font2 As New Font("Times new roman", 10, FontStyle.Strikeout)
-                For Each cell10 In grid.Rows(4).Cells
-                    cell10.Font = font2
+                For Each rowCell In grid.Rows(4).Cells
+                    rowCell.Font = font2
                 Next
 
                 grid.Cells(1, 1).BackColor = Color.Salmon
