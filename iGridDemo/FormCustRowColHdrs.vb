@@ -238,7 +238,7 @@ Partial Public Class FormCustRowColHdrs
 
             ' The number shown is the row index, so data rows are numbered from 1 because row 0 is
             ' the header row. The text is inset 2 pixels on each side.
-            e.Graphics.DrawString(CType(e.RowIndex, Integer).ToString(), Font, SystemBrushes.ControlText, New RectangleF(e.Bounds.X + 2, e.Bounds.Y, e.Bounds.Width - 4, e.Bounds.Height))
+            e.Graphics.DrawString(e.RowIndex.ToString(), Font, SystemBrushes.ControlText, New RectangleF(e.Bounds.X + 2, e.Bounds.Y, e.Bounds.Width - 4, e.Bounds.Height))
 
         ElseIf e.ColIndex = 0 Then
             ' Draw Row Header rectangle to fill the background
