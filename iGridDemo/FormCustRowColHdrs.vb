@@ -209,22 +209,22 @@ Partial Public Class FormCustRowColHdrs
                 ' (30 - 7) / 2 = 11.5, which rounds to 12. The arrow is 7 pixels wide and 4 high,
                 ' centred in the cell.
                 Dim y As Integer = CType(e.Bounds.Y + (e.Bounds.Height - 4) / 2, Integer)
-                Dim pen As Brush = Nothing
+                Dim brush As Brush = Nothing
 
                 ' If a column is both current and hot, the current-cell colour wins.
                 If fCurCell IsNot Nothing AndAlso e.ColIndex = fCurCell.ColIndex Then
-                    pen = SystemBrushes.ControlText
+                    brush = SystemBrushes.ControlText
                 ElseIf e.ColIndex = fHotCol Then
-                    pen = Brushes.Blue
+                    brush = Brushes.Blue
                 End If
 
-                If pen IsNot Nothing Then
+                If brush IsNot Nothing Then
                     ' These four strips, 7, 5, 3 and 1 pixels wide, each start one pixel further
                     ' right and lower. Together they draw a downward-pointing triangle.
-                    e.Graphics.FillRectangle(pen, x, y, 7, 1)
-                    e.Graphics.FillRectangle(pen, x + 1, y + 1, 5, 1)
-                    e.Graphics.FillRectangle(pen, x + 2, y + 2, 3, 1)
-                    e.Graphics.FillRectangle(pen, x + 3, y + 3, 1, 1)
+                    e.Graphics.FillRectangle(brush, x, y, 7, 1)
+                    e.Graphics.FillRectangle(brush, x + 1, y + 1, 5, 1)
+                    e.Graphics.FillRectangle(brush, x + 2, y + 2, 3, 1)
+                    e.Graphics.FillRectangle(brush, x + 3, y + 3, 1, 1)
                 End If
             End If
 
@@ -252,21 +252,21 @@ Partial Public Class FormCustRowColHdrs
             ' or for the current hot row, in hot tracking color.
             Dim x As Integer = CType(e.Bounds.X + (e.Bounds.Width - 4) / 2, Integer)
             Dim y As Integer = CType(e.Bounds.Y + (e.Bounds.Height - 7) / 2, Integer)
-            Dim pen As Brush = Nothing
+            Dim brush As Brush = Nothing
 
             If fCurCell IsNot Nothing AndAlso e.RowIndex = fCurCell.RowIndex Then
-                pen = SystemBrushes.ControlText
+                brush = SystemBrushes.ControlText
             ElseIf e.RowIndex = fHotRow Then
-                pen = Brushes.Blue
+                brush = Brushes.Blue
             End If
 
-            If pen IsNot Nothing Then
+            If brush IsNot Nothing Then
                 ' These four strips, 7, 5, 3 and 1 pixels tall, each start one pixel further right
                 ' and lower. Together they draw a right-pointing triangle, 4 wide and 7 high.
-                e.Graphics.FillRectangle(pen, x, y, 1, 7)
-                e.Graphics.FillRectangle(pen, x + 1, y + 1, 1, 5)
-                e.Graphics.FillRectangle(pen, x + 2, y + 2, 1, 3)
-                e.Graphics.FillRectangle(pen, x + 3, y + 3, 1, 1)
+                e.Graphics.FillRectangle(brush, x, y, 1, 7)
+                e.Graphics.FillRectangle(brush, x + 1, y + 1, 1, 5)
+                e.Graphics.FillRectangle(brush, x + 2, y + 2, 1, 3)
+                e.Graphics.FillRectangle(brush, x + 3, y + 3, 1, 1)
             End If
         End If
     End Sub
