@@ -15,7 +15,7 @@ Public Class FormBindToDataTable
     'Moving to another row commits the new row as well, ESC cancels it.
     'There is many other ways how you can work with datasets, you can learn them from basic ADO.NET documentation.
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormBindToDataTable_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Fill the grid with data, when you use the FillWithData command all columns and rows 
         'are created.
         Me.fGrid.BeginUpdate()
@@ -73,7 +73,7 @@ Public Class FormBindToDataTable
         End Try
     End Sub
 
-    Private Sub Form1_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+    Private Sub FormBindToDataTable_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         ' Every pending insert, update and delete goes to the database in this single call.
         SaveData()
     End Sub

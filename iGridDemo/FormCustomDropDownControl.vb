@@ -3,7 +3,7 @@ Public Class FormCustomDropDownControl
     ''' <summary>
     ''' Row height is set before FillWithData so the rows it creates pick it up.
     ''' </summary>
-    Private Sub FormCalendarDropDown_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub FormCustomDropDownControl_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         fGrid.Cols.Add("Company", "Company")
         Dim col As EvteRio.Windows.iGridLib.iGCol = fGrid.Cols.Add("Last contact", "Last Contact")
         col.CellStyle.DropDownControl = New DropDownCalendar

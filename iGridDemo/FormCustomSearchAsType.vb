@@ -4,7 +4,7 @@ Imports System.Text
 Public Class FormCustomSearchAsType
 
 
-    Private Sub FormSearchAsType_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormCustomSearchAsType_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.fGrid.BeginUpdate()
 

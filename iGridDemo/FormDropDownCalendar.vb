@@ -14,7 +14,7 @@ Public Class FormDropDownCalendar
         'Add any initialization after the InitializeComponent() call
     End Sub
 
-    Private Sub FormCalendarDropDown_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub FormDropDownCalendar_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         fGrid.Cols.Add("Company", "Company")
         With fGrid.Cols.Add("Last contact", "Last Contact")
             .CellStyle.Type = EvteRio.Windows.iGridLib.iGCellType.Combo
